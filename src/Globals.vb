@@ -26,9 +26,9 @@ Module Globals
         ''' variable of this type does not allocate Future or Buf: both stay Nothing until they are
         ''' ReDim'd.
         ''' </summary>
-        <VBFixedStringAttribute(10), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray, SizeConst:=10)> Public FileID As String
+        <VBFixedStringAttribute(10), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=10)> Public FileID As String
         Public RadioType As Byte
-        <VBFixedStringAttribute(25), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray, SizeConst:=25)> Public ModelName As String
+        <VBFixedStringAttribute(25), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=25)> Public ModelName As String
         Public fwrev As Single
         ''' <summary>
         ''' VBFixedArray gives the upper bound, so Future holds 13 bytes, 0 through 12.
@@ -48,13 +48,13 @@ Module Globals
     Public SourceRadio2 As Radio2DataType
 
     Public Structure Radio3DataType
-        <VBFixedStringAttribute(10), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray, SizeConst:=10)> Public FileID As String
+        <VBFixedStringAttribute(10), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=10)> Public FileID As String
         Public RadioType As Byte
         ''' <summary>
         ''' In fixed-string file I/O this field holds exactly 18 characters, against 25 in
         ''' Radio2DataType. Shorter names are padded with spaces and longer ones are cut.
         ''' </summary>
-        <VBFixedStringAttribute(18), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValArray, SizeConst:=18)> Public ModelName As String
+        <VBFixedStringAttribute(18), System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.ByValTStr, SizeConst:=18)> Public ModelName As String
         Public fwrev As Single
         <VBFixedArrayAttribute(12)> Public Future() As Byte
         Public BufLen As Integer

@@ -513,7 +513,7 @@ Module NewPrint
         PrintAnalogFreq(data)
     End Sub
 
-    Private Function PrintChnl(ByRef Chan As Short, ByRef ChanStruct) As Types.t_ConvChnl
+    Private Function PrintChnl(ByRef Chan As Short, ByRef ChanStruct(,) As Byte) As Types.t_ConvChnl
         ' Print_data is replaced on every call, so a deleted channel returns defaults for every
         ' field except TableFreq.
         Print_data = New Types.t_ConvChnl

@@ -188,9 +188,9 @@ Partial Friend Class frmAdvancedOpt
         Else
             RadioData = Temp_RadioData
         End If
-        ' The form is disposed rather than given a DialogResult, so a caller cannot tell from the
-        ' result whether the settings were saved.
-        Me.Dispose()
+        ' The form is closed (it disposes itself in FormClosed) rather than given a DialogResult, so
+        ' a caller cannot tell from the result whether the settings were saved.
+        Me.Close()
     End Sub
 
 #End Region

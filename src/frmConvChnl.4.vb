@@ -61,20 +61,20 @@ Partial Friend Class frmConvChnl
 		If Not CheckConvData() Then
 
 			' msgtext is shown ahead of the prompt. OK keeps the form open for more editing, and
-			' Cancel disposes it without committing.
+			' Cancel closes it without committing.
 			Dim msgresponse As Short = MsgBox(msgtext & " Press ""OK"" to return to editing, or ""Cancel"" to exit discarding any changes.", MsgBoxStyle.OkCancel, msgtitle)
 
 			If msgresponse = MsgBoxResult.Cancel Then
 
-				Me.Dispose()
+				Me.Close()
 
 			End If
 
 		Else
 
-			' Commit before Dispose so the edits are saved while the controls still hold them.
+			' Commit before Close so the edits are saved while the controls still hold them.
 			CommitConvData()
-			Me.Dispose()
+			Me.Close()
 
 		End If
 	End Sub

@@ -182,7 +182,7 @@ Partial Friend Class frmConvChnl
 		cmbRxFrqTable.Items.Add(CStr("0"))
 		
 		For i = 1 To N_Table_Freqs
-            cmbRxFrqTable.Items.Add((frmMain.dot_star_tag(FreqTable(i - 1), BWTable(i - 1), "", "")))
+            cmbRxFrqTable.Items.Add((frmMain.dot_star_tag(RadioData.FreqTable(i - 1), RadioData.BWTable(i - 1), "", "")))
         Next i
 		
 		'remove stuff if priorIndex was greater in size...
@@ -210,17 +210,17 @@ Partial Friend Class frmConvChnl
 			lblTX.Enabled = True
             ' Two zero bytes mean no stored transmit frequency, so the receive frequency is
             ' copied.
-            If ChanStruct(SP, 2) = 0 And ChanStruct(SP, 3) = 0 Then
+            If RadioData.ChanStruct(SP, 2) = 0 And RadioData.ChanStruct(SP, 3) = 0 Then
                 rtbTxFreq.Text = rtbRxFreq.Text
             Else
                 ' The two bytes are BCD, e.g. 0x45 and 0x12 give "4512". A leading "0" also falls
                 ' back to the receive frequency.
-                Dim FreqInMHz As String = Format(BcdToBin(ChanStruct(SP, 2)), "00") & Format(BcdToBin(ChanStruct(SP, 3)), "00")
+                Dim FreqInMHz As String = Format(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") & Format(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
                 If Strings.Left(FreqInMHz, 1) = 0 Then
                     rtbTxFreq.Text = rtbRxFreq.Text
                 Else
                     ' High byte times 256 plus low byte, e.g. 0x45 and 0x12 give 0x4512.
-                    rtbTxFreq.Text = freqToStr(ChanStruct(SP, 2) * 256 + ChanStruct(SP, 3))
+                    rtbTxFreq.Text = freqToStr(RadioData.ChanStruct(SP, 2) * 256 + RadioData.ChanStruct(SP, 3))
                 End If
             End If
 		End If

@@ -106,7 +106,7 @@ Partial Public Class frmMain
 	Private Sub cbComPorts_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
 		Dim SelComPort As Integer
 		
-		If cbComPorts.Text = "No Com Available" Then
+		If cbComPorts.Text = "No Comport Available" Then
 			Exit Sub
 		End If
 		' Takes everything from the fifth character on, so "COM 12" gives 12. A result of zero
@@ -153,7 +153,7 @@ Partial Public Class frmMain
 		
 	End Sub
 	
-	Public Sub menuHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub menuHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles menuHelp.Click
 		Dim HelpDoc As String, eMsg As String
 		Dim retval As Integer
         HelpDoc = Application.StartupPath & "\ALLARIA-PCPS_Programmer.pdf"
@@ -193,7 +193,7 @@ Partial Public Class frmMain
 		End If
 	End Sub
 	
-	Private Sub cmbType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub cmbType_SelectedIndexChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmbType.SelectedIndexChanged
 		' Reading is set while code changes SelectedIndex, so those changes return here at once
 		' instead of reloading a model.
 		If Reading Then Exit Sub
@@ -243,13 +243,13 @@ Partial Public Class frmMain
 		
 	End Sub
 	
-	Private Sub PageSetup_Click(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub PageSetup_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mfilePageSetup.Click
 		
 		Page_Setup(sender, e)
 		
 	End Sub
 	
-	Private Sub PrintPreview_Click(ByVal sender As Object, ByVal e As EventArgs)
+	Private Sub PrintPreview_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mfilePrintPreview.Click
 		
 		' Form data is committed first so the preview shows current edits.
 		If CommitMainFormData() = True Then
@@ -258,7 +258,7 @@ Partial Public Class frmMain
 		
 	End Sub
 	
-	Public Sub mFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub mFile_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mfileOpen.Click, mfileSave.Click, mfilePrint.Click, mfileQuit.Click
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Name. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		Select Case eventSender.Name
 			Case "mfileOpen"
@@ -308,7 +308,7 @@ Partial Public Class frmMain
 		End Select
 	End Sub
 	
-	Public Sub mEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub mEdit_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles tmsFrequency_Table.Click, tmsTuneRadio.Click
 		
 		Dim DecText As String = ""
 		Dim DecValue As Single
@@ -454,7 +454,7 @@ Partial Public Class frmMain
 		
 	End Sub
 	
-	Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mradioProgram.Click, AutoRead.Click, mradioTerminal.Click
 		Dim TypeMismatch As Boolean
 		Dim tmpHandle As Integer
 		

@@ -5,7 +5,7 @@ Partial Class frmMain
 	''' This method pings the radio, asks for its model, sets the processor flags, and then reads
 	''' the radio, hands it to the other programmer, or rejects it.
 	''' </summary>
-	Private Sub mradioRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub mradioRead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mradioRead.Click
 		'Variables used to create the Shelled Read Program
 		Dim retCode As Integer
 		Dim Msg As Integer
@@ -57,6 +57,8 @@ Partial Class frmMain
 		Radio9xx = Val(Hex(whichProg And &H7F)) '' mask off the BPE bit (bit 7) we only care about the Model Number
 		Select Case Radio9xx
 			Case &H25, &H34
+				' The connected radio's model is known from here on.
+				WaitForModel = False
 				ReadRadio()
 			Case 6, 7, 9, &HE, &HF, &H10, &H12, &H13, &H1D, &H1F  'New Radios not compatible with KPT
 				'If this is a 6xx or legacy radio shell to the KPT programmer to clone the radio.
@@ -112,7 +114,7 @@ Partial Class frmMain
 	''' <summary>
 	''' This method detects the radio and runs the dsPIC33F upgrade for it.
 	''' </summary>
-	Private Sub tsmNXDN_Firmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub tsmNXDN_Firmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmNXDN_Firmware.Click
 		Dim myByte As Byte
 		Dim myfreq As Single
 		Dim myInt As Integer
@@ -135,7 +137,7 @@ Partial Class frmMain
 	''' <summary>
 	''' This method starts a firmware upgrade from a file for a detected radio.
 	''' </summary>
-	Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmradioFirmware.Click
 		Dim myByte As Byte
 		Dim myfreq As Single
 		Dim myInt As Integer
@@ -519,7 +521,7 @@ Partial Class frmMain
 	''' This method enables and brings forward only the panel named by the sender's caption, then
 	''' updates the frequency text to match.
 	''' </summary>
-	Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFreq.Click, cmdTone.Click, cmdDev.Click, cmdDTMF.Click, cmdPower.Click
 		' Step 1. Set all panels to disabled
 		pnlFreq.Enabled = False
 		pnlTone.Enabled = False
@@ -610,7 +612,7 @@ Partial Class frmMain
 	''' <summary>
 	''' This method leaves the alignment screens and returns to the edit view.
 	''' </summary>
-	Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+	Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
 		Dim Temp As String
 		Dim templen As Integer
 		' Any tuning in progress is cancelled before transmit is stopped and "*00" is sent. Both

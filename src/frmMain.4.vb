@@ -48,7 +48,7 @@ Partial Public Class frmMain
     ''' Starts a live tuning session for the frame named by AlignActiveFrame. The selection panel
     ''' and Reset stay disabled until Save, Cancel or a failed ping in TuneTone turns them back on.
     ''' </summary>
-    Private Sub cmdTune_Click(sender As Object, e As EventArgs)
+    Private Sub cmdTune_Click(sender As Object, e As EventArgs) Handles _cmdTune_1.Click, _cmdTune_3.Click, _cmdTune_4.Click, _cmdTune_5.Click, _cmdTune_7.Click
         flpSelect.Enabled = False
         lblSelect.Enabled = True
         cmdReset.Enabled = False
@@ -73,7 +73,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Ends a tuning session by writing the new value to the radio.
     ''' </summary>
-    Private Sub cmdSave_Click(sender As Object, e As EventArgs)
+    Private Sub cmdSave_Click(sender As Object, e As EventArgs) Handles _cmdSave_1.Click, _cmdSave_3.Click, _cmdSave_4.Click, _cmdSave_5.Click, _cmdSave_7.Click
         ' Transmit is dropped before any branch commits or programs, so every save is written with
         ' the radio out of transmit.
         TuningComm.DeactivateRadioTx()
@@ -161,7 +161,7 @@ Partial Public Class frmMain
     ''' Ends a tuning session without saving. The text box is restored from OldValue, but nothing
     ''' here sends that value back to the radio.
     ''' </summary>
-    Public Sub cmdCancel_Click(sender As Object, e As EventArgs)
+    Public Sub cmdCancel_Click(sender As Object, e As EventArgs) Handles cmdCancel_1.Click, cmdCancel_3.Click, cmdCancel_4.Click, cmdCancel_5.Click, cmdCancel_7.Click
         ' Transmit is dropped only while the status label reads exactly "Connected". Otherwise no
         ' command is sent on cancel.
         If lblComStatus.Text = "Connected" Then TuningComm.DeactivateRadioTx()
@@ -312,7 +312,7 @@ Partial Public Class frmMain
     ''' Mirrors the slider into the text box of the checked option, then sends the value to the
     ''' radio as a two-digit byte string. FormattedString stays empty if no case matches.
     ''' </summary>
-    Private Sub hsbAdjust_Scroll(sender As Object, e As ScrollEventArgs)
+    Private Sub hsbAdjust_Scroll(sender As Object, e As ScrollEventArgs) Handles _hsbAdjust_1.Scroll, _hsbAdjust_3.Scroll, _hsbAdjust_4.Scroll, _hsbAdjust_5.Scroll, _hsbAdjust_7.Scroll
         ' Static, so the toggle survives between calls and is shared by every frame's slider. Tune
         ' does not reset it.
         Static BusyScrolling As Byte = 0

@@ -436,7 +436,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub cmdReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdReset.Click
         Dim Response As Integer
         Response = MsgBox("Are you sure you want to reset all radio alignment values to the factory settings?", MsgBoxStyle.Question + MsgBoxStyle.OkCancel, "Reset to Factory Alignment")
         BringToFront()

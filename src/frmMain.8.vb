@@ -167,7 +167,7 @@ Partial Public Class frmMain
 
     Private Sub rtbTerminal_PreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
     End Sub
-    Private Sub rtbTerminal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub rtbTerminal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTerminal.KeyPress
         ' Tab is swallowed so it is neither sent to the radio nor moves focus out of the terminal.
         If e.KeyChar = Chr(9) Then          'tab
             e.Handled = True
@@ -331,7 +331,7 @@ Partial Public Class frmMain
         Searching4Com = False
     End Function
 
-    Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs)
+    Private Sub SerialPort1_DataReceived(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
         If mradioTerminal.Checked Then
             Dim bytesAvailable As Integer
             If SerialPort1.IsOpen Then
@@ -355,18 +355,18 @@ Partial Public Class frmMain
                 For i = 1 To byteCt - 1
                     Echo = Echo + Chr(inBuf(i))
                 Next i
-                rtbTerminal.AppendText(Echo)
+                rtbTerminal.Invoke(New Action(Of String)(AddressOf rtbTerminal.AppendText), Echo)
             End If
         End If
     End Sub
 
 
-    Private Sub tsmSelcall_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmSelcall_Table_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmSelcall_Table.Click
         frmIDFreqTable.ShowDialog()
         Activate()
     End Sub
 
-    Private Sub OpenFileSaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenFileSaveAsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenFileSaveAsToolStripMenuItem.Click
         ' read in the radio data file based on user preferences in the UI
         ' this could be another selection from the "open" tool
 
@@ -401,7 +401,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub dgvChannel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub dgvChannel_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvChannel.MouseUp
         ' do not delete the scan pos by accident
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
             cmdDelete.Enabled = False
@@ -412,7 +412,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub dgvChannel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dgvChannel_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dgvChannel.KeyDown
         ' this allows us to limit access to those that will change each other
         If e.KeyCode = Keys.Enter Then
             ' Header text decides the target: "Scan" is 10, "WX" is 11, and channel numbers 1 to
@@ -470,7 +470,7 @@ Partial Public Class frmMain
         End If
     End Sub
     ' or double click a channel with the mouse
-    Private Sub dgvChannel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub dgvChannel_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgvChannel.DoubleClick
         ' Same mapping as pressing Enter in the grid; keep both in step.
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
             Index = 10      'do scan cfg
@@ -505,13 +505,13 @@ Partial Public Class frmMain
         LoadChannelData()
     End Sub
 
-    Private Sub tsmRadioPersonality_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmRadioPersonality_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmRadioPersonality.Click
         frmPersonality.ShowDialog()
         LoadChannelData()
         frmPersonality.Dispose()
     End Sub
 
-    Private Sub tsmRadioID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsmRadioID_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmRadioID.Click
         frmReadOnlyHidden.ShowDialog()
         LoadChannelData()
         frmReadOnlyHidden.Dispose()
@@ -519,7 +519,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
         Dim r As Short
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
             MsgBox("The Scan channel cannot be deleted.", MsgBoxStyle.OkOnly, "Delete Error!")

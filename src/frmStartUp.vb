@@ -34,16 +34,16 @@ Public Class frmStartUp
 
     ''' <summary>
     ''' The picture, label and panel all pick USB, so a click anywhere in the panel counts. ConnType
-    ''' must be set before Dispose closes the dialog.
+    ''' must be set before Close ends the dialog.
     ''' </summary>
     Private Sub picboxUSB_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picboxUSB.Click, lbl_USB.Click, tlpUSB.Click
         ConnType = 1    'USB connection so it knows how to display menus and timing
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub picboxAudio_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picboxAudio.Click, LBL_AudioJack.Click, tlpAudioJack.Click
         ConnType = 2    'Audio jack connection
         frmMain.lblComStatus.Text = "Connected"
-        Me.Dispose()
+        Me.Close()
     End Sub
     Private Sub frmConnectSelect_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = Keys.F1 Then
