@@ -52,6 +52,7 @@ Partial Public Class frmMain
         mfilePageSetup.Enabled = False
         mfilePrintPreview.Enabled = False
         mradioProgram.Enabled = False
+        tsmradioFirmware.Enabled = False
         tsmRadioID.Enabled = False
         tmsFrequency_Table.Enabled = False
         tsmSelcall_Table.Enabled = False

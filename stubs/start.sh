@@ -6,14 +6,14 @@
 # Usage, from the repo root:  stubs/start.sh [MODEL] [IMAGE]
 #   MODEL  a name from the table below (RadioType 37), or the name followed by -52 (RadioType 52);
 #          default ALLARIA-147D
-#   IMAGE  the radio's EEPROM image (.rdf or raw 1024 bytes); default src/<MODEL>_default.rdf.
+#   IMAGE  the radio's EEPROM image (.rdf or raw 1024 bytes); default src/Defaults/<NAME>_default.rdf.
 #          A copy in run/ is handed to the stand-in, so the original is never changed.
 #   NO_PROGRAM=1  build and start only the stand-in (its port is printed), wait for Ctrl-C.
 set -e
 
 ROOT=$(pwd)
 MODEL=${1:-ALLARIA-147D}
-IMAGE=${2:-src/${MODEL}_default.rdf}
+IMAGE=${2:-src/Defaults/${MODEL%-52}_default.rdf}
 
 # From src/Globals.vb LoadRadioList: name, ModelInfo (decimal), firmware minor revision of the
 # 37 type (fwrev 37.RR) and of the 52 type (fwrev 52.RR).
