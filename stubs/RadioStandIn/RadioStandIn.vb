@@ -5,11 +5,26 @@
 ' State: the 1024-byte EEPROM image (each accepted *02 is written back to the file at once),
 ' tune mode, transmitter keyed, the selected tune register and the live register values.
 ' One line per command received goes to stderr.
+' Boot loaders (framing at the top of src/Flashing_Firmware.vb): *98 enters the radio's, *99 the
+' NXDN board's. While in one, nothing is echoed and lines that are not its own (*07 among them)
+' get no reply.
+' Optional arguments: --firmware <file> (default firmware.bin) and --nxdn-firmware <file> (default
+' nxdn_firmware.bin), relative to the current directory. The start command (X, or #08 Reset)
+' writes what the boot loader received since it was entered, then the radio is in normal mode:
+'   firmware.bin        the bytes from the lowest to the highest flash address received, FF in gaps;
+'                       its first byte's address in firmware.bin.base (8 hex digits and a newline)
+'   nxdn_firmware.bin   3 bytes per instruction word (low byte first) from the lowest to the highest
+'                       program address received, FFFFFF in gaps; the first word's program address
+'                       in nxdn_firmware.bin.base (6 hex digits and a newline); configuration bytes
+'                       in nxdn_firmware.bin.config, one "PPPPPP VV" line each (no file when none)
+' The radio's application starts at &H10000 for type 52 and at &H8000 for the others; blocks below
+' it are refused.
 Option Strict On
 Option Explicit On
 
 Imports System.Collections.Generic
 Imports System.IO
+Imports System.Linq
 Imports System.Text
 Imports System.Threading
 Imports Mono.Unix
@@ -28,14 +43,30 @@ Module Program
 
     Private Enum LineMode
         Normal
-        BootLoader
+        BootLoader          ' the radio's (KL27, CY8C6)
+        BoardBootLoader     ' the NXDN board's (dsPIC33F), through the radio
     End Enum
+
+    Const Ack As String = ChrW(6)
+    Const Nak As String = ChrW(21)
+    ' The board's replies and commands: Command_ codes of src/Globals.vb.
+    Const BoardAck As String = "01"
+    Const BoardNack As String = "00"
+    Const Command_Read_PM As Integer = 2
+    Const Command_Write_PM As Integer = 3
+    Const Command_Write_CM As Integer = 7
+    Const Command_Reset As Integer = 8
+    Const Command_Read_ID As Integer = 9
+    Const BoardDeviceId As String = "0001"     ' made up; the program only needs an answer
+    Const MaxBootLine As Integer = 1024
 
     Private ImagePath As String
     Private ImageOffset As Integer          ' 0 for a raw image, 55 for an .rdf file
     Private ReadOnly Image(ImageSize - 1) As Byte
     Private TypeCode, ModelInfo, FwRev As Byte
     Private PortName As String
+    Private FirmwarePath As String = "firmware.bin"
+    Private BoardFirmwarePath As String = "nxdn_firmware.bin"
 
     Private Mode As LineMode = LineMode.Normal
     Private TuneMode As Boolean
@@ -45,12 +76,17 @@ Module Program
 
     Private Output As Stream
     Private Command As StringBuilder        ' Nothing while outside a command
+    Private ReadOnly BootLine As New StringBuilder
+    ' What a boot loader received since it was entered: flash address -> byte (radio), or
+    ' instruction word index * 3 + byte -> byte (board); program address -> configuration byte.
+    Private ReadOnly Received As New SortedDictionary(Of Long, Byte)
+    Private ReadOnly ConfigReceived As New SortedDictionary(Of Integer, Byte)
     Private ReadOnly StateLock As New Object
     Private Stopped As Boolean
 
     Function Main(args As String()) As Integer
         If Not ReadArguments(args) Then
-            Console.Error.WriteLine("usage: RadioStandIn.exe --image <file> --type TT --model MM --rev RR --port COMn")
+            Console.Error.WriteLine("usage: RadioStandIn.exe --image <file> --type TT --model MM --rev RR --port COMn [--firmware <file>] [--nxdn-firmware <file>]")
             Return 2
         End If
         Try
@@ -93,11 +129,8 @@ Module Program
                     Select Case Mode
                         Case LineMode.Normal
                             NormalByte(CByte(b))
-                        Case LineMode.BootLoader
-                            ' ==== BOOT-LOADER EXCHANGE (firmware upgrade): TO BE ADDED BY THE LEAD ====
-                            ' Nothing sets this mode yet. The command that enters the boot loader
-                            ' (e.g. "*98") is not decided; the lead adds it to DoCommand (setting
-                            ' Mode = LineMode.BootLoader) and the boot loader's side here, byte by byte.
+                        Case LineMode.BootLoader, LineMode.BoardBootLoader
+                            BootByte(CByte(b))
                     End Select
                 End SyncLock
             Loop
@@ -119,6 +152,8 @@ Module Program
                     Case "--model" : ModelInfo = Convert.ToByte(args(i + 1), 16) : gotModel = True
                     Case "--rev" : FwRev = Convert.ToByte(args(i + 1), 16) : gotRev = True
                     Case "--port" : PortName = args(i + 1)
+                    Case "--firmware" : FirmwarePath = args(i + 1)
+                    Case "--nxdn-firmware" : BoardFirmwarePath = args(i + 1)
                     Case Else : Return False
                 End Select
             Next
@@ -198,8 +233,16 @@ Module Program
                         If SelectedRegister <> "" Then LiveValue(SelectedRegister) = CByte(value)
                         reply = "19" & Hex2(CByte(value))
                     End If
-                ' (Boot loader, firmware upgrade: the command that enters it goes here as its own
-                ' Case once the lead decides it; see LineMode.BootLoader in Main.)
+                Case "98", "99"
+                    If arg = "" Then
+                        Mode = If(code = "98", LineMode.BootLoader, LineMode.BoardBootLoader)
+                        TuneMode = False
+                        Keyed = False
+                        Received.Clear()
+                        ConfigReceived.Clear()
+                        BootLine.Clear()
+                        reply = code & "OK"
+                    End If
                 Case Else
                     ' unknown command: no reply
             End Select
@@ -210,6 +253,150 @@ Module Program
             Output.Write(bytes, 0, bytes.Length)
             Output.Flush()
         End If
+    End Sub
+
+    ' A boot loader's line ends with CR; nothing is echoed.
+    Private Sub BootByte(b As Byte)
+        If b <> 13 Then
+            If BootLine.Length < MaxBootLine Then BootLine.Append(ChrW(b))
+            Return
+        End If
+        Dim text = BootLine.ToString()
+        BootLine.Clear()
+        Dim reply = If(Mode = LineMode.BootLoader, RadioBoot(text), BoardBoot(text))
+        Console.Error.WriteLine("RadioStandIn: boot " & If(text.Length > 40, text.Substring(0, 40) & "...", text) &
+            " -> " & If(reply Is Nothing, "(no reply)", If(reply = Ack, "ACK", If(reply = Nak, "NAK", reply))))
+        If reply Is Nothing Then Return
+        Dim bytes = Encoding.ASCII.GetBytes(reply)
+        Output.Write(bytes, 0, bytes.Length)
+        Output.Flush()
+    End Sub
+
+    ' The radio's boot loader: W (write a block), X (start the application), *98 (already here).
+    ' Other lines (*07 among them) get no reply.
+    Private Function RadioBoot(text As String) As String
+        If text = "*98" Then Return "98OK"
+        If Not text.StartsWith("W", StringComparison.Ordinal) AndAlso Not text.StartsWith("X", StringComparison.Ordinal) Then Return Nothing
+        Dim bytes = FrameBytes(text)
+        If bytes Is Nothing Then Return Nak
+        Select Case text(0)
+            Case "W"c
+                If bytes.Length < 5 Then Return Nak
+                Dim address = ((CLng(bytes(0)) * 256 + bytes(1)) * 256 + bytes(2)) * 256 + bytes(3)
+                Dim count = CInt(bytes(4))
+                Dim appStart = If((TypeCode And &H7F) = &H52, &H10000, &H8000)
+                If count < 1 OrElse count > &H40 OrElse bytes.Length <> 5 + count OrElse address < appStart Then Return Nak
+                For i = 0 To count - 1
+                    Received(address + i) = bytes(5 + i)
+                Next
+                Return Ack
+            Case "X"c
+                If bytes.Length <> 0 Then Return Nak
+                WriteFirmware(FirmwarePath, Received, 1, 8)
+                Mode = LineMode.Normal
+                Return Ack
+        End Select
+        Return Nak
+    End Function
+
+    ' The NXDN board's boot loader: "#" + Command_ code + fields + checksum, *99 (already here).
+    ' Command_Nack answers a write or reset it refuses. A read it refuses, a frame it cannot read
+    ' and any other line get no reply (a short reply would hold the program's fixed-length read).
+    Private Function BoardBoot(text As String) As String
+        If text = "*99" Then Return "99OK"
+        Dim bytes = If(text.StartsWith("#", StringComparison.Ordinal), FrameBytes(text), Nothing)
+        If bytes Is Nothing OrElse bytes.Length = 0 Then Return Nothing
+        Dim address = If(bytes.Length >= 5, (CInt(bytes(1)) * 256 + bytes(2)) * 256 + bytes(3), -1)
+        Dim count = If(bytes.Length >= 5, CInt(bytes(4)), 0)
+        ' Program memory: even addresses below the configuration registers at F80000.
+        Dim inProgram = address >= 0 AndAlso address Mod 2 = 0 AndAlso count >= 1 AndAlso count <= &H40 AndAlso address + 2 * count <= &HF80000
+        Select Case bytes(0)
+            Case Command_Read_ID
+                If bytes.Length = 1 Then Return BoardAck & BoardDeviceId
+            Case Command_Write_PM
+                If inProgram AndAlso bytes.Length = 5 + 3 * count Then
+                    For i = 0 To 3 * count - 1
+                        Received(CLng(address \ 2) * 3 + i) = bytes(5 + i)
+                    Next
+                    Return BoardAck
+                End If
+            Case Command_Read_PM
+                If inProgram AndAlso bytes.Length = 5 Then
+                    Dim reply As New StringBuilder(BoardAck)
+                    Dim sum = 0
+                    For i = 0 To 3 * count - 1
+                        Dim value As Byte
+                        If Not Received.TryGetValue(CLng(address \ 2) * 3 + i, value) Then value = &HFF
+                        reply.Append(Hex2(value))
+                        sum += value
+                    Next
+                    Return reply.Append(Hex2(CByte(sum Mod 256))).ToString()
+                End If
+            Case Command_Write_CM
+                If bytes.Length = 6 AndAlso count = 1 AndAlso address Mod 2 = 0 AndAlso address >= &HF80000 AndAlso address <= &HF80016 Then
+                    ConfigReceived(address) = bytes(5)
+                    Return BoardAck
+                End If
+            Case Command_Reset
+                If bytes.Length = 1 Then
+                    WriteFirmware(BoardFirmwarePath, Received, 3, 6)
+                    Dim configPath = BoardFirmwarePath & ".config"
+                    If ConfigReceived.Count = 0 Then
+                        File.Delete(configPath)
+                    Else
+                        Dim lines As New List(Of String)
+                        For Each entry In ConfigReceived
+                            lines.Add(entry.Key.ToString("X6") & " " & Hex2(entry.Value))
+                        Next
+                        File.WriteAllLines(configPath, lines)
+                    End If
+                    Mode = LineMode.Normal
+                    Return BoardAck
+                End If
+            Case Else
+                Return Nothing
+        End Select
+        Return If(bytes(0) = Command_Read_ID OrElse bytes(0) = Command_Read_PM, Nothing, BoardNack)
+    End Function
+
+    ' The bytes of a boot-loader line's hex fields (after the lead character), when they are
+    ' whole upper-case hex pairs and the last one is the sum of the others mod 256; else Nothing.
+    Private Function FrameBytes(text As String) As Byte()
+        If text.Length < 3 OrElse (text.Length - 1) Mod 2 <> 0 Then Return Nothing
+        Dim bytes((text.Length - 1) \ 2 - 1) As Byte
+        Dim sum = 0
+        For i = 0 To bytes.Length - 1
+            Dim value = ParseHex(text, 1 + 2 * i, 2)
+            If value < 0 Then Return Nothing
+            bytes(i) = CByte(value)
+            If i < bytes.Length - 1 Then sum += value
+        Next
+        If bytes(bytes.Length - 1) <> sum Mod 256 Then Return Nothing
+        ReDim Preserve bytes(bytes.Length - 2)
+        Return bytes
+    End Function
+
+    ' Writes the received bytes from the lowest to the highest key, FF in gaps, to path, and the
+    ' address of the first to path.base (see the usage comment at the top). bytesPerWord is 1 for
+    ' the radio (keys are flash addresses), 3 for the board (keys are word index * 3 + byte).
+    Private Sub WriteFirmware(path As String, bytes As SortedDictionary(Of Long, Byte), bytesPerWord As Integer, baseDigits As Integer)
+        If bytes.Count = 0 Then
+            File.WriteAllBytes(path, New Byte() {})
+            File.Delete(path & ".base")
+            Return
+        End If
+        Dim first = bytes.Keys.First()
+        Dim data(CInt(bytes.Keys.Last() - first)) As Byte
+        For i = 0 To data.Length - 1
+            data(i) = &HFF
+        Next
+        For Each entry In bytes
+            data(CInt(entry.Key - first)) = entry.Value
+        Next
+        File.WriteAllBytes(path, data)
+        ' A word's program address is twice its index.
+        Dim baseAddress = If(bytesPerWord = 1, first, first \ 3 * 2)
+        File.WriteAllText(path & ".base", baseAddress.ToString("X" & baseDigits) & vbLf)
     End Sub
 
     ' *03AAAANN -> "03" + data + checksum; nothing when malformed or out of range.
