@@ -73,8 +73,9 @@ Module Comm
                 .DiscardInBuffer()
                 .Write(command & vbCr)
                 Do While reply.Length < replyLength And clock.ElapsedMilliseconds < wait * ReplyWait
+                    ' Only what has arrived: Mono's Read waits for the whole count otherwise.
                     If .BytesToRead > 0 Then
-                        reply &= New String(chunk, 0, .Read(chunk, 0, replyLength - reply.Length))
+                        reply &= New String(chunk, 0, .Read(chunk, 0, Math.Min(.BytesToRead, replyLength - reply.Length)))
                     Else
                         Sleep(2)
                     End If
@@ -105,17 +106,30 @@ Module Comm
         frmMain.ProgressBar1.Value = 0
     End Sub
 
-    Private Sub ShowStatus(ByVal text As String, ByVal steps As Integer)
+    ''' <summary>
+    ''' Shows pnlStatus in place of the main panel (first in flpMain's flow) with text and a
+    ''' progress bar of steps.
+    ''' </summary>
+    Public Sub ShowStatus(ByVal text As String, ByVal steps As Integer)
         frmMain.pnlStatus.Visible = True
+        frmMain.pnlStatus.BringToFront()
         frmMain.LabelStatus.Text = text
-        frmMain.ProgressBar1.Maximum = steps
+        frmMain.ProgressBar1.Maximum = Math.Max(steps, 1)
         frmMain.ProgressBar1.Value = 0
-        frmMain.pnlStatus.Refresh()
+        Repaint(frmMain.pnlStatus)
     End Sub
 
-    Private Sub StepStatus()
-        frmMain.ProgressBar1.Value += 1
-        frmMain.pnlStatus.Refresh()
+    Public Sub StepStatus()
+        frmMain.ProgressBar1.Value = Math.Min(frmMain.ProgressBar1.Value + 1, frmMain.ProgressBar1.Maximum)
+        Repaint(frmMain.pnlStatus)
+    End Sub
+
+    ' Mono's Refresh does not reach the children.
+    Private Sub Repaint(ByVal target As Control)
+        target.Refresh()
+        For Each child As Control In target.Controls
+            Repaint(child)
+        Next
     End Sub
 
     Public Function PingRadio() As Boolean

@@ -51,8 +51,6 @@ Module Flashing_Firmware
     Private FirstRow As Integer = -1
     ' The dsPIC33F configuration bytes of the file, -1 where it has none.
     Private ReadOnly ConfigBytes(11) As Integer
-    ' True while ShowProgress keeps pnlMain hidden.
-    Private MainHidden As Boolean
 
     ''' <summary>
     ''' The value of a hex string (upper or lower case), or -1 when it is empty, holds a character
@@ -100,7 +98,7 @@ Module Flashing_Firmware
             End If
             Dim blocks As List(Of Integer) = ImageBlocks(Start_of_App \ 4, RadioBlockRows)
             frmMain.Cursor = Cursors.WaitCursor
-            ShowProgress("Upgrading Firmware", blocks.Count)
+            ShowStatus("Upgrading Firmware", blocks.Count)
             If Not EnterBootLoader("*98") Then
                 MsgBox("The radio did not start its boot loader. The firmware was not changed.", MsgBoxStyle.Critical, FailTitle)
                 Exit Sub
@@ -112,7 +110,7 @@ Module Flashing_Firmware
                         "The upgrade failed; the radio stays in its boot loader.", MsgBoxStyle.Critical, FailTitle)
                     Exit Sub
                 End If
-                StepProgress()
+                StepStatus()
             Next
             If Not SendFrame("X", "", BootAck) Then
                 MsgBox("The radio did not start the new firmware; it stays in its boot loader.", MsgBoxStyle.Critical, FailTitle)
@@ -121,8 +119,6 @@ Module Flashing_Firmware
             ReportRestart()
         Catch ex As Exception
             MsgBox("The firmware upgrade failed: " & ex.Message, MsgBoxStyle.Critical, FailTitle)
-        Finally
-            EndProgress()
         End Try
     End Sub
 
@@ -143,7 +139,7 @@ Module Flashing_Firmware
             Dim blocks As List(Of Integer) = ImageBlocks(0, BoardBlockRows)
             Dim ack As String = formattedHex(Command_Ack, 2)
             frmMain.Cursor = Cursors.WaitCursor
-            ShowProgress("Upgrading NXDN Firmware", blocks.Count)
+            ShowStatus("Upgrading NXDN Firmware", blocks.Count)
             If Not EnterBootLoader("*99") OrElse Not SendFrame("#", formattedHex(Command_Read_ID, 2), ack, 4) Then
                 MsgBox("The NXDN board's boot loader did not answer. The firmware was not changed.", MsgBoxStyle.Critical, FailTitle)
                 Exit Sub
@@ -158,7 +154,7 @@ Module Flashing_Firmware
                         "The upgrade failed; the board stays in its boot loader.", MsgBoxStyle.Critical, FailTitle)
                     Exit Sub
                 End If
-                StepProgress()
+                StepStatus()
             Next
             For k As Integer = 0 To ConfigBytes.Length - 1
                 If ConfigBytes(k) >= 0 AndAlso Not SendFrame("#", formattedHex(Command_Write_CM, 2) & formattedHex(&HF80000 + 2 * k, 6) & "01" & formattedHex(ConfigBytes(k), 2), ack) Then
@@ -175,7 +171,6 @@ Module Flashing_Firmware
             MsgBox("The NXDN firmware upgrade failed: " & ex.Message, MsgBoxStyle.Critical, FailTitle)
         Finally
             ResetStatusBar()
-            EndProgress()
         End Try
     End Sub
 
@@ -396,37 +391,5 @@ Module Flashing_Firmware
         End If
         Return ended AndAlso FirstRow >= 0
     End Function
-
-    ' pnlStatus follows pnlMain in flpMain and is out of sight while pnlMain shows, so pnlMain is
-    ' hidden until EndProgress.
-    Private Sub ShowProgress(ByVal text As String, ByVal steps As Integer)
-        If frmMain.pnlMain.Visible Then
-            frmMain.pnlMain.Visible = False
-            MainHidden = True
-        End If
-        frmMain.pnlStatus.Visible = True
-        frmMain.LabelStatus.Text = text
-        frmMain.ProgressBar1.Maximum = Math.Max(steps, 1)
-        frmMain.ProgressBar1.Value = 0
-        Repaint(frmMain)
-    End Sub
-
-    ' Refresh of a control and each control in it (Mono's Refresh does not reach the children).
-    Private Sub Repaint(ByVal target As Control)
-        target.Refresh()
-        For Each child As Control In target.Controls
-            If child.Visible Then Repaint(child)
-        Next
-    End Sub
-
-    Private Sub EndProgress()
-        If MainHidden Then frmMain.pnlMain.Visible = True
-        MainHidden = False
-    End Sub
-
-    Private Sub StepProgress()
-        frmMain.ProgressBar1.Value = Math.Min(frmMain.ProgressBar1.Value + 1, frmMain.ProgressBar1.Maximum)
-        frmMain.pnlStatus.Refresh()
-    End Sub
 
 End Module
