@@ -230,7 +230,13 @@ Module Comm
     ''' them.
     ''' </summary>
     Public Function ProgramRadio(ByVal RcvRType As Byte, ByVal DecText As String, ByVal DecValue As Single, ByVal MemMapId As Integer) As Boolean
-        If Not RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId) Then Return False
+        Return RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId) AndAlso ProgramOutBuf()
+    End Function
+
+    ''' <summary>
+    ''' Writes the user's part of OutBuf to the radio; True when every block was acknowledged.
+    ''' </summary>
+    Public Function ProgramOutBuf() As Boolean
         ShowStatus("Programming Radio", EE_RefFreq1 \ BlockSize)
         For address As Integer = 0 To EE_RefFreq1 - 1 Step BlockSize
             If Not WriteEeprom(address, BlockSize, OutBuf) Then

@@ -1,0 +1,44 @@
+Imports System.IO
+
+''' <summary>The Debug menu against the radio's stand-in.</summary>
+Public Class DebugMenuTests
+    Implements IDisposable
+
+    Private ReadOnly radio As New Radio()
+
+    Public Sub New()
+        radio.Connect()
+        Run(Sub() Main.mradioRead.PerformClick())
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        radio.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RdfToTextThenProgramHexFileLeavesTheFilesImageInTheRadio()
+        Dim folder As String = NewFolder()
+        Dim bytes As Byte() = File.ReadAllBytes(DefaultFile("ALLARIA-147D"))
+        Text.Encoding.ASCII.GetBytes("FROM A DUMP").CopyTo(bytes, 55 + EE_EECust)
+        bytes(55 + EE_ChanStruct + 5) = &H33
+        File.WriteAllBytes(Path.Combine(folder, "dump.rdf"), bytes)
+        Replies.Enqueue(Path.Combine(folder, "dump.rdf"))
+        Replies.Enqueue(Path.Combine(folder, "dump.txt"))
+        Run(Sub() Main.tsmRDFToText.PerformClick())
+        Assert.Equal("0000 " & String.Concat(bytes.Skip(55).Take(16).Select(Function(b) b.ToString("X2"))), File.ReadLines(Path.Combine(folder, "dump.txt")).First())
+        Replies.Enqueue(Path.Combine(folder, "dump.txt"))
+        Run(Sub() Main.tsmProgHexFile.PerformClick())
+        Assert.Equal("Radio Programming Complete.", Messages.Last())
+        Assert.Equal(bytes.Skip(55).Take(EE_RefFreq1), radio.Eeprom().Take(EE_RefFreq1))
+    End Sub
+
+    <Fact>
+    Public Sub TestDisconnectShowsDisconnectedThenConnectsAgain()
+        Run(Sub()
+                Main.tsmTestDisconnect.PerformClick()
+                Assert.Equal("Dis-Connected", Main.lblComStatus.Text)
+                Assert.False(Main.SerialPort1.IsOpen)
+            End Sub)
+        WaitFor(Function() Main.lblComStatus.Text = "Connected" AndAlso Main.SerialPort1.IsOpen)
+    End Sub
+End Class

@@ -1,0 +1,40 @@
+Imports System.IO
+
+''' <summary>The USB connection through the device list's stand-in, and the models' default files.</summary>
+Public Class UsbTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StopProgram()
+    End Sub
+
+    <Fact>
+    Public Sub UsbDetectionFindsTheRadiosPort()
+        Using radio As New Radio()
+            radio.Connect()
+            Assert.Equal(radio.Port, [Get](Function() CurrComPort))
+            Assert.True([Get](Function() Main.SerialPort1.IsOpen))
+            StopProgram()
+            StartProgram("Audio Jack or None")
+            Assert.Contains("COM " & radio.Port, [Get](Function() Main.cbComPorts.Items.Cast(Of String).ToList()))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PickingAModelLoadsItsDefaultFile()
+        ' The program looks for it beside its executable, here the test host.
+        Dim shipped As String = Path.Combine(Application.StartupPath, "ALLARIA-447D_default.rdf")
+        File.Copy(DefaultFile("ALLARIA-447D"), shipped, True)
+        Try
+            StartProgram("Audio Jack or None")
+            Run(Sub()
+                    Main.cmbType.SelectedIndex = Main.cmbType.Items.IndexOf(ALLARIA447D_STR)
+                    Assert.Equal("ALLARIA-447D", ModelName)
+                    Assert.Equal("469.26250", Main.dgvChannel.Rows(0).Cells(2).Value)
+                    Assert.True(Main.mfileSave.Enabled)
+                End Sub)
+        Finally
+            File.Delete(shipped)
+        End Try
+    End Sub
+End Class
