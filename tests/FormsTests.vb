@@ -1,0 +1,87 @@
+''' <summary>The scan list, radio ID, frequency table and Selcall table forms, on an opened file.</summary>
+Public Class FormsTests
+    Implements IDisposable
+
+    Public Sub New()
+        StartProgram("Audio Jack or None")
+        Replies.Enqueue(DefaultFile("ALLARIA-147D"))
+        Run(Sub() Main.mfileOpen.PerformClick())
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StopProgram()
+    End Sub
+
+    <Fact>
+    Public Sub ScanRowEditsTheScanList()
+        Dim shown As String = Nothing, delay As String = Nothing
+        OnShown(GetType(frmConvScan)) = Sub(f)
+                                            Dim form As frmConvScan = CType(f, frmConvScan)
+                                            shown = String.Join(",", form.clbScanList.CheckedIndices.Cast(Of Integer))
+                                            delay = form.rtbResDel.Text
+                                            form.clbScanList.SetItemChecked(4, True)
+                                            Click(form.cmdDone)
+                                        End Sub
+        Run(Sub()
+                Dim scanRow As DataGridViewRow = Main.dgvChannel.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.HeaderCell.Value) = "Scan")
+                Main.dgvChannel.CurrentCell = scanRow.Cells(1)
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.dgvChannel, {EventArgs.Empty})
+            End Sub)
+        Assert.Equal("0,1,2", shown)
+        Assert.Equal("2", delay)
+        Run(Sub()
+                Assert.Equal(4, RadioData.ScanInfo.ListLen)
+                Assert.Equal(4, RadioData.ScanInfo.List(3))
+                Assert.Equal("1, 2, 3, 5", Main.dgvChannel.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.HeaderCell.Value) = "Scan").Cells(1).Value)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub RadioIdShowsWhatTheRadioHoldsAboutItself()
+        Dim fields As String() = Nothing
+        OnShown(GetType(frmReadOnlyHidden)) = Sub(f)
+                                                  Dim form As frmReadOnlyHidden = CType(f, frmReadOnlyHidden)
+                                                  fields = {form.txtFCCID.Text, form.txtSerialN.Text, form.txtBand.Text, form.txtFinger.Text}
+                                                  Click(form.cmdDone)
+                                              End Sub
+        Run(Sub() Main.tsmRadioID.PerformClick())
+        Assert.Equal("TSTFCC1", fields(0))
+        Assert.Equal("0000000001", fields(1))
+        Assert.Contains("136.000000", fields(2))
+        Assert.Equal("ATE", fields(3))
+    End Sub
+
+    <Fact>
+    Public Sub FrequencyTableListsTheModelsTable()
+        Dim items As String() = Nothing
+        OnShown(GetType(diaFreqTable)) = Sub(f)
+                                             Dim form As diaFreqTable = CType(f, diaFreqTable)
+                                             items = form.lvwFreqTable.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
+                                             Click(form.cmdDone)
+                                         End Sub
+        Run(Sub() Main.tmsFrequency_Table.PerformClick())
+        Assert.Equal([Get](Function() CInt(N_Table_Freqs)), items.Length)
+        Assert.Equal([Get](Function() Main.dot_star_tag(RadioData.FreqTable(0), RadioData.BWTable(0), "", "")), items(0))
+    End Sub
+
+    <Fact>
+    Public Sub SelcallTableEditsTheTonesAndGoesBackToTheFactoryOnes()
+        Dim first As String = Nothing
+        OnShown(GetType(frmIDFreqTable)) = Sub(f)
+                                               Dim form As frmIDFreqTable = CType(f, frmIDFreqTable)
+                                               first = form.rtbTone0.Text
+                                               form.rtbTone1.Text = "1000"
+                                               Click(form.cmdDone)
+                                           End Sub
+        Run(Sub() Main.tsmSelcall_Table.PerformClick())
+        Assert.Equal("1981.5", first)
+        Assert.Equal(1000, [Get](Function() RadioData.IDCodeTable.IDCODE(1)))
+        OnShown(GetType(frmIDFreqTable)) = Sub(f)
+                                               Dim form As frmIDFreqTable = CType(f, frmIDFreqTable)
+                                               Click(form.cmdDefaults)
+                                               Click(form.cmdDone)
+                                           End Sub
+        Run(Sub() Main.tsmSelcall_Table.PerformClick())
+        Assert.Equal([Get](Function() RadioData.IDCodeTableDef.IDCODE(1)), [Get](Function() RadioData.IDCodeTable.IDCODE(1)))
+    End Sub
+End Class
