@@ -34,6 +34,16 @@ Public Class FormsTests
                 Assert.Equal(4, RadioData.ScanInfo.List(3))
                 Assert.Equal("1, 2, 3, 5", Main.dgvChannel.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.HeaderCell.Value) = "Scan").Cells(1).Value)
             End Sub)
+        ' Still there after File > Save and File > Open.
+        Dim saved As String = IO.Path.Combine(NewFolder(), "scan.rdf")
+        Replies.Enqueue(saved)
+        Replies.Enqueue(saved)
+        Run(Sub()
+                Main.mfileSave.PerformClick()
+                RadioData.ScanInfo.ListLen = 0
+                Main.mfileOpen.PerformClick()
+                Assert.Equal(4, RadioData.ScanInfo.ListLen)
+            End Sub)
     End Sub
 
     <Fact>

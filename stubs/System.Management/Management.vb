@@ -24,12 +24,10 @@ Namespace System.Management
             Dim devices As List(Of String()) = ReadDevices()
             Dim q As String = query.ToLowerInvariant()
 
-            ' DetectUSB.FindPorts repeats the queries with no pause until a device appears, so
-            ' wait a little here when nothing is plugged to keep that loop from spinning.
-            If devices.Count = 0 Then
-                Thread.Sleep(200)
-                Return result
-            End If
+            ' A query takes a moment, as WMI's do; DetectUSB.FindPorts repeats them with no pause
+            ' until a device appears, so this also keeps that loop from spinning.
+            Thread.Sleep(200)
+            If devices.Count = 0 Then Return result
 
             If q.Contains("win32_usbcontrollerdevice") Then
                 For Each d As String() In devices
