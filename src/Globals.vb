@@ -2448,15 +2448,16 @@ DONE:       i += 1
                 Case 0
                     ' Only the catalogue side is trimmed, and RTrim removes spaces only. Name must
                     ' arrive without trailing spaces or NUL padding from a fixed-length header
-                    ' field, or it never matches. New String on a Nothing array gives an empty
+                    ' field, or it never matches. The header holds 25 characters, so the catalogue
+                    ' name is cut to 25 as well. New String on a Nothing array gives an empty
                     ' string, so the unfilled slot 52 compares as "".
-                    If (RTrim(New String(RadioList(i).Name)) = Name) And (RadioList(i).RadioType = RadioType) Then
+                    If (Left(RTrim(New String(RadioList(i).Name)), 25) = Name) And (RadioList(i).RadioType = RadioType) Then
                         iDIFF = RadioList(i).fwrev - fwrev
                         CodeStep = 1
                         SearchResult = i
                     End If
                 Case Else
-                    If (RTrim(New String(RadioList(i).Name)) = Name) And (RadioList(i).RadioType = RadioType) Then
+                    If (Left(RTrim(New String(RadioList(i).Name)), 25) = Name) And (RadioList(i).RadioType = RadioType) Then
                         CodeStep = CodeStep + 1
                         ' Unlike SearchBy_Radio_Info, this distance is a raw Single difference
                         ' with no rounding to hundredths.
@@ -2488,6 +2489,8 @@ DONE:       i += 1
         ' Like SearchBy_Radio_Info, this relies on Option Strict Off to treat the match count as a
         ' Boolean. On failure it leaves SearchResult as it was.
         If CodeStep Then
+            ' The caller gets the whole name back, as the catalogue has it.
+            Name = RTrim(New String(RadioList(SearchResult).Name))
             SearchBy_File_Info = True
         Else
             MsgBox("File Information not found in list of supported Radios", MsgBoxStyle.Critical, "Radio Not Supported!")

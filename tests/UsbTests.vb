@@ -20,17 +20,18 @@ Public Class UsbTests
         End Using
     End Sub
 
+    ' A model whose name is longer than the file header's 25 characters.
     <Fact>
     Public Sub PickingAModelLoadsItsDefaultFile()
         ' The program looks for it beside its executable, here the test host.
-        Dim shipped As String = Path.Combine(Application.StartupPath, "ALLARIA-447D_default.rdf")
-        File.Copy(DefaultFile("ALLARIA-447D"), shipped, True)
+        Dim shipped As String = Path.Combine(Application.StartupPath, "ALLARIA-447D-A-CANADA-GMRS_default.rdf")
+        File.Copy(DefaultFile("ALLARIA-447D-A-CANADA-GMRS"), shipped, True)
         Try
             StartProgram("Audio Jack or None")
             Run(Sub()
-                    Main.cmbType.SelectedIndex = Main.cmbType.Items.IndexOf(ALLARIA447D_STR)
-                    Assert.Equal("ALLARIA-447D", ModelName)
-                    Assert.Equal("469.26250", Main.dgvChannel.Rows(0).Cells(2).Value)
+                    Main.cmbType.SelectedIndex = Main.cmbType.Items.IndexOf(ALLARIA447DCA_GMRS_A_STR)
+                    Assert.Equal("ALLARIA-447D-A-CANADA-GMRS", ModelName)
+                    Assert.Equal("462.56250", Main.dgvChannel.Rows(0).Cells(2).Value)
                     Assert.True(Main.mfileSave.Enabled)
                 End Sub)
         Finally
