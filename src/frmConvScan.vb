@@ -96,9 +96,9 @@ Friend Class frmConvScan
                 .List(i) = CByte(NewList(i))
             Next i
 
-            .ResDel = SecondsToSteps(rtbResDel.Text)
-            .ResDelAftTx = SecondsToSteps(rtbResDelAftTx.Text)
-            .PrioScanLookTime = SecondsToSteps(rtbPrioScanLookTime.Text)
+            .ResDel = frmMain.SecondsToSteps(rtbResDel.Text)
+            .ResDelAftTx = frmMain.SecondsToSteps(rtbResDelAftTx.Text)
+            .PrioScanLookTime = frmMain.SecondsToSteps(rtbPrioScanLookTime.Text)
 
             .ChanLockout = chkChanLockout.Checked
             .LastActChnBep = chkLastActChnBep.Checked
@@ -110,13 +110,6 @@ Friend Class frmConvScan
         Return True
 SysErr:
         Return False
-    End Function
-
-    ''' <summary>
-    ''' Seconds as typed to the stored 1/32 s step: 1.5 gives 48, anything from 7.97 up gives 255.
-    ''' </summary>
-    Private Function SecondsToSteps(ByVal text As String) As Byte
-        Return CByte(Math.Max(0, Math.Min(255, Math.Round(Val(text) * 32))))
     End Function
 
     Private Sub cmdDone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDone.Click
@@ -210,7 +203,7 @@ SysErr:
         ' over the 7.96 typed limit, so it is not checked again.
         If sender.Text <> OldValue Then
             If CompareMinMaxRTB(sender) Then
-                sender.Text = frmMain.Conv2ToneDuration(SecondsToSteps(sender.Text))
+                sender.Text = frmMain.Conv2ToneDuration(frmMain.SecondsToSteps(sender.Text))
                 OldValue = sender.Text
             Else
                 sender.Text = OldValue

@@ -59,7 +59,7 @@ Friend Class frmIDFreqTable
                 ' Tones are kept to 0.1 Hz; 0 marks an unused symbol.
                 .IDCODE(i) = CSng(Math.Round(Val(ToneBoxes(i).Text), 1))
             Next i
-            .IDDelay = SecondsToSteps(rtbIDDelay.Text)
+            .IDDelay = frmMain.SecondsToSteps(rtbIDDelay.Text)
             .IDDuration = CInt(Math.Max(0, Math.Min(255, Val(rtbIDDuration.Text))))
         End With
 
@@ -74,13 +74,6 @@ SysErr:
     Private Function ToneText(ByVal hz As Single) As String
         If hz = 0 Then Return "0"
         Return CStr(Math.Round(hz, 1))
-    End Function
-
-    ''' <summary>
-    ''' Seconds as typed to the stored 1/32 s step: 0.5 gives 16, anything from 7.97 up gives 255.
-    ''' </summary>
-    Private Function SecondsToSteps(ByVal text As String) As Byte
-        Return CByte(Math.Max(0, Math.Min(255, Math.Round(Val(text) * 32))))
     End Function
 
     Private Sub cmdDone_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmdDone.Click
@@ -169,7 +162,7 @@ SysErr:
         If sender.Text <> OldValue Then
             If CompareMinMaxRTB(sender) Then
                 If sender Is rtbIDDelay Then
-                    sender.Text = frmMain.Conv2ToneDuration(SecondsToSteps(sender.Text))
+                    sender.Text = frmMain.Conv2ToneDuration(frmMain.SecondsToSteps(sender.Text))
                 ElseIf sender Is rtbIDDuration Then
                     sender.Text = CStr(CInt(Val(sender.Text)))
                 Else

@@ -144,4 +144,11 @@ Partial Public Class frmMain
         Return CStr(Math.Round(stored / 32, 2))
     End Function
 
+    ''' <summary>
+    ''' Seconds as typed to the stored 1/32 s step: 1.5 gives 48, anything from 7.97 up gives 255.
+    ''' </summary>
+    Public Function SecondsToSteps(ByVal text As String) As Byte
+        Return CByte(Math.Max(0, Math.Min(255, Math.Round(Val(text) * 32))))
+    End Function
+
 End Class
