@@ -59,6 +59,9 @@ Module NewPrint
         Load_PBox()
         PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+            ' Mono's Print Preview and Print dialog leave their own print controllers on the
+            ' document (the preview's would take this job), so printing sets the printer's own.
+            PrintDocument1.PrintController = New System.Drawing.Printing.StandardPrintController()
             PrintDocument1.Print()
         End If
     End Sub
@@ -232,7 +235,7 @@ Module NewPrint
             PBox.AppendText(br & StrDup(CHtextwidth - Len(br), "_") & vbCrLf)
             ' PrintChnl also sets DigitalFreq, so after the loop it holds the last channel's
             ' value.
-            PrintChannel(PrintChnl(index, RadioData.ChanStruct))  'get the data and print it
+            PrintChannel(index, PrintChnl(index, RadioData.ChanStruct))  'get the data and print it
             PBox.AppendText(vbCrLf)
 
         Next index
@@ -335,7 +338,14 @@ Module NewPrint
 
         lineCount = CInt(marginTop / printFont.Height)
 
-        Dim rect As New System.Drawing.RectangleF(originLeft, originTop, marginLeft, marginTop)
+        ' Mono's printer graphics (not its preview's) place text in points whatever the page unit
+        ' and draw it a third larger than the font size, so there the page is laid out in points
+        ' with a font three quarters the size.
+        Dim k As Single = 1
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point : k = 0.72F : printFont = New Font("Courier New", 6)
+        End If
+        Dim rect As New System.Drawing.RectangleF(originLeft * k, originTop * k, marginLeft * k, marginTop * k)
 
         ' LineLimit keeps only whole lines in the rectangle, so a line that would be cut at the
         ' bottom edge is carried to the next page instead of being half drawn.
@@ -344,7 +354,7 @@ Module NewPrint
         ' Measuring with the same font, size and LineLimit format that DrawString uses makes
         ' charsFitted equal the characters actually drawn. Advancing n by it therefore never skips
         ' or repeats text. Mid is 1-based, hence n + 1.
-        e.Graphics.MeasureString(Mid(PBox.Text, n + 1), printFont, New SizeF(marginLeft, marginTop), stringFormat, charsFitted, linesFilled)
+        e.Graphics.MeasureString(Mid(PBox.Text, n + 1), printFont, New SizeF(marginLeft * k, marginTop * k), stringFormat, charsFitted, linesFilled)
 
         e.Graphics.DrawString(Mid(PBox.Text, n + 1), printFont, Brushes.Black, rect, stringFormat)
 
@@ -358,7 +368,7 @@ Module NewPrint
         End If
     End Sub
 
-    Private Sub PrintAnalogFreq(ByRef data As Types.t_ConvChnl)
+    Private Sub PrintAnalogFreq(ByVal Chan As Integer, ByRef data As Types.t_ConvChnl)
         Dim s As String
         Dim t As String
         With PBox
@@ -406,7 +416,7 @@ Module NewPrint
             If data.DecodeInfo <> "" Then
                 ' The type tests mirror PrintChnl: &H30 first, then &H20, then &H10, since &H30
                 ' contains both single bits.
-                If (RadioData.ChanStruct(Index, 4) And &H30) = &H30 Then
+                If (RadioData.ChanStruct(Chan, 4) And &H30) = &H30 Then
                     s = Space(2) & "SELCALL UNIT DECODE:" & Space(32 - Len(Space(2) & "SELCALL UNIT DECODE:")) & data.DecodeInfo
                     .AppendText(s & vbCrLf)
                     If data.DecodeAllCall <> "" Then
@@ -417,7 +427,7 @@ Module NewPrint
                         s = Space(2) & "SELCALL GROUP CALL DECODE:" & Space(32 - Len(Space(2) & "SELCALL GROUP CALL DECODE:")) & data.DecodeGroupCall
                         .AppendText(s & vbCrLf)
                     End If
-                ElseIf (RadioData.ChanStruct(Index, 4) And &H20) = &H20 Then
+                ElseIf (RadioData.ChanStruct(Chan, 4) And &H20) = &H20 Then
                     'the decode has been set to DTMF
                     s = Space(2) & "DTMF UNIT DECODE:" & Space(32 - Len(Space(2) & "DTMF UNIT DECODE:")) & data.DecodeInfo
                     .AppendText(s & vbCrLf)
@@ -429,7 +439,7 @@ Module NewPrint
                         s = Space(2) & "DTMF GROUP CALL DECODE:" & Space(32 - Len(Space(2) & "DTMF GROUP CALL DECODE:")) & data.DecodeGroupCall
                         .AppendText(s & vbCrLf)
                     End If
-                ElseIf (RadioData.ChanStruct(Index, 4) And &H10) = &H10 Then
+                ElseIf (RadioData.ChanStruct(Chan, 4) And &H10) = &H10 Then
                     'the decode has been set to 2-tone
                     s = Space(2) & "2-TONE DECODE:" & Space(32 - Len(Space(2) & "2-TONE DECODE:")) & data.DecodeInfo
                     .AppendText(s & vbCrLf)
@@ -465,14 +475,14 @@ Module NewPrint
             End If
 
             If data.EncodeInfo <> "" Then
-                If (RadioData.ChanStruct(Index, 6) And &H30) = &H30 Then
+                If (RadioData.ChanStruct(Chan, 6) And &H30) = &H30 Then
                     s = Space(2) & "SELCALL UNIT ENCODE:" & Space(32 - Len(Space(2) & "SELCALL UNIT ENCODE:")) & data.EncodeInfo
                     .AppendText(s & vbCrLf)
-                ElseIf (RadioData.ChanStruct(Index, 6) And &H20) = &H20 Then
+                ElseIf (RadioData.ChanStruct(Chan, 6) And &H20) = &H20 Then
                     ' Then set to DTMF
                     s = Space(2) & "DTMF UNIT ENCODE:" & Space(32 - Len(Space(2) & "DTMF UNIT ENCODE:")) & data.EncodeInfo
                     .AppendText(s & vbCrLf)
-                ElseIf (RadioData.ChanStruct(Index, 6) And &H10) = &H10 Then
+                ElseIf (RadioData.ChanStruct(Chan, 6) And &H10) = &H10 Then
                     ' Then set to 2-tone
                     s = Space(2) & "2-TONE ENCODE:" & Space(32 - Len(Space(2) & "2-TONE ENCODE:")) & data.EncodeInfo
                     .AppendText(s & vbCrLf)
@@ -509,8 +519,8 @@ Module NewPrint
         End With
     End Sub
 
-    Private Sub PrintChannel(ByRef data As Types.t_ConvChnl)
-        PrintAnalogFreq(data)
+    Private Sub PrintChannel(ByVal Chan As Integer, ByRef data As Types.t_ConvChnl)
+        PrintAnalogFreq(Chan, data)
     End Sub
 
     Private Function PrintChnl(ByRef Chan As Short, ByRef ChanStruct(,) As Byte) As Types.t_ConvChnl
@@ -571,6 +581,7 @@ Module NewPrint
             Print_data.RXBEEPENA = CBool(IIf(ChanStruct(Chan, 8) And &H10, 1, 0))
             Print_data.MonitorLO = CBool(IIf(ChanStruct(Chan, 9) And &H80, 1, 0))
             Print_data.TxEnableBeep = CBool(IIf(ChanStruct(Chan, 8) And &H8, 1, 0))
+            Print_data.TXPwr = CBool(IIf(ChanStruct(Chan, 8) And &H20, 1, 0))
             Print_data.BusyChanTXInhibit = CBool(IIf(ChanStruct(Chan, 8) And &H4, 1, 0))
             Print_data.ScanResumeDelEN = CBool(IIf(ChanStruct(Chan, 8) And &H1, 1, 0))
             Print_data.EncodeANIonPTT = CStr(IIf((RadioData.ChanStruct(Chan, 9) And &H40) <> 0, 1, 0))

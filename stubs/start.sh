@@ -1,7 +1,8 @@
 #!/bin/bash
 # start.sh - runs DRADAFEN on Linux with stand-ins for what is not on this machine: the radio
 # (RadioStandIn behind a pseudo-terminal run/COMn made by socat), Windows' USB device list
-# (run/wmi_devices.txt, written by the stand-in) and the serial port's modem lines (LD_PRELOAD).
+# (run/wmi_devices.txt, written by the stand-in), the serial port's modem lines (LD_PRELOAD) and a
+# printer (stubs/printer.sh: CUPS with cups-pdf's PDF printer, which writes to ~/PDF).
 #
 # Usage, from the repo root:  stubs/start.sh [MODEL] [IMAGE]
 #   MODEL  a name from the table below (RadioType 37), or the name followed by -52 (RadioType 52);
@@ -102,6 +103,8 @@ if [ "$NO_PROGRAM" = 1 ]; then
     wait $SOCAT
     exit 0
 fi
+
+stubs/printer.sh
 
 # No display: use a virtual one on :57, started here unless one is already running there.
 if [ -z "$DISPLAY" ]; then
