@@ -2,18 +2,7 @@ Imports System.IO
 
 ''' <summary>The Debug menu against the radio's stand-in.</summary>
 Public Class DebugMenuTests
-    Implements IDisposable
-
-    Private ReadOnly radio As New Radio()
-
-    Public Sub New()
-        radio.Connect()
-        Run(Sub() Main.mradioRead.PerformClick())
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        radio.Dispose()
-    End Sub
+    Inherits ConnectedTests
 
     <Fact>
     Public Sub RdfToTextThenProgramHexFileLeavesTheFilesImageInTheRadio()

@@ -2,18 +2,7 @@ Imports System.IO
 
 ''' <summary>Radio > Upgrade Firmware against the radio's stand-in, and the S-record rules.</summary>
 Public Class FirmwareTests
-    Implements IDisposable
-
-    Private ReadOnly radio As New Radio()
-
-    Public Sub New()
-        radio.Connect()
-        Run(Sub() Main.mradioRead.PerformClick())
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        radio.Dispose()
-    End Sub
+    Inherits ConnectedTests
 
     ' One S-record: type, address and data, with its count and checksum.
     Private Function Record(ByVal type As Integer, ByVal address As Long, ByVal width As Integer, ParamArray data() As Byte) As String

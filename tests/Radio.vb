@@ -46,3 +46,19 @@ Public Class Radio
         socat.WaitForExit(5000)
     End Sub
 End Class
+
+''' <summary>Tests that start with the program connected to the radio's stand-in and its data read.</summary>
+Public MustInherit Class ConnectedTests
+    Implements IDisposable
+
+    Protected ReadOnly radio As New Radio()
+
+    Protected Sub New()
+        radio.Connect()
+        Run(Sub() Main.mradioRead.PerformClick())
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        radio.Dispose()
+    End Sub
+End Class

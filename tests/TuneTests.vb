@@ -2,18 +2,10 @@ Imports System.Reflection
 
 ''' <summary>Edit > Tune Radio against the radio's stand-in, and the alignment addresses it writes.</summary>
 Public Class TuneTests
-    Implements IDisposable
-
-    Private ReadOnly radio As New Radio()
+    Inherits ConnectedTests
 
     Public Sub New()
         PWPPassed = False
-        radio.Connect()
-        Run(Sub() Main.mradioRead.PerformClick())
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        radio.Dispose()
     End Sub
 
     ' The radio's own password, which its image holds.
