@@ -321,7 +321,6 @@ Module Comm
     ''' </summary>
     Public Sub InBuftoRadioData(ByRef buffer() As Byte)
         Dim ch, i, address As Integer
-        If RadioData.ChanStruct Is Nothing Then RadioData.Initialize()
 
         With RadioData.UserPrefs
             .EFlag0 = buffer(EE_EFlag0)

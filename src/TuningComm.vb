@@ -9,6 +9,8 @@ Module TuningComm
 
     ' The live alignment block and its factory copy, each EE_Saved_* address being the live one + 32.
     Private Const AlignBytes As Integer = EE_Saved_RefFreq1 - EE_RefFreq1
+    ' The radio's password, 8 characters from EE_Password.
+    Private Const PasswordBytes As Integer = EE_FINGER - EE_Password - 1
 
     Private Function Image() As Byte()
         If inbuf Is Nothing Then ReDim inbuf(65536)
@@ -115,11 +117,11 @@ Module TuningComm
     ''' </summary>
     Public Function CheckPassword() As Boolean
         Dim entry As String
-        If Not ReadEeprom(EE_Password, EE_FINGER - EE_Password - 1, Image()) Then
+        If Not ReadEeprom(EE_Password, PasswordBytes, Image()) Then
             MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
             Return False
         End If
-        RadioData.Hidden.Password = GetText(inbuf, EE_Password, EE_FINGER - EE_Password - 1)
+        RadioData.Hidden.Password = GetText(inbuf, EE_Password, PasswordBytes)
         If PWPPassed And LastPW = RadioData.Hidden.Password Then Return True
         entry = InputBox("Enter the password to tune this radio:", "Tune Radio")
         If entry <> "" And (entry = RadioData.Hidden.Password Or entry = BD_PW) Then
