@@ -86,6 +86,12 @@ Public Module Ui
         Dim failure As Exception = Nothing
         Dim ui As New Thread(Sub()
                                  Try
+                                     ' Mono's file dialogs otherwise open in the folder they last
+                                     ' used (~/.mono/mwf_config), and a folder since removed
+                                     ' leaves them unable to take a file name.
+                                     For Each dialog As FileDialog In {openFileDialog1, SaveFileDialog1, open_FW_FileDialog, open_HEXFileDialog}
+                                         dialog.InitialDirectory = AppDomain.CurrentDomain.BaseDirectory
+                                     Next
                                      pump = New Control()
                                      pump.CreateControl()
                                      watch = New Windows.Forms.Timer With {.Interval = 50}
