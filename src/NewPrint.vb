@@ -583,7 +583,7 @@ Module NewPrint
             Print_data.TxEnableBeep = CBool(IIf(ChanStruct(Chan, 8) And &H8, 1, 0))
             Print_data.TXPwr = CBool(IIf(ChanStruct(Chan, 8) And &H20, 1, 0))
             Print_data.BusyChanTXInhibit = CBool(IIf(ChanStruct(Chan, 8) And &H4, 1, 0))
-            Print_data.ScanResumeDelEN = CBool(IIf(ChanStruct(Chan, 8) And &H1, 1, 0))
+            Print_data.ScanResumeDelEN = CBool(IIf(ChanStruct(Chan, 8) And &H1, 0, 1))
             Print_data.EncodeANIonPTT = CStr(IIf((RadioData.ChanStruct(Chan, 9) And &H40) <> 0, 1, 0))
 
             ' Only bits &H81 of byte 4 are joined above byte 5. With bit &H80 set, the value is at

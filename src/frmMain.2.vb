@@ -81,7 +81,7 @@ Partial Public Class frmMain
 	''' </summary>
 	Public Sub FixRCPSfile(ByVal sender As Object)
 		'UPGRADE_WARNING: Couldn't resolve default property of object sender.Items(). Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
-		CurrComPort = CShort(Mid(sender.Items.Item(0), 5, 1))
+		CurrComPort = CShort(Mid(sender.Items.Item(0), 5))
 		CurrFingerCode = "ATE"
 		ModelName = "DTXM-X60"
 		ComSpeed = 38400
@@ -119,9 +119,9 @@ Partial Public Class frmMain
 				
 				Dim IniFileNum As Short = FreeFile()
 				
-				' Re-reads the port from the selected item's fifth character only. "COM 3" gives
-				' 3.
-				CurrComPort = CShort(Mid(cbComPorts.Items(cbComPorts.SelectedIndex).ToString, 5, 1))
+				' Re-reads the port from the selected item's fifth character on. "COM 12" gives
+				' 12.
+				CurrComPort = CShort(Mid(cbComPorts.Items(cbComPorts.SelectedIndex).ToString, 5))
 				CurrFingerCode = "   "
 				ModelName = "ALLARIA-141D" 'Other then valid radio type
 				

@@ -454,11 +454,11 @@ NextFreq:
         If e.KeyValue = 112 Then
             ' F1 key help
             menuHelp.PerformClick()
-        ElseIf e.Alt And e.KeyValue = 115 Then
+        ElseIf e.Alt And e.KeyCode = 115 Then
             Close() ' terminate program when Alt-F4 is pressed
         ElseIf e.Control And e.KeyValue = 65536 And e.KeyValue = 9 And (_menuEdit_0.Enabled = False) Then
             Exit Sub
-        ElseIf e.Control And e.Shift And e.KeyValue = 9 Then
+        ElseIf e.Control And e.Shift And e.KeyCode = 9 Then
             ' ctrl+shift+tab: go to terminal mode
             If pnlTune.Visible = False Then
                 mRadio_Click(mradioTerminal, New System.EventArgs)
@@ -468,10 +468,10 @@ NextFreq:
             If mradioTerminal.Checked Then
                 mRadio_Click(mradioTerminal, New System.EventArgs)
             End If
-        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyValue = 85) Then
+        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = 85) Then
             Refresh()
             tsmradioFirmware_Click(sender, New System.EventArgs)
-        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyValue = 84) Then
+        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = 84) Then
             Refresh()
             mEdit_Click(tmsTuneRadio, New System.EventArgs)
         Else

@@ -1,4 +1,4 @@
-''' <summary>The scan list, radio ID, frequency table and Selcall table forms, on an opened file.</summary>
+''' <summary>The personality, channel, scan list, radio ID, frequency table and Selcall table forms, Delete Channel and Channels Available, on an opened file.</summary>
 Public Class FormsTests
     Implements IDisposable
 
@@ -10,6 +10,87 @@ Public Class FormsTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         StopProgram()
+    End Sub
+
+    ' File > Save to a new file; the EEPROM image it holds.
+    Private Function SaveFile() As Byte()
+        Dim saved As String = IO.Path.Combine(NewFolder(), "saved.rdf")
+        Replies.Enqueue(saved)
+        Run(Sub() Main.mfileSave.PerformClick())
+        Return IO.File.ReadAllBytes(saved).Skip(55).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub PersonalitySettingsLandInTheSavedFile()
+        OnShown(GetType(frmPersonality)) = Sub(f)
+                                               Dim form As frmPersonality = CType(f, frmPersonality)
+                                               form.rtbTXTimeOut.Text = "90"
+                                               form.cmbBeepVol.SelectedIndex = 7
+                                               Click(form.cmdDone)
+                                           End Sub
+        Run(Sub() Main.tsmRadioPersonality.PerformClick())
+        Dim image As Byte() = SaveFile()
+        Assert.Equal(90, image(EE_EETot))
+        Assert.Equal(7, image(EE_BeepVol))
+    End Sub
+
+    <Fact>
+    Public Sub ChannelEditorChangesFrequencyToneAndPagingInTheSavedFile()
+        Dim scanResume As Boolean
+        OnShown(GetType(frmAdvancedOpt)) = Sub(f)
+                                               Dim form As frmAdvancedOpt = CType(f, frmAdvancedOpt)
+                                               form.rtbEncodeUnitCode.Text = "45"
+                                               Click(form.cmdDone)
+                                           End Sub
+        OnShown(GetType(frmConvChnl)) = Sub(f)
+                                            Dim form As frmConvChnl = CType(f, frmConvChnl)
+                                            scanResume = form.chkScanResume.Checked
+                                            form.cmbRxFrqTable.SelectedIndex = 6
+                                            form.cmbRxScc.SelectedIndex = 5
+                                            form.cmbPagingEncode.SelectedIndex = 2
+                                            Click(form.cmdPagingEncode)
+                                            Click(form.cmdDone)
+                                        End Sub
+        ' Channel 3's row, double-clicked.
+        Run(Sub()
+                Main.dgvChannel.CurrentCell = Main.dgvChannel.Rows(2).Cells(1)
+                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.dgvChannel, {EventArgs.Empty})
+            End Sub)
+        ' The default file's scan resume bit is clear, which the editor shows as ticked.
+        Assert.True(scanResume)
+        Assert.Equal("05 QC 79.7", [Get](Function() Main.dgvChannel.Rows(2).Cells(3).Value))
+        Dim table As Byte = [Get](Function() VHF_Freq_Table(5))
+        Dim image As Byte() = SaveFile()
+        Dim record As Integer = EE_ChanStruct + 2 * 12
+        Assert.Equal({BinToBcd(table \ 100), BinToBcd(table Mod 100), BinToBcd(table \ 100), BinToBcd(table Mod 100)}, image.Skip(record).Take(4))
+        Assert.Equal(5, image(record + 5))
+        Assert.Equal(New Byte() {2, 4, 5}, image.Skip(EE_ANI + 2 * 8).Take(3))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteChannelClearsThePickedChannelInTheSavedFile()
+        Run(Sub() Main.dgvChannel.CurrentCell = Main.dgvChannel.Rows(3).Cells(1))
+        Replies.Enqueue("Yes")
+        Run(Sub() Main.cmdDelete.PerformClick())
+        Assert.Equal("Are you sure you want to delete channel 4?", Messages.Last())
+        Dim image As Byte() = SaveFile()
+        Assert.Equal(New Byte() {0, 0}, image.Skip(EE_ChanStruct + 3 * 12).Take(2))
+        Assert.NotEqual(0, image(EE_ChanStruct + 2 * 12 + 1))
+    End Sub
+
+    <Fact>
+    Public Sub ChannelsAvailableIsKeptThroughSaveAndOpen()
+        Run(Sub() Main.rtbNumPosns.Text = "7")
+        Dim saved As String = IO.Path.Combine(NewFolder(), "saved.rdf")
+        Replies.Enqueue(saved)
+        Replies.Enqueue(saved)
+        Run(Sub()
+                Main.mfileSave.PerformClick()
+                Main.rtbNumPosns.Text = "10"
+                Main.mfileOpen.PerformClick()
+                Assert.Equal("7", Main.rtbNumPosns.Text)
+            End Sub)
+        Assert.Equal(7, IO.File.ReadAllBytes(saved)(55 + EE_MaxChans))
     End Sub
 
     <Fact>

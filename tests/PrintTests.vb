@@ -9,8 +9,9 @@ Public Class PrintTests
         StopProgram()
     End Sub
 
-    ' A default image (all channels high power, no decode or encode) with channel 1 decoding DTMF
-    ' 123, and channel 2 decoding 2-tone, encoding DTMF 45 and at low power.
+    ' A default image (all channels high power and scan resume on, no decode or encode) with
+    ' channel 1 decoding DTMF 123, and channel 2 decoding 2-tone, encoding DTMF 45, at low power
+    ' and with scan resume off (its bit set: the bit is stored inverted).
     Private Function Image() As String
         Dim file As String = Path.Combine(NewFolder(), "print.rdf")
         Dim bytes As Byte() = IO.File.ReadAllBytes(DefaultFile("ALLARIA-147D"))
@@ -21,7 +22,7 @@ Public Class PrintTests
         bytes(ee + EE_ChanStruct + 12 + 4) = &H10
         bytes(ee + EE_ChanStruct + 12 + 6) = &H20
         bytes(ee + EE_ANI + 8) = 2 : bytes(ee + EE_ANI + 9) = 4 : bytes(ee + EE_ANI + 10) = 5
-        bytes(ee + EE_ChanStruct + 12 + 8) = bytes(ee + EE_ChanStruct + 12 + 8) And Not &H20
+        bytes(ee + EE_ChanStruct + 12 + 8) = (bytes(ee + EE_ChanStruct + 12 + 8) And Not &H20) Or &H1
         IO.File.WriteAllBytes(file, bytes)
         Return file
     End Function
@@ -46,10 +47,12 @@ Public Class PrintTests
         Assert.Matches("DTMF UNIT DECODE: +123\r?\n", channel(1))
         Assert.Matches("ENCODE SETTINGS: +NONE", channel(1))
         Assert.Matches("POWER SETTING: +HIGH", channel(1))
+        Assert.Matches("SCAN RESUME DELAY ENABLE: +YES", channel(1))
         Assert.Matches("TABLE FREQUENCY: +4, 151\.95500", channel(2))
         Assert.Matches("2-TONE DECODE: +Custom", channel(2))
         Assert.Matches("DTMF UNIT ENCODE: +45\r?\n", channel(2))
         Assert.Matches("POWER SETTING: +LOW", channel(2))
+        Assert.Matches("SCAN RESUME DELAY ENABLE: +NO", channel(2))
         Assert.Matches("DECODE SETTINGS: +NONE", channel(3))
         Assert.Matches("POWER SETTING: +HIGH", channel(3))
     End Sub

@@ -1,3 +1,4 @@
+Imports System.Collections.Generic
 Imports System.Diagnostics
 Imports System.IO
 Imports System.Threading
@@ -13,6 +14,8 @@ Public Class Radio
     Private Shared nextPort As Integer = 20
     Public ReadOnly Folder As String = NewFolder()
     Public ReadOnly Port As Short
+    ''' <summary>The stand-in's log: one line per command it received, with its reply.</summary>
+    Public ReadOnly Log As New List(Of String)
     Private ReadOnly socat As Process
 
     ''' <param name="image">The radio's EEPROM image, copied; the model of the default files by default.</param>
@@ -21,7 +24,13 @@ Public Class Radio
         Port = CShort(nextPort)
         File.Copy(If(image, DefaultFile("ALLARIA-147D")), Path.Combine(Folder, "radio.rdf"))
         Dim standIn As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RadioStandIn.exe")
-        socat = Process.Start(New ProcessStartInfo("socat", String.Format("PTY,link=COM{0},raw,echo=0 EXEC:""mono {1} --image radio.rdf --type {2} --model {3} --rev {4} --port COM{0}""", Port, standIn, type, model, rev)) With {.WorkingDirectory = Folder, .UseShellExecute = False})
+        socat = Process.Start(New ProcessStartInfo("socat", String.Format("PTY,link=COM{0},raw,echo=0 EXEC:""mono {1} --image radio.rdf --type {2} --model {3} --rev {4} --port COM{0}""", Port, standIn, type, model, rev)) With {.WorkingDirectory = Folder, .UseShellExecute = False, .RedirectStandardError = True})
+        AddHandler socat.ErrorDataReceived, Sub(sender, e)
+                                                SyncLock Log
+                                                    If e.Data IsNot Nothing Then Log.Add(e.Data)
+                                                End SyncLock
+                                            End Sub
+        socat.BeginErrorReadLine()
         Dim until As Date = Now.AddSeconds(20)
         Do Until File.Exists(Path.Combine(Folder, "wmi_devices.txt")) Or Now > until
             Thread.Sleep(100)

@@ -1,6 +1,7 @@
+Imports System.Diagnostics
 Imports System.IO
 
-''' <summary>The USB connection through the device list's stand-in, and the models' default files.</summary>
+''' <summary>The USB connection through the device list's stand-in, the COM port choice, and the models' default files.</summary>
 Public Class UsbTests
     Implements IDisposable
 
@@ -17,6 +18,28 @@ Public Class UsbTests
             StopProgram()
             StartProgram("Audio Jack or None")
             Assert.Contains("COM " & radio.Port, [Get](Function() Main.cbComPorts.Items.Cast(Of String).ToList()))
+        End Using
+    End Sub
+
+    ' The radio's port is numbered 21 or more; a second name, COM9, leads to the same line.
+    <Fact>
+    Public Sub AChosenComPortIsOpenedAndOpenedAgainAtTheNextStart()
+        Using radio As New Radio()
+            Process.Start(New ProcessStartInfo("ln", "-s COM" & radio.Port & " COM9") With {.WorkingDirectory = radio.Folder, .UseShellExecute = False}).WaitForExit()
+            StartProgram("Audio Jack or None")
+            Run(Sub()
+                    Main.cbComPorts.SelectedIndex = Main.cbComPorts.Items.IndexOf("COM 9")
+                    Main.cbComPorts.SelectedIndex = Main.cbComPorts.Items.IndexOf("COM " & radio.Port)
+                    Assert.Equal("COM" & radio.Port, Main.SerialPort1.PortName)
+                    Assert.True(Main.SerialPort1.IsOpen)
+                End Sub)
+            StopProgram()
+            StartProgram("Audio Jack or None")
+            Run(Sub()
+                    Assert.Equal("COM " & radio.Port, Main.cbComPorts.Text)
+                    Assert.Equal("COM" & radio.Port, Main.SerialPort1.PortName)
+                    Assert.True(Main.SerialPort1.IsOpen)
+                End Sub)
         End Using
     End Sub
 
