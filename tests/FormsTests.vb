@@ -54,7 +54,7 @@ Public Class FormsTests
         ' Channel 3's row, double-clicked.
         Run(Sub()
                 Main.dgvChannel.CurrentCell = Main.dgvChannel.Rows(2).Cells(1)
-                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.dgvChannel, {EventArgs.Empty})
+                Raise(Main.dgvChannel, "OnDoubleClick", EventArgs.Empty)
             End Sub)
         ' The default file's scan resume bit is clear, which the editor shows as ticked.
         Assert.True(scanResume)
@@ -106,7 +106,7 @@ Public Class FormsTests
         Run(Sub()
                 Dim scanRow As DataGridViewRow = Main.dgvChannel.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.HeaderCell.Value) = "Scan")
                 Main.dgvChannel.CurrentCell = scanRow.Cells(1)
-                GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Main.dgvChannel, {EventArgs.Empty})
+                Raise(Main.dgvChannel, "OnDoubleClick", EventArgs.Empty)
             End Sub)
         Assert.Equal("0,1,2", shown)
         Assert.Equal("2", delay)

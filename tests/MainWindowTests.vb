@@ -1,14 +1,8 @@
 Imports System.IO
-Imports System.Reflection
 
 ''' <summary>Radio > Terminal Mode and the main window's shortcut keys, against the radio's stand-in.</summary>
 Public Class MainWindowTests
     Inherits ConnectedTests
-
-    ' The key as the main window receives it, modifiers included.
-    Private Sub Press(ByVal key As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main, {New KeyEventArgs(key)})
-    End Sub
 
     <Fact>
     Public Sub TerminalSendsWhatIsTypedShowsTheEchoAndEndsOnLeaving()
@@ -16,7 +10,7 @@ Public Class MainWindowTests
         Run(Sub()
                 Assert.True(Main.rtbTerminal.Visible)
                 For Each typed As Char In "hi"
-                    GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Main.rtbTerminal, {New KeyPressEventArgs(typed)})
+                    Raise(Main.rtbTerminal, "OnKeyPress", New KeyPressEventArgs(typed))
                 Next
             End Sub)
         WaitFor(Function() Main.rtbTerminal.Text = "HI")
@@ -34,12 +28,13 @@ Public Class MainWindowTests
         Dim file As String = Path.Combine(NewFolder(), "firmware.srec")
         IO.File.WriteAllLines(file, {"S106800001020373"})
         Replies.Enqueue(file)
-        Run(Sub() Press(Keys.Control Or Keys.U))
+        ' The keys as the main window receives them, modifiers included.
+        Run(Sub() Raise(Main, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.U)))
         Assert.Contains("has no end record", Messages.Last())
         ' No earlier pass remembered (TuneTests enter the right password).
         PWPPassed = False
         Replies.Enqueue("WRONG")
-        Run(Sub() Press(Keys.Control Or Keys.T))
+        Run(Sub() Raise(Main, "OnKeyDown", New KeyEventArgs(Keys.Control Or Keys.T)))
         Assert.Equal("The password is not correct.", Messages.Last())
     End Sub
 End Class

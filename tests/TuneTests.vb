@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Edit > Tune Radio against the radio's stand-in, and the alignment addresses it writes.</summary>
 Public Class TuneTests
     Inherits ConnectedTests
@@ -16,7 +14,7 @@ Public Class TuneTests
 
     ' The user drags the slider to value.
     Private Sub Scroll(ByVal bar As HScrollBar, ByVal value As Integer)
-        GetType(ScrollBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(bar, {New ScrollEventArgs(ScrollEventType.ThumbPosition, value)})
+        Raise(bar, "OnScroll", New ScrollEventArgs(ScrollEventType.ThumbPosition, value))
     End Sub
 
     <Fact>

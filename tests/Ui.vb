@@ -78,7 +78,12 @@ Public Module Ui
 
     ''' <summary>A click as the user makes it, raising the control's Click event.</summary>
     Public Sub Click(ByVal target As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+        Raise(target, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ''' <summary>An event as the user's input raises it, through the control's own On... method.</summary>
+    Public Sub Raise(ByVal target As Control, ByVal method As String, ByVal e As EventArgs)
+        target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
     End Sub
 
     Private Sub StartPump()
