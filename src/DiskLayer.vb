@@ -57,6 +57,7 @@ Module DiskLayer
 
         Exit Function 'Prevents drop through to the error handler
 Handler:
+        FileClose(file)
         writeData = False 'Indicates failure
     End Function
 
@@ -302,9 +303,9 @@ Handler:
         Catch e As Exception
             Console.WriteLine("The file could not be read:")
             Console.WriteLine(e.Message)
+            Return False
         End Try
 
-        ' Also reached after a read error, so OutBuf then holds only the lines parsed before it.
         Comm.OutBuf = FWBuf
 
         Return True

@@ -343,7 +343,7 @@ Module NewPrint
         ' with a font three quarters the size.
         Dim k As Single = 1
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
-            e.Graphics.PageUnit = GraphicsUnit.Point : k = 0.72F : printFont = New Font("Courier New", 6)
+            e.Graphics.PageUnit = GraphicsUnit.Point : k = 0.72F : printFont.Dispose() : printFont = New Font("Courier New", 6)
         End If
         Dim rect As New System.Drawing.RectangleF(originLeft * k, originTop * k, marginLeft * k, marginTop * k)
 
@@ -359,6 +359,8 @@ Module NewPrint
         e.Graphics.DrawString(Mid(PBox.Text, n + 1), printFont, Brushes.Black, rect, stringFormat)
 
         n += charsFitted
+        printFont.Dispose()
+        stringFormat.Dispose()
 
         If n < PBox.Text.Length Then
             e.HasMorePages = True
@@ -659,23 +661,25 @@ Module NewPrint
                 ind = RadioData.DecodeInfo(Chan).DecodeTableNumber
                 If ind = 0 Then  'we have a custom 2-tone in play
                     buf = "Custom  "
-                    If RadioData.EncodeInfo(Chan).Tone1 <> 0 Then buf += "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
-                    buf += frmMain.Conv2ToneDuration(RadioData.EncodeInfo(Chan).Duration1) & " sec"
-                    If RadioData.EncodeInfo(Chan).Tone2 <> 0 Then buf += "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) & " Hz, "
-                    buf += frmMain.Conv2ToneDuration(RadioData.EncodeInfo(Chan).Duration2) & " sec"
+                    If RadioData.DecodeInfo(Chan).Tone1 <> 0 Then buf += "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
+                    buf += frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).Duration1) & " sec"
+                    If RadioData.DecodeInfo(Chan).Tone2 <> 0 Then buf += "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) & " Hz, "
+                    buf += frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).Duration2) & " sec"
                 Else
                     buf = "Table " & CStr(ind + 90)
                     ' Table durations count 32nds of a second, so 64 gives 2 sec.
                     buf += "     " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Tone1, 1)) & " Hz, " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Duration1 / 32, 2)) & " sec"
-                    buf += "     " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Tone2, 1)) & " Hz, " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Duration1 / 32, 2)) & " sec"
+                    buf += "     " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Tone2, 1)) & " Hz, " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Duration2 / 32, 2)) & " sec"
                 End If
                 Print_data.DecodeInfo = buf
                 If RadioData.DecodeInfo(Chan).GroupCall Then
-                    If RadioData.EncodeInfo(Chan).Tone1 <> 0 Then buf = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
+                    buf = ""
+                    If RadioData.DecodeInfo(Chan).Tone1 <> 0 Then buf = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
                     buf += frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).DurationAll) & " sec"
                     Print_data.DecodeGroupCall = buf
                 End If
                 If RadioData.DecodeInfo(Chan).AllCall Then
+                    buf = ""
                     If RadioData.DecodeInfo(Chan).ToneAll <> 0 Then buf = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).ToneAll) & " Hz, "
                     buf += frmMain.Conv2ToneDuration(RadioData.DecodeInfo(Chan).DurationAll) & " sec"
                     Print_data.DecodeAllCall = buf
@@ -710,14 +714,14 @@ Module NewPrint
                 ind = RadioData.EncodeInfo(Chan).TwoToneTable
                 If ind = 0 Then  'we have a custom 2-tone in play
                     buf = "Custom       "
-                    If RadioData.EncodeInfo(Chan).Tone1 <> 0 Then buf += frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone1) & " Hz, "
+                    If RadioData.EncodeInfo(Chan).Tone1 <> 0 Then buf += frmMain.Conv2ToneFreq(RadioData.EncodeInfo(Chan).Tone1) & " Hz, "
                     If CStr(RadioData.EncodeInfo(Chan).Duration1 / 32) > "7.96" Then buf = buf & "8 sec" Else buf = buf & CStr(Math.Round(RadioData.EncodeInfo(Chan).Duration1 / 32, 2)) & " sec"
-                    If RadioData.EncodeInfo(Chan).Tone2 <> 0 Then buf += "     " & frmMain.Conv2ToneFreq(RadioData.DecodeInfo(Chan).Tone2) & " Hz, "
+                    If RadioData.EncodeInfo(Chan).Tone2 <> 0 Then buf += "     " & frmMain.Conv2ToneFreq(RadioData.EncodeInfo(Chan).Tone2) & " Hz, "
                     If CStr(RadioData.EncodeInfo(Chan).Duration2 / 32) > "7.96" Then buf = buf & "8 sec" Else buf = buf & CStr(Math.Round(RadioData.EncodeInfo(Chan).Duration2 / 32, 2)) & " sec"
                 Else
                     buf = "Table " & CStr(ind + 90)
                     buf = buf & "     " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Tone1, 1)) & " Hz, " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Duration1 / 32, 2)) & " sec"
-                    buf = buf & "     " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Tone2, 1)) & " Hz, " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Duration1 / 32, 2)) & " sec"
+                    buf = buf & "     " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Tone2, 1)) & " Hz, " & CStr(Math.Round(RadioData.TwoToneTable(ind - 1).Duration2 / 32, 2)) & " sec"
                 End If
             End If
             Print_data.EncodeInfo = buf

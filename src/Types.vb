@@ -564,11 +564,11 @@ Module Types
 
 
     ''' <summary>
-    ''' Byte 1 of the row holds a 1-based table number in BCD, so 1 maps to FreqTable(0). A stored 0
-    ''' gives -1, which cannot be held in a Byte.
+    ''' Bytes 0 and 1 of the row hold a 1-based table number in BCD, hundreds in byte 0, so 1 maps
+    ''' to FreqTable(0) and 100 to FreqTable(99).
     ''' </summary>
     Public Function TableFreqStrOLD(ByRef Index As Integer) As String
-        Dim Table As Byte = BcdToBin(RadioData.ChanStruct(Index, 1)) - 1
+        Dim Table As Integer = BcdToBin(RadioData.ChanStruct(Index, 0)) * 100 + BcdToBin(RadioData.ChanStruct(Index, 1)) - 1
         Dim retval As String
         retval = FormatFreq(RadioData.FreqTable(Table))
 

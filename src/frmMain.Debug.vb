@@ -14,7 +14,10 @@ Partial Public Class frmMain
     Private Sub tsmProgHexFile_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmProgHexFile.Click
         Dim RcvRType As Byte, DecText As String = "", DecValue As Single, MapId As Integer
         MyCancel = False
-        If Not readHexRadioData() Then Exit Sub
+        If Not readHexRadioData() Then
+            If Not MyCancel Then MsgBox("Error reading data file...", MsgBoxStyle.Critical, "File System Error")
+            Exit Sub
+        End If
         DisableMenus()
         If Not ListenForModel(RcvRType, DecText, DecValue, MapId) Then
             MsgBox("Radio is not detected!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "No Radio!")

@@ -19,6 +19,14 @@ Public Class DebugMenuTests
         Run(Sub() Main.tsmProgHexFile.PerformClick())
         Assert.Equal("Radio Programming Complete.", Messages.Last())
         Assert.Equal(bytes.Skip(55).Take(EE_RefFreq1), radio.Eeprom().Take(EE_RefFreq1))
+        ' A dump with a mistyped digit is refused, and the radio keeps what it holds.
+        Dim lines As String() = File.ReadAllLines(Path.Combine(folder, "dump.txt"))
+        lines(1) = lines(1).Substring(0, 6) & "G" & lines(1).Substring(7)
+        File.WriteAllLines(Path.Combine(folder, "typo.txt"), lines)
+        Replies.Enqueue(Path.Combine(folder, "typo.txt"))
+        Run(Sub() Main.tsmProgHexFile.PerformClick())
+        Assert.Equal("Error reading data file...", Messages.Last())
+        Assert.Equal(bytes.Skip(55).Take(EE_RefFreq1), radio.Eeprom().Take(EE_RefFreq1))
     End Sub
 
     <Fact>

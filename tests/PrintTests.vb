@@ -11,7 +11,10 @@ Public Class PrintTests
 
     ' A default image (all channels high power and scan resume on, no decode or encode) with
     ' channel 1 decoding DTMF 123, and channel 2 decoding 2-tone, encoding DTMF 45, at low power
-    ' and with scan resume off (its bit set: the bit is stored inverted).
+    ' and with scan resume off (its bit set: the bit is stored inverted). Channel 4 decodes and
+    ' encodes 2-tone table entry 1 (Table 91: 1 s, then 2 s); channel 5 decodes custom 2-tone (no
+    ' first tone, 0.5 s; 1000 Hz, 3 s; group and all call with no tone, 4 s) and encodes custom
+    ' 2-tone (600 Hz, 1 s; 1500 Hz, 2 s). Tones are stored as 3000000 / Hz.
     Private Function Image() As String
         Dim file As String = Path.Combine(NewFolder(), "print.rdf")
         Dim bytes As Byte() = IO.File.ReadAllBytes(DefaultFile("ALLARIA-147D"))
@@ -23,6 +26,17 @@ Public Class PrintTests
         bytes(ee + EE_ChanStruct + 12 + 6) = &H20
         bytes(ee + EE_ANI + 8) = 2 : bytes(ee + EE_ANI + 9) = 4 : bytes(ee + EE_ANI + 10) = 5
         bytes(ee + EE_ChanStruct + 12 + 8) = (bytes(ee + EE_ChanStruct + 12 + 8) And Not &H20) Or &H1
+        For Each mode As Integer In {4, 6}
+            bytes(ee + EE_ChanStruct + 3 * 12 + mode) = &H10
+            bytes(ee + EE_ChanStruct + 4 * 12 + mode) = &H10
+        Next
+        bytes(ee + EE_2ToneANI_Table + 3) = 1 : bytes(ee + EE_2ToneANI + 3 * 7 + 6) = 1
+        bytes(ee + 960 + 2) = 32 : bytes(ee + 960 + 5) = 64
+        ' Channel 5's decode record at 570, its 2-tone encode record at 409.
+        bytes(ee + 570) = 3 : bytes(ee + 570 + 18) = 16 : bytes(ee + 570 + 19) = &HB : bytes(ee + 570 + 20) = &HB8
+        bytes(ee + 570 + 21) = 96 : bytes(ee + 570 + 24) = 128
+        bytes(ee + 409) = &H13 : bytes(ee + 409 + 1) = &H88 : bytes(ee + 409 + 2) = 32
+        bytes(ee + 409 + 3) = &H7 : bytes(ee + 409 + 4) = &HD0 : bytes(ee + 409 + 5) = 64
         IO.File.WriteAllBytes(file, bytes)
         Return file
     End Function
@@ -55,6 +69,17 @@ Public Class PrintTests
         Assert.Matches("SCAN RESUME DELAY ENABLE: +NO", channel(2))
         Assert.Matches("DECODE SETTINGS: +NONE", channel(3))
         Assert.Matches("POWER SETTING: +HIGH", channel(3))
+    End Sub
+
+    <Fact>
+    Public Sub PreviewShowsTwoToneTonesAndDurationsFromEachRecord()
+        Dim channel As String() = Preview(Sub() Return)
+        Assert.Matches("2-TONE DECODE: +Table 91 +[\d.]+ Hz, 1 sec +[\d.]+ Hz, 2 sec", channel(4))
+        Assert.Matches("2-TONE ENCODE: +Table 91 +[\d.]+ Hz, 1 sec +[\d.]+ Hz, 2 sec", channel(4))
+        Assert.Matches("2-TONE DECODE: +Custom +0\.5 sec +1000 Hz, 3 sec\r?\n", channel(5))
+        Assert.Matches("ALL CALL DECODE: +4 sec\r?\n", channel(5))
+        Assert.Matches("GROUP CALL DECODE: +4 sec\r?\n", channel(5))
+        Assert.Matches("2-TONE ENCODE: +Custom +600 Hz, 1 sec +1500 Hz, 2 sec\r?\n", channel(5))
     End Sub
 
     <Fact>
