@@ -425,13 +425,18 @@ Partial Public Class frmMain
     Private Sub TuneFreq()
         Dim TXString As String
         TXString = "*16"
-        ' NowTuning and OldValue are updated here only when _OptSelect_1 is checked. Otherwise
-        ' they keep the values from the last session.
+        ' The checked option sets the slider's range, NowTuning and OldValue. The digital range
+        ' is the designer's -255 to 9, whose values run from -255 to 0.
         If _OptSelect_1.Checked Then
             _hsbAdjust_1.Maximum = 264
             _hsbAdjust_1.Minimum = 0
             NowTuning = 1
             OldValue = Val(rtbFreqAdj.Text)
+        ElseIf rbDigFreqAdj.Checked Then
+            _hsbAdjust_1.Maximum = 9
+            _hsbAdjust_1.Minimum = -255
+            NowTuning = 2
+            OldValue = Val(rtbDigFreqAdj.Text)
         End If
         SendInitRadio(11)
         TuningComm.ActivateRadioTx()

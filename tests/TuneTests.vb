@@ -37,6 +37,19 @@ Public Class TuneTests
             End Sub)
     End Sub
 
+    ' The digital option, which the shipped models hide, starts the slider at its own value.
+    <Fact>
+    Public Sub DigitalFrequencyTuneStartsAtTheDigitalValue()
+        EnterTuneMode(Text.Encoding.ASCII.GetString(radio.Eeprom(), EE_Password, 8).Trim())
+        Run(Sub()
+                Main.rbDigFreqAdj.Checked = True
+                Main.rtbDigFreqAdj.Text = "-5"
+                Main._cmdTune_1.PerformClick()
+                Assert.Equal(-5, Main._hsbAdjust_1.Value)
+            End Sub)
+        WaitFor(Function() radio.Log.Any(Function(line) line.Contains("*19FB ->")))
+    End Sub
+
     <Fact>
     Public Sub AWrongPasswordLeavesTuneModeClosed()
         EnterTuneMode("WRONG")
