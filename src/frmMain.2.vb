@@ -483,6 +483,7 @@ Partial Public Class frmMain
 					ResetStatusBar()
 					Me.Cursor = System.Windows.Forms.Cursors.Default
 					Beep()
+					EnableMenus("")
 					Exit Sub
 				End If
 				

@@ -74,7 +74,7 @@ Partial Class frmMain
 						' threw.
 						SerialPort1.Close()
 					Catch exc As Exception
-						MsgBox(exc, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "TRY AGAIN Serial Port Error")
+						MsgBox(exc.Message, MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "TRY AGAIN Serial Port Error")
 					Finally
 						System.Windows.Forms.Application.DoEvents()
 					End Try

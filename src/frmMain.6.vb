@@ -361,7 +361,7 @@ NextFreq:
                 ' Durations are stored in 1/32 second units: 48 shows as 1.5 sec.
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec" & vbCrLf
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Tone2, 1) & " Hz, "
-                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec"
+                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration2 / 32, 2) & " sec"
             End If
             If RadioData.DecodeInfo(Index).GroupCall Then
                 ToneStr = ToneStr & vbCrLf & "Group " & vbCrLf
@@ -420,7 +420,7 @@ NextFreq:
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Tone1, 1) & " Hz, "
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec" & vbCrLf
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Tone2, 1) & " Hz, "
-                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec"
+                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration2 / 32, 2) & " sec"
             End If
         Else
             MakeConvString.Add("None")

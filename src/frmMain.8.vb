@@ -131,9 +131,13 @@ Partial Public Class frmMain
 
         'MP3000+ use only
         OldValue = ""
-        ' CByte throws on empty or non-numeric text, or on values above 255, instead of returning
-        ' False.
-        RadioData.UserPrefs.ChnlLim = CByte(rtbNumPosns.Text)
+        ' Empty or non-numeric text, or a value above 255, makes CByte throw; it is not taken and
+        ' False is returned.
+        Try
+            RadioData.UserPrefs.ChnlLim = CByte(rtbNumPosns.Text)
+        Catch ex As Exception
+            Return False
+        End Try
 
         mf = True
 
@@ -225,7 +229,7 @@ Partial Public Class frmMain
             ' If IsOpen throws, IsOpen stays False and the port is treated as closed.
             IsOpen = SerialPort1.IsOpen
         Catch ex As Exception
-            MsgBox(ex)
+            MsgBox(ex.Message)
         End Try
         If (IsOpen) Then          'the port is connected
             Try
@@ -275,7 +279,7 @@ Partial Public Class frmMain
                             End If
                         End If
                     Catch ex As Exception
-                        MsgBox(ex)
+                        MsgBox(ex.Message)
                     End Try
             End Select
         End If

@@ -79,6 +79,32 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub SaveRefusesAChannelCountThatIsNoByte()
+        Run(Sub()
+                Main.rtbNumPosns.Text = "ab"
+                Main.mfileSave.PerformClick()
+            End Sub)
+        Assert.Equal("Error saving form data...", Messages.Last())
+    End Sub
+
+    ' Channel 1 decodes and encodes a table entry whose tones last 1 and 2 seconds.
+    <Fact>
+    Public Sub TwoToneTableEntryShowsTheSecondTonesDuration()
+        Run(Sub()
+                RadioData.TwoToneTable(0).Duration1 = 32
+                RadioData.TwoToneTable(0).Duration2 = 64
+                RadioData.ChanStruct(0, 4) = (RadioData.ChanStruct(0, 4) And &HCF) Or &H10
+                RadioData.ChanStruct(0, 6) = (RadioData.ChanStruct(0, 6) And &HCF) Or &H10
+                RadioData.DecodeInfo(0).DecodeTableNumber = 1
+                RadioData.EncodeInfo(0).TwoToneTable = 1
+                Dim shown As ArrayList = Main.MakeConvString(0)
+                Assert.Contains("Hz, 1 sec" & vbCrLf, CStr(shown(5)))
+                Assert.Contains("Hz, 2 sec", CStr(shown(5)))
+                Assert.EndsWith("Hz, 2 sec", CStr(shown(7)))
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ChannelsAvailableIsKeptThroughSaveAndOpen()
         Run(Sub() Main.rtbNumPosns.Text = "7")
         Dim saved As String = IO.Path.Combine(NewFolder(), "saved.rdf")

@@ -1,6 +1,6 @@
 Imports System.IO
 
-''' <summary>Radio > Terminal Mode and the main window's shortcut keys, against the radio's stand-in.</summary>
+''' <summary>Radio > Terminal Mode, Program Radio with no answer and the main window's shortcut keys, against the radio's stand-in.</summary>
 Public Class MainWindowTests
     Inherits ConnectedTests
 
@@ -21,6 +21,16 @@ Public Class MainWindowTests
                 Assert.False(Main.mradioTerminal.Checked)
             End Sub)
         WaitFor(Function() radio.Log.Skip(before).Any(Function(line) line.Contains("*00 ->")))
+    End Sub
+
+    <Fact>
+    Public Sub ProgramGivesTheMenusBackWhenTheRadioDoesNotAnswer()
+        radio.Unplug()
+        Run(Sub()
+                Main.mradioProgram.PerformClick()
+                Assert.True(Main._menuFile_0.Enabled)
+                Assert.True(Main._menuRadio_0.Enabled)
+            End Sub)
     End Sub
 
     <Fact>

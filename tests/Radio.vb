@@ -49,10 +49,16 @@ Public Class Radio
         WaitFor(Function() Main.lblComStatus.Text = "Connected")
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        StopProgram()
+    ''' <summary>Stops the stand-in: a radio that no longer answers.</summary>
+    Public Sub Unplug()
+        If socat.HasExited Then Return
         Process.Start("kill", "-TERM " & socat.Id).WaitForExit()
         socat.WaitForExit(5000)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        StopProgram()
+        Unplug()
     End Sub
 End Class
 
