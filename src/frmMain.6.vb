@@ -372,7 +372,7 @@ NextFreq:
             End If
             If RadioData.DecodeInfo(Index).AllCall Then
                 ToneStr = ToneStr & vbCrLf & "All " & vbCrLf
-                If RadioData.DecodeInfo(Index).Tone1 <> 0 Then
+                If RadioData.DecodeInfo(Index).ToneAll <> 0 Then
                     ToneStr = ToneStr & Conv2ToneFreq(RadioData.DecodeInfo(Index).ToneAll) & " Hz, "
                 End If
                 ToneStr = ToneStr & Conv2ToneDuration(RadioData.DecodeInfo(Index).DurationAll) & " sec"

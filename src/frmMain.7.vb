@@ -462,7 +462,7 @@ Partial Public Class frmMain
             new_dst_Tag = new_dst_Tag & "  Brown Dot"
             dsnumber = 22
         ElseIf frequency = 464.55F Then
-            dst_Tag = ", Yellow Dot"
+            dst_Tag = " Yellow Dot"
             new_dst_Tag = new_dst_Tag & "  Yellow Dot"
             dsnumber = 23
             '## 24 - 33 START: UHF Neighbor Repeater Pairs ##

@@ -275,6 +275,7 @@ Partial Public Class frmMain
                                 USBComPort = 0
                                 If CBool(c) = True Then
                                     SerialPort1.Close()     ' get rid of a jumping port situation on startup
+                                    c = False
                                 End If
                             End If
                         End If

@@ -54,7 +54,7 @@ Public Class frmStartUp
     ''' <summary>
     ''' The hand cursor marks the clickable choices.
     ''' </summary>
-    Private Sub picboxUSB_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picboxUSB.MouseHover, LBL_AudioJack.MouseHover, tlpUSB.MouseHover, lbl_USB.MouseHover, picboxAudio.MouseHover
+    Private Sub picboxUSB_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picboxUSB.MouseHover, LBL_AudioJack.MouseHover, tlpUSB.MouseHover, lbl_USB.MouseHover, picboxAudio.MouseHover, tlpAudioJack.MouseHover
         Me.Cursor = Cursors.Hand
     End Sub
     Private Sub frmConnectSelect_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.MouseHover, Cancel.MouseHover, lbl_Inst.MouseHover, ApplicationTitle.MouseHover, Version.MouseHover
