@@ -361,7 +361,7 @@ NextFreq:
                 ' Durations are stored in 1/32 second units: 48 shows as 1.5 sec.
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec" & vbCrLf
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Tone2, 1) & " Hz, "
-                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec"
+                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration2 / 32, 2) & " sec"
             End If
             If RadioData.DecodeInfo(Index).GroupCall Then
                 ToneStr = ToneStr & vbCrLf & "Group " & vbCrLf
@@ -372,7 +372,7 @@ NextFreq:
             End If
             If RadioData.DecodeInfo(Index).AllCall Then
                 ToneStr = ToneStr & vbCrLf & "All " & vbCrLf
-                If RadioData.DecodeInfo(Index).Tone1 <> 0 Then
+                If RadioData.DecodeInfo(Index).ToneAll <> 0 Then
                     ToneStr = ToneStr & Conv2ToneFreq(RadioData.DecodeInfo(Index).ToneAll) & " Hz, "
                 End If
                 ToneStr = ToneStr & Conv2ToneDuration(RadioData.DecodeInfo(Index).DurationAll) & " sec"
@@ -420,7 +420,7 @@ NextFreq:
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Tone1, 1) & " Hz, "
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec" & vbCrLf
                 ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Tone2, 1) & " Hz, "
-                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration1 / 32, 2) & " sec"
+                ToneStr = ToneStr & Math.Round(RadioData.TwoToneTable(ctr - 1).Duration2 / 32, 2) & " sec"
             End If
         Else
             MakeConvString.Add("None")
