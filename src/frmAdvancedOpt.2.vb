@@ -96,7 +96,7 @@ Partial Class frmAdvancedOpt
                         ' Durations are stored in 1/32 second units, and entries above 7.96 are
                         ' capped. For example, 1.5 s is stored as 48, and the cap gives 7.96 * 32
                         ' = 254.72.
-                        If rtbEncode1stDur.Text > "7.96" Then
+                        If Val(rtbEncode1stDur.Text) > 7.96 Then
                             Temp_RadioData.EncodeInfo(SP).Duration1 = CSng(CSng("7.96") * 32)
                         Else
                             Temp_RadioData.EncodeInfo(SP).Duration1 = CDbl(rtbEncode1stDur.Text) * 32
@@ -106,7 +106,7 @@ Partial Class frmAdvancedOpt
                     If Val(rtbEncode2ndTone.Text) <> 0 Then Temp_RadioData.EncodeInfo(SP).Tone2 = CInt((3 * (10 ^ 6)) / rtbEncode2ndTone.Text)
 
                     If rtbEncode2ndDur.Text <> "" Then
-                        If rtbEncode2ndDur.Text > "7.96" Then
+                        If Val(rtbEncode2ndDur.Text) > 7.96 Then
                             Temp_RadioData.EncodeInfo(SP).Duration2 = CSng(CSng("7.96") * 32)
                         Else
                             Temp_RadioData.EncodeInfo(SP).Duration2 = CDbl(rtbEncode2ndDur.Text) * 32
@@ -358,7 +358,7 @@ Partial Class frmAdvancedOpt
                 If Val(rtbDecode1stTone.Text) <> 0 Then Temp_RadioData.DecodeInfo(SP).Tone1 = CSng(3 * (10 ^ 6)) / rtbDecode1stTone.Text
 
                 If rtbDecode1stDur.Text <> "" Then
-                    If rtbDecode1stDur.Text > "7.96" Then
+                    If Val(rtbDecode1stDur.Text) > 7.96 Then
                         Temp_RadioData.DecodeInfo(SP).Duration1 = CSng(CSng("7.96") * 32)
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration1 = CDbl(rtbDecode1stDur.Text) * 32
@@ -368,19 +368,19 @@ Partial Class frmAdvancedOpt
                 If Val(rtbDecode2ndTone.Text) <> 0 Then Temp_RadioData.DecodeInfo(SP).Tone2 = CSng(3 * (10 ^ 6)) / rtbDecode2ndTone.Text
 
                 If rtbDecode2ndDur.Text <> "" Then
-                    If rtbDecode2ndDur.Text > "7.96" Then
+                    If Val(rtbDecode2ndDur.Text) > 7.96 Then
                         Temp_RadioData.DecodeInfo(SP).Duration2 = CSng(CSng("7.96") * 32)
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration2 = CDbl(rtbDecode2ndDur.Text) * 32
                     End If
                 End If
 
-                If chkAllCall.Checked Then Temp_RadioData.DecodeInfo(SP).ToneAll = CInt((3 * (10 ^ 6)) / rtbDecodeAllCallTone.Text)
-                If chkAllCall.Checked Or chkGroupCall.Checked Then
+                If chkAllCall.Checked And Val(rtbDecodeAllCallTone.Text) <> 0 Then Temp_RadioData.DecodeInfo(SP).ToneAll = CInt((3 * (10 ^ 6)) / rtbDecodeAllCallTone.Text)
+                If (chkAllCall.Checked Or chkGroupCall.Checked) And rtbDecodeAllCallDur.Text <> "" Then
                     ' Here the cap is written directly as 255 (&HFF) instead of 7.96 * 32. A value
                     ' just below the cap, such as 7.9, gives 252.8. The duration is saved when
-                    ' either Group Call or All Call is checked.
-                    If rtbDecodeAllCallDur.Text >= "7.96" Then
+                    ' either Group Call or All Call is checked and its box is not empty.
+                    If Val(rtbDecodeAllCallDur.Text) >= 7.96 Then
                         Temp_RadioData.DecodeInfo(SP).DurationAll = &HFF
                     Else
                         Temp_RadioData.DecodeInfo(SP).DurationAll = CDbl(rtbDecodeAllCallDur.Text) * 32

@@ -335,10 +335,13 @@ Partial Friend Class frmAdvancedOpt
                 pnlDTMFDecode1.Enabled = False
                 pnl2ToneDecode1.Enabled = True
 
-                ' The stored table number is used directly as the list index, with no range check.
-                ' 0 is "custom" and 1 to 9 are codes 91 to 99. Any other value raises an error,
-                ' jumps to the error label and skips the reset time and the All Call and Group
-                ' Call refresh below.
+                ' The stored table number is used directly as the list index. 0 is "custom" and 1
+                ' to 9 are codes 91 to 99. As on the encode side, a value above 9 is replaced by 1
+                ' in RadioData itself.
+                If RadioData.DecodeInfo(SP).DecodeTableNumber > 9 Then
+                    MsgBox("Decode Table number is out of range. The table number is being set to 1.",, "Decode Table Error!")
+                    RadioData.DecodeInfo(SP).DecodeTableNumber = 1
+                End If
                 cmb2ToneDecodeTable.SelectedIndex = RadioData.DecodeInfo(SP).DecodeTableNumber
 
             End If

@@ -88,7 +88,9 @@ Partial Class frmAdvancedOpt
             Case "rtbEncode1stDur", "rtbEncode2ndDur", "rtbDecode1stDur", "rtbDecode2ndDur", "rtbDecodeAllCallDur"
                 ' Durations are snapped to steps of 1/32, then shown to two decimals. For example,
                 ' 1.3 * 32 = 41.6, which CInt rounds to 42, and 42 / 32 = 1.3125 is shown as 1.31.
-                Temp = CInt(CDbl(sender.Text) * 32)
+                ' Val stops at a second point and reads an empty box or a lone point as 0, which
+                ' the range check below rejects.
+                Temp = CInt(Val(sender.Text) * 32)
                 sender.Text = CStr(Math.Round(Temp / 32, 2))
                 ' The range check runs only when Tag is set. A value out of range is replaced by
                 ' OldValue.
@@ -111,8 +113,9 @@ Partial Class frmAdvancedOpt
                     Case Else
                         ' A tone entry is turned into the integer 3000000 / value before
                         ' frmMain.Conv2ToneFreq forms the shown text. For example, 1000 gives
-                        ' 3000.
-                        Temp = CInt(3000000 / CDbl(sender.Text))
+                        ' 3000. Val stops at a second point, and a value under 1 is taken as 1,
+                        ' which the range check then rejects.
+                        Temp = CInt(3000000 / Math.Max(Val(sender.Text), 1))
                         sender.Text = frmMain.Conv2ToneFreq(Temp)
                         If sender.tag <> "" Then
                             If CompareMinMaxRTB(sender) Then

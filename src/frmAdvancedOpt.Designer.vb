@@ -381,7 +381,7 @@ Partial Class frmAdvancedOpt
         Me.rtbDecode2ndTone.Size = New System.Drawing.Size(57, 20)
         Me.rtbDecode2ndTone.TabIndex = 2
         Me.rtbDecode2ndTone.Tag = "D|300|1500|"
-        Me.rtbDecode2ndTone.Text = "1500.5"
+        Me.rtbDecode2ndTone.Text = "1500"
         '
         'rtbDecode1stTone
         '

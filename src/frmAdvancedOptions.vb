@@ -39,7 +39,7 @@ Partial Friend Class frmAdvancedOpt
                     rtbDecodeAllCallTone.Text = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(SP).ToneAll)
                     Range.CompareMinMax2(rtbDecodeAllCallTone)
                 End If
-                rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(RadioData.DecodeInfo(SP).DurationAll)
+                rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).DurationAll)
                 Range.CompareMinMax2(rtbDecodeAllCallDur)
             End If
         Else
@@ -58,7 +58,7 @@ Partial Friend Class frmAdvancedOpt
                 lblDecodeAllCallTone3.Enabled = True
                 If CurrentMode <> 3 And CurrentMode <> 2 Then
                     rtbDecodeAllCallDur.Enabled = True
-                    rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(RadioData.DecodeInfo(SP).DurationAll)
+                    rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).DurationAll)
                     lblDecodeAllCallTone4.Enabled = True
                 End If
             End If
@@ -161,7 +161,7 @@ Partial Friend Class frmAdvancedOpt
             rtbDecode1stTone.Text = CStr(Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Tone1, 1))
             rtbDecode2ndTone.Text = CStr(Math.Round(Temp_RadioData.TwoToneTable(Index - 1).Tone2, 1))
             rtbDecode1stDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.TwoToneTable(Index - 1).Duration1)
-            rtbDecode2ndDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.TwoToneTable(Index - 1).Duration1)
+            rtbDecode2ndDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.TwoToneTable(Index - 1).Duration2)
 
             pnlPrimaryTones.Enabled = False
         End If

@@ -34,6 +34,58 @@ Public Class FormsTests
         Assert.Equal(7, image(EE_BeepVol))
     End Sub
 
+    ' Channel 3's 2-tone paging settings, as the channel editor's Settings buttons open them.
+    Private Function PagingSettings(ByVal encode As Boolean) As frmAdvancedOpt
+        chanselect = 3
+        Global.DRADAFEN.My.MyProject.Forms.frmConvChnl.Encode = encode
+        Global.DRADAFEN.My.MyProject.Forms.frmConvChnl.EncodeMode = 1
+        Global.DRADAFEN.My.MyProject.Forms.frmConvChnl.DecodeMode = 1
+        Dim form As New frmAdvancedOpt()
+        form.Show()
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub PagingSettingsCapLongDurationsAndTakeOddBoxes()
+        Run(Sub()
+                RadioData.TwoToneTable(1).Duration2 = 40
+                Dim form As frmAdvancedOpt = PagingSettings(False)
+                form.cmb2ToneDecodeTable.SelectedIndex = 2
+                Assert.Equal("1.25", form.rtbDecode2ndDur.Text)
+                ' Left empty, a duration goes back; a tone reads up to a second point, and one
+                ' under 1 Hz is refused.
+                Dim duration As String = form.rtbDecode1stDur.Text
+                Raise(form.rtbDecode1stDur, "OnEnter", EventArgs.Empty)
+                form.rtbDecode1stDur.Text = ""
+                Raise(form.rtbDecode1stDur, "OnLeave", EventArgs.Empty)
+                Assert.Equal(duration, form.rtbDecode1stDur.Text)
+                form.rtbDecode1stTone.Text = "1000.."
+                Raise(form.rtbDecode1stTone, "OnLeave", EventArgs.Empty)
+                Assert.Equal("1000", form.rtbDecode1stTone.Text)
+                Raise(form.rtbDecode1stTone, "OnEnter", EventArgs.Empty)
+                form.rtbDecode1stTone.Text = "0.001"
+                Raise(form.rtbDecode1stTone, "OnLeave", EventArgs.Empty)
+                Assert.Equal("1000", form.rtbDecode1stTone.Text)
+                ' Ten seconds and more are capped; an empty all-call tone or duration is skipped.
+                form.rtbDecode1stDur.Text = "10"
+                form.rtbDecode2ndDur.Text = "12"
+                form.chkGroupCall.Checked = True
+                form.chkAllCall.Checked = True
+                form.rtbDecodeAllCallTone.Text = ""
+                form.rtbDecodeAllCallDur.Text = ""
+                Assert.True(form.CommitPQCFormData())
+                form.rtbDecodeAllCallDur.Text = "10"
+                Click(form.cmdDone)
+                Assert.Equal(New Byte() {255, 255, 255}, {RadioData.DecodeInfo(2).Duration1, RadioData.DecodeInfo(2).Duration2, RadioData.DecodeInfo(2).DurationAll})
+                form = PagingSettings(True)
+                form.rtbEncode1stDur.Text = "10"
+                form.rtbEncode2ndDur.Text = "12"
+                Click(form.cmdDone)
+                Assert.Equal(New Byte() {255, 255}, {RadioData.EncodeInfo(2).Duration1, RadioData.EncodeInfo(2).Duration2})
+            End Sub)
+        Assert.Equal({"Please enter a value from 0.25 to 8.", "Please enter a value from 300 to 1500."}, Messages)
+    End Sub
+
     <Fact>
     Public Sub ChannelEditorChangesFrequencyToneAndPagingInTheSavedFile()
         Dim scanResume As Boolean
