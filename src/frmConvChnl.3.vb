@@ -7,11 +7,12 @@ Partial Friend Class frmConvChnl
     ''' modes are not written here.
     ''' </summary>
     Public Function CheckConvData() As Boolean
-        ' Resume Next carries on with the statement after the one that failed, so the remaining
-        ' fields are still converted.
+        ' The first conversion that fails ends the check, which then returns False.
         On Error GoTo Err_Check_ConvData
 
         CheckConvData = False
+        ' The conversions below write into this copy's arrays, so they must exist.
+        Me.Temp_RadioData.Initialize()
 
         msgtext = "Error saving form data..."
 
@@ -87,7 +88,7 @@ Partial Friend Class frmConvChnl
         Exit Function
 Err_Check_ConvData:
         CheckConvData = False
-        Resume Next
+        Exit Function
     End Function
 
     Public Function CommitConvData() As Boolean
@@ -150,6 +151,8 @@ Err_Check_ConvData:
         If Me.chkTxClearToTalkEna.CheckState = CheckState.Checked Then RadioData.ChanStruct(SP, 8) = RadioData.ChanStruct(SP, 8) Or &H8
         If Me.chkRxRogerBeep.CheckState = CheckState.Checked Then RadioData.ChanStruct(SP, 8) = RadioData.ChanStruct(SP, 8) Or &H10
         If Me.optHiPwr.Checked = True Then RadioData.ChanStruct(SP, 8) = RadioData.ChanStruct(SP, 8) Or &H20
+        ' A typed frequency keeps its bandwidth here: bit &H80 set means wide, as LoadConvData reads it.
+        If Me.cmbRxFrqTable.SelectedIndex = 0 And Me.chkNarrow.CheckState = CheckState.Unchecked Then RadioData.ChanStruct(SP, 8) = RadioData.ChanStruct(SP, 8) Or &H80
 
         '=== Squelch ================================================================
         RadioData.ChanStruct(SP, 9) = CByte(Me.cmbSquelch.SelectedIndex)
@@ -206,7 +209,7 @@ Err_Check_ConvData:
         Exit Function
 Err_Commit_ConvData:
         CommitConvData = False
-        Resume Next
+        Exit Function
     End Function
 
     ''' <summary>

@@ -435,9 +435,9 @@ Partial Friend Class frmConvChnl
 						cmbRxFrqTable.SelectedIndex = 0
 					End If
 					EnterFreq(e, sender)
-					' EnterFreq has already validated on Return. Mapping the key to a handled null
-					' keeps it out of the box.
-					If KeyAscii = 13 Then
+					' EnterFreq has already validated on Return, and nulls a key it refuses, such as
+					' a second decimal point. Mapping the key to a handled null keeps it out of the box.
+					If KeyAscii = 13 Or e.KeyChar = Chr(0) Then
 						KeyAscii = 0
 					End If
 					e.KeyChar = Chr(KeyAscii)
@@ -467,7 +467,7 @@ Partial Friend Class frmConvChnl
 					' EnterFreq rejects '=' and '+' as non-digits, so only their copy effect
 					' remains and the character is never typed.
 					EnterFreq(e, sender)
-					If sngValue = 13 Then
+					If sngValue = 13 Or e.KeyChar = Chr(0) Then
 						sngValue = 0
 					End If
 					e.KeyChar = Chr(sngValue)

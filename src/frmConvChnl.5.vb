@@ -26,7 +26,7 @@ Partial Friend Class frmConvChnl
                     ' type is not index 2.
                     If sender.text <> "65535" Then
                         Dim Temp As Integer
-                        If sender.text <> "" AndAlso Val(sender.Text = 0) Then sender.Text = ""
+                        If sender.text <> "" AndAlso Val(sender.Text) = 0 Then sender.Text = ""
                         Select Case sender.text
                             Case "0", "", vbLf
                                 sender.text = ""
@@ -54,7 +54,7 @@ Partial Friend Class frmConvChnl
                     End If
                     sender.SelectionAlignment = HorizontalAlignment.Center
                 Case "rtbRXGroupVoice"
-                    If sender.text <> "" AndAlso Val(sender.Text = 0) Then sender.Text = ""
+                    If sender.text <> "" AndAlso Val(sender.Text) = 0 Then sender.Text = ""
                     Select Case sender.text
                         Case vbLf
                             sender.text = ""
@@ -173,8 +173,8 @@ Partial Friend Class frmConvChnl
 		
 		Dim i As Integer
 		Dim priorIndex As Integer
-		' The earlier selection is restored after the list is rebuilt. It must still be below the
-		' new item count, or setting SelectedIndex throws.
+		' The earlier selection is restored after the list is rebuilt, only while it is still
+		' below the new item count, as setting SelectedIndex past it throws.
 		priorIndex = cmbRxFrqTable.SelectedIndex
 		
 		cmbRxFrqTable.Items.Clear()
@@ -190,7 +190,7 @@ Partial Friend Class frmConvChnl
 			cmbRxFrqTable.Items.RemoveAt(i)
 		Next i
 		
-		cmbRxFrqTable.SelectedIndex = priorIndex
+		If priorIndex < cmbRxFrqTable.Items.Count Then cmbRxFrqTable.SelectedIndex = priorIndex
 		
 	End Sub
 	

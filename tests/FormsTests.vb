@@ -87,6 +87,40 @@ Public Class FormsTests
     End Sub
 
     <Fact>
+    Public Sub ChannelEditorRefusesOddEntriesAndKeepsWideband()
+        Run(Sub()
+                ' Channel 3 on a typed wideband 150 MHz (strToFreq gives &H3060).
+                For i As Integer = 0 To 3
+                    RadioData.ChanStruct(2, i) = {&H30, &H60}(i Mod 2)
+                Next
+                RadioData.ChanStruct(2, 8) = &HA0
+                chanselect = 3
+                Dim form As New frmConvChnl()
+                form.Show()
+                Assert.False(form.chkNarrow.Checked)
+                For Each box As RichTextBox In {form.rtbRxFreq, form.rtbTxFreq}
+                    Dim secondPoint As New KeyPressEventArgs("."c)
+                    Raise(box, "OnKeyPress", secondPoint)
+                    Assert.True(secondPoint.Handled)
+                Next
+                form.rtbDestID.Text = vbLf
+                Raise(form.rtbDestID, "OnLeave", EventArgs.Empty)
+                Assert.Equal("", form.rtbDestID.Text)
+                form.rtbRXGroupVoice.Text = vbLf
+                Raise(form.rtbRXGroupVoice, "OnLeave", EventArgs.Empty)
+                ' A time-out that does not convert keeps the editor open.
+                form.rtbTXTimeOut.Text = ""
+                Click(form.cmdDone)
+                Assert.StartsWith("Error saving form data...", Messages.Last())
+                form.rtbTXTimeOut.Text = "90"
+                Click(form.cmdDone)
+                Assert.Equal(&HA0, RadioData.ChanStruct(2, 8))
+                Assert.Equal(90, RadioData.UserPrefs.EETot)
+            End Sub)
+        Assert.Contains("Please enter a value from 1 to 65519.", Messages)
+    End Sub
+
+    <Fact>
     Public Sub ChannelEditorChangesFrequencyToneAndPagingInTheSavedFile()
         Dim scanResume As Boolean
         OnShown(GetType(frmAdvancedOpt)) = Sub(f)
