@@ -629,8 +629,9 @@ Friend Class frmPersonality
                     ByteValue = 128
                 Else
                     ' A typed 2.53 gives CByte(40.48) = 40, which is shown again below as 2.5. A
-                    ' typed 7.95 gives 127, which is shown as 7.9.
-                    ByteValue = CByte(CSng(sender.Text) * 16)   ''value stored in radio is mulptilied by .0625
+                    ' typed 7.95 gives 127, which is shown as 7.9. Val reads an empty box or a lone
+                    ' point as 0, which the range check below rejects.
+                    ByteValue = CByte(Val(sender.Text) * 16)   ''value stored in radio is mulptilied by .0625
 
                 End If
 

@@ -34,6 +34,20 @@ Public Class FormsTests
         Assert.Equal(7, image(EE_BeepVol))
     End Sub
 
+    <Fact>
+    Public Sub PersonalityCallToneDurationLeftEmptyGoesBack()
+        Run(Sub()
+                Dim form As New frmPersonality()
+                form.Show()
+                Raise(form.rtbCALLTONEDuration, "OnEnter", EventArgs.Empty)
+                form.rtbCALLTONEDuration.Text = ""
+                Raise(form.rtbCALLTONEDuration, "OnLeave", EventArgs.Empty)
+                Assert.Equal("2", form.rtbCALLTONEDuration.Text)
+                form.Close()
+            End Sub)
+        Assert.Contains("Please enter a value from 0.5 to 8.", Messages)
+    End Sub
+
     ' Channel 3's 2-tone paging settings, as the channel editor's Settings buttons open them.
     Private Function PagingSettings(ByVal encode As Boolean) As frmAdvancedOpt
         chanselect = 3
