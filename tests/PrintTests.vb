@@ -69,11 +69,7 @@ Public Class PrintTests
         Assert.Matches("SCAN RESUME DELAY ENABLE: +NO", channel(2))
         Assert.Matches("DECODE SETTINGS: +NONE", channel(3))
         Assert.Matches("POWER SETTING: +HIGH", channel(3))
-    End Sub
-
-    <Fact>
-    Public Sub PreviewShowsTwoToneTonesAndDurationsFromEachRecord()
-        Dim channel As String() = Preview(Sub() Return)
+        ' Each 2-tone line takes its own record's tones and durations.
         Assert.Matches("2-TONE DECODE: +Table 91 +[\d.]+ Hz, 1 sec +[\d.]+ Hz, 2 sec", channel(4))
         Assert.Matches("2-TONE ENCODE: +Table 91 +[\d.]+ Hz, 1 sec +[\d.]+ Hz, 2 sec", channel(4))
         Assert.Matches("2-TONE DECODE: +Custom +0\.5 sec +1000 Hz, 3 sec\r?\n", channel(5))
