@@ -185,18 +185,14 @@ Module Globals
     Public Const Command_Read_ID As Integer = 9
 
     ''' <summary>
-    ''' Holds 29 values: 3 through 18, then 24 through 36. The EE_ names here only supply numbers
-    ''' equal to their places in the sequence, for example EE_EETot is 11 and EE_RX_QC1 is 36.
-    ''' Moving any of those EEPROM addresses therefore changes this table too. A value above 255
-    ''' would stop it compiling, since each element must fit in a Byte.
+    ''' Holds 29 values: 3 through 18, then 24 through 36. A value above 255 would stop it
+    ''' compiling, since each element must fit in a Byte.
     ''' </summary>
-    Public VHF_Freq_Table() As Byte = {3, 4, 5, 6, 7, 8, 9, EE_TurnOffToneDel, EE_EETot, 12, 13, EE_ProgVol, EE_BeepVol, 16, EE_CallToneDuration, 18, 24, 25, 26, 27, 28, 29, 30, 31, 32, 33, 34, 35, EE_RX_QC1} '3 to 35
+    Public VHF_Freq_Table() As Byte = {3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 24, 25, 26, 27, 28, 29, 30, 31, 32, 33, 34, 35, 36} '3 to 18, 24 to 36
     ''' <summary>
-    ''' Holds 114 consecutive values, 9 through 122. EE_TX_QC1, NTABS3 and NTABS4 fill positions 38,
-    ''' 40 and 50 only because their values are those numbers. Changing any constant used here
-    ''' shifts the table.
+    ''' Holds 114 consecutive values, 9 through 122.
     ''' </summary>
-    Public UHF_Freq_Table() As Byte = {9, EE_TurnOffToneDel, EE_EETot, 12, 13, EE_ProgVol, EE_BeepVol, 16, EE_CallToneDuration, 18, 19, 20, 21, 22, 23, 24, 25, 26, 27, 28, 29, 30, 31, 32, 33, 34, 35, EE_RX_QC1, 37, EE_TX_QC1, 39, NTABS3, 41, 42, 43, 44, 45, 46, 47, 48, 49, NTABS4, 51, 52, 53, 54, 55, 56, 57, 58, 59, 60, 61, 62, 63, 64, 65, 66, 67, 68, 69, 70, 71, 72, 73, 74, 75, 76, 77, 78, 79, 80, 81, 82, 83, 84, 85, 86, 87, 88, 89, 90, 91, 92, 93, 94, 95, 96, 97, 98, 99, 100, 101, 102, 103, 104, 105, 106, 107, 108, 109, 110, 111, 112, 113, 114, 115, 116, 117, 118, 119, 120, 121, 122} '9 to 122
+    Public UHF_Freq_Table() As Byte = {9, 10, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 22, 23, 24, 25, 26, 27, 28, 29, 30, 31, 32, 33, 34, 35, 36, 37, 38, 39, 40, 41, 42, 43, 44, 45, 46, 47, 48, 49, 50, 51, 52, 53, 54, 55, 56, 57, 58, 59, 60, 61, 62, 63, 64, 65, 66, 67, 68, 69, 70, 71, 72, 73, 74, 75, 76, 77, 78, 79, 80, 81, 82, 83, 84, 85, 86, 87, 88, 89, 90, 91, 92, 93, 94, 95, 96, 97, 98, 99, 100, 101, 102, 103, 104, 105, 106, 107, 108, 109, 110, 111, 112, 113, 114, 115, 116, 117, 118, 119, 120, 121, 122} '9 to 122
     ''' <summary>
     ''' The five MURS channel frequencies in MHz. The array index picks the frequency, so reordering
     ''' changes which channel each index means.
@@ -2612,9 +2608,6 @@ DONE:       i += 1
     Public CY8C6Processor As Boolean
     Public MyLength As Integer
     Public DisRemindRing As Boolean
-    ''' <summary>
-    ''' NTABS3 and NTABS4 also supply the values 40 and 50 inside UHF_Freq_Table.
-    ''' </summary>
     Public Const NTABS As Integer = 2   'this is here to cover my issues
     Public Const NTABS2 As Integer = 32
     Public Const NTABS3 As Integer = 40
@@ -2635,11 +2628,6 @@ DONE:       i += 1
     Public Const EE_CurrentChan As Integer = 7
     Public Const EE_InactivityTime As Integer = 8
     Public Const EE_ResetTime As Integer = 9
-    ''' <summary>
-    ''' EE_TurnOffToneDel, EE_EETot, EE_ProgVol, EE_BeepVol and EE_CallToneDuration also appear as
-    ''' plain numbers in VHF_Freq_Table and UHF_Freq_Table. Changing an address here changes those
-    ''' tables as well.
-    ''' </summary>
     Public Const EE_TurnOffToneDel As Integer = 10
     Public Const EE_EETot As Integer = 11
     Public Const EE_ProgVol As Integer = 14
@@ -2648,9 +2636,6 @@ DONE:       i += 1
 
     'CHANNEL DATA
     Public Const EE_ChanStruct As Integer = 32
-    ''' <summary>
-    ''' EE_RX_QC1 and EE_TX_QC1 are also used as the values 36 and 38 in the frequency tables.
-    ''' </summary>
     Public Const EE_RX_QC1 As Integer = 36
     Public Const EE_TX_QC1 As Integer = 38
     Public Const EE_EECust As Integer = 152
