@@ -210,13 +210,13 @@ Handler:
         If open_FW_FileDialog.ShowDialog() = DialogResult.OK Then
             open_FW_FileDialog.InitialDirectory = Mid(open_FW_FileDialog.FileName, 1, Len(open_FW_FileDialog.FileName) - Len(open_FW_FileDialog.SafeFileName) - 1)
             fileName = open_FW_FileDialog.FileName
-            If ProcType = 5 Then ' KL27 chip
+            If ProcType = KL27 Then
                 If fileName <> "" Then
                     frmMain.DisableMenus()
                     frmMain.pnlStatus.Visible = True
                     UpgradeFirmware_KL27(fileName)
                 End If
-            ElseIf ProcType = 6 Then 'CY8CP6
+            ElseIf ProcType = CY8C6 Then
                 If fileName <> "" Then
                     frmMain.DisableMenus()
                     frmMain.pnlStatus.Visible = True

@@ -449,9 +449,9 @@ Module Types
         ' 511).
         code = code And &H1FF
 
-        ' Only entries from index 52 up are searched. Each must end in three octal digits, since
-        ' CDbl fails on any other text after "&O".
-        For x = 52 To frmConvChnl.cmbRxScc.Items.Count - 1
+        ' Only the DQC entries, above LAST_CTCSS_QC_CODE, are searched. Each must end in three
+        ' octal digits, since CDbl fails on any other text after "&O".
+        For x = LAST_CTCSS_QC_CODE + 1 To frmConvChnl.cmbRxScc.Items.Count - 1
             If CDbl("&O" & Right(frmConvChnl.cmbRxScc.Items.Item(x), 3)) = code Then
                 Return x
             End If
