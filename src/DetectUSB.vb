@@ -9,7 +9,7 @@ Public Class DetectUSB
         ' Blocks the calling thread until a matching port is found, repeating the WMI queries with
         ' no pause and no timeout.
         Do While USBComPort = 0
-            FindPorts2()
+            FindUsbComPort()
         Loop
 
         If USBComPort > 0 Then
@@ -18,41 +18,41 @@ Public Class DetectUSB
 
     End Sub
 
-    Private Function FindPorts2() As Boolean
-        Dim wmi As ManagementObjectSearcher = New ManagementObjectSearcher("Select * from Win32_USBControllerDevice")
-        Dim tWmi As ManagementObjectSearcher
-        Dim tCol2 As Management.ManagementObjectCollection
+    Private Function FindUsbComPort() As Boolean
+        Dim usbSearcher As ManagementObjectSearcher = New ManagementObjectSearcher("Select * from Win32_USBControllerDevice")
+        Dim portSearcher As ManagementObjectSearcher
+        Dim ports As Management.ManagementObjectCollection
 
 
-        Dim col As Management.ManagementObjectCollection
-        Dim obj As Management.ManagementObject
+        Dim usbDevices As Management.ManagementObjectCollection
+        Dim usbDevice As Management.ManagementObject
         Dim ComPortString As String
         Dim strTemp As String
         Dim start As Integer
-        Dim arry As Array
+        Dim parts As Array
         Dim FoundIt As Boolean = False
 
         ' Cleared again on both return paths below.
         Searching4Com = True
 
-        col = wmi.Get
-        For Each obj In col
-            strTemp = obj.Properties("Dependent").Value.ToString
+        usbDevices = usbSearcher.Get
+        For Each usbDevice In usbDevices
+            strTemp = usbDevice.Properties("Dependent").Value.ToString
             ComPortString = """"
             ' Dependent is a WMI object path ending in DeviceID="...". Removing the quotes and
             ' taking the text after "=" leaves the device ID with WMI's doubled backslashes, which
             ' is the form the WQL literal below needs.
             strTemp = Replace(strTemp, ComPortString, "")
-            arry = Split(strTemp, "=")
-            strTemp = arry(1)
+            parts = Split(strTemp, "=")
+            strTemp = parts(1)
 
             If InStr(strTemp, "VID_0425&PID_041C") Then 'there is a vid and pid search string for each device
-                tWmi = New ManagementObjectSearcher("Select * From Win32_PnPEntity Where DeviceID = '" & strTemp & "'")
-                tCol2 = tWmi.Get
-                For Each tobj2 As ManagementObject In tCol2
-                    ComPortString = tobj2("Name").ToString()
+                portSearcher = New ManagementObjectSearcher("Select * From Win32_PnPEntity Where DeviceID = '" & strTemp & "'")
+                ports = portSearcher.Get
+                For Each port As ManagementObject In ports
+                    ComPortString = port("Name").ToString()
                     If InStr(ComPortString, "COM") Then
-                        If InStr(tobj2("DeviceID").ToString(), "USB\VID_0425&PID_041C\") Then
+                        If InStr(port("DeviceID").ToString(), "USB\VID_0425&PID_041C\") Then
                             FoundIt = True
                             start = InStr(ComPortString, "COM") + 3
                             ' Reads the digits between "COM" and ")", so "USB Serial Port (COM12)"

@@ -2358,26 +2358,26 @@ Module Globals
     ''' globals are not changed here.
     ''' </summary>
     Public Function SearchBy_Radio_Info(ByRef fwrev As Single, ByRef RadioType As Byte, ByRef ModelInfo As Integer) As Boolean
-        ' CodeStep starts at 0 by default and counts the matches. While it is 0 the first-match
+        ' matchCount starts at 0 by default and counts the matches. While it is 0 the first-match
         ' branch runs, and at the end it is nonzero exactly when at least one entry matched.
-        Dim CodeStep As Integer
+        Dim matchCount As Integer
         Dim i As Integer = 0
         Dim iDIFF As Single
         Dim iTMP As Single
         While i <= RadioListSize
-            Select Case CodeStep
+            Select Case matchCount
                 Case 0
                     If (RadioList(i).RadioType = RadioType) And (RadioList(i).ModelInfo = ModelInfo) Then
                         ' The first match is taken unconditionally. iDIFF keeps its signed
                         ' distance, catalogue minus radio, which is positive when the catalogue
                         ' revision is newer than the radio's.
                         iDIFF = RadioList(i).fwrev - fwrev
-                        CodeStep = 1
+                        matchCount = 1
                         SearchResult = i
                     End If
                 Case Else
                     If (RadioList(i).RadioType = RadioType) And (RadioList(i).ModelInfo = ModelInfo) Then
-                        CodeStep = CodeStep + 1
+                        matchCount = matchCount + 1
                         ' Later distances are rounded to two decimals because Single subtraction
                         ' does not give clean hundredths: 37.04 minus 37.03 is not exactly 0.01 in
                         ' Single. The first distance, stored in iDIFF, is not rounded.
@@ -2417,7 +2417,7 @@ DONE:       i += 1
         ' Treating the Integer count as a Boolean only compiles with Option Strict Off. On failure
         ' SearchResult is left untouched and still holds whatever the previous search stored.
         ' Callers must check the return value rather than read SearchResult.
-        If CodeStep Then
+        If matchCount Then
             SearchBy_Radio_Info = True
         Else
             ' Every failed lookup shows a modal message box. A caller that only wants to test
@@ -2435,10 +2435,10 @@ DONE:       i += 1
     ''' </summary>
     Public Function SearchBy_File_Info(ByRef fwrev As Single, ByRef RadioType As Byte, ByRef Name As String) As Boolean
         Dim iDIFF As Single
-        Dim CodeStep As Integer = 0
+        Dim matchCount As Integer = 0
         Dim i As Integer = 0
         While i <= RadioListSize
-            Select Case CodeStep
+            Select Case matchCount
                 Case 0
                     ' Only the catalogue side is trimmed, and RTrim removes spaces only. Name must
                     ' arrive without trailing spaces or NUL padding from a fixed-length header
@@ -2447,12 +2447,12 @@ DONE:       i += 1
                     ' string, so the unfilled slot 52 compares as "".
                     If (Left(RTrim(New String(RadioList(i).Name)), 25) = Name) And (RadioList(i).RadioType = RadioType) Then
                         iDIFF = RadioList(i).fwrev - fwrev
-                        CodeStep = 1
+                        matchCount = 1
                         SearchResult = i
                     End If
                 Case Else
                     If (Left(RTrim(New String(RadioList(i).Name)), 25) = Name) And (RadioList(i).RadioType = RadioType) Then
-                        CodeStep = CodeStep + 1
+                        matchCount = matchCount + 1
                         ' Unlike SearchBy_Radio_Info, this distance is a raw Single difference
                         ' with no rounding to hundredths.
                         Dim iTMP As Single = RadioList(i).fwrev - fwrev
@@ -2482,7 +2482,7 @@ DONE:       i += 1
         End While
         ' Like SearchBy_Radio_Info, this relies on Option Strict Off to treat the match count as a
         ' Boolean. On failure it leaves SearchResult as it was.
-        If CodeStep Then
+        If matchCount Then
             ' The caller gets the whole name back, as the catalogue has it.
             Name = RTrim(New String(RadioList(SearchResult).Name))
             SearchBy_File_Info = True

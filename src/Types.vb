@@ -355,53 +355,53 @@ Module Types
 
     'Conversion
     Public Function strToFreq(ByRef inFreq As String) As Integer
-        Dim strNum As Double
+        Dim freqHz As Double
         Dim iActDiv25kHZ, iActDiv12kHZ As Long
         Dim iActMod25kHZ, iActMod12kHZ As Long
-        Dim iRemoteControlValue12 As Integer = 0
+        Dim freqCode As Integer = 0
         ' Val returns 0 for blank or non-numeric text. Nothing becomes 0 for an Integer result, so
         ' 0 means no usable frequency.
         If Val(inFreq) = 0 Then Return Nothing
 
 
         If VHFmodel = True Then                       'VHF Model
-            strNum = (Val(inFreq) * 1000000)        'VHF Model
+            freqHz = (Val(inFreq) * 1000000)        'VHF Model
             ' Adding half a step before the integer divide rounds to the nearest 3.125 kHz grid
             ' point, so the Mod value below is the distance in Hz from that point. 0 means the
             ' frequency sits exactly on the grid.
-            iActDiv25kHZ = ((strNum + 1562.5) \ 3125)
-            iActDiv12kHZ = ((strNum + 1250) \ 2500)
-            iActMod25kHZ = (Math.Abs(strNum - (iActDiv25kHZ * 3125)))
-            iActMod12kHZ = (Math.Abs(strNum - (iActDiv12kHZ * 2500)))
+            iActDiv25kHZ = ((freqHz + 1562.5) \ 3125)
+            iActDiv12kHZ = ((freqHz + 1250) \ 2500)
+            iActMod25kHZ = (Math.Abs(freqHz - (iActDiv25kHZ * 3125)))
+            iActMod12kHZ = (Math.Abs(freqHz - (iActDiv12kHZ * 2500)))
             ' The 2.5 kHz grid is tested first, so a frequency on both grids, such as 150.0 MHz,
             ' gets the narrow code. A frequency on neither grid returns 0.
             If iActMod12kHZ = 0 Then
                 ' Example: 150.0 MHz gives 150 * 400 - 47616 = 12384, and freqToStr turns 12384
                 ' back into 150.
-                iRemoteControlValue12 = ((inFreq) * 400) - 47616       '12.5kHz narrowband
+                freqCode = ((inFreq) * 400) - 47616       '12.5kHz narrowband
             ElseIf iActMod25kHZ = 0 Then
                 ' Example: 150.003125 MHz gives 48001 - 30000 = 18001, stored as 18001 Or &H8000 =
                 ' 50769. The code must stay below &H8000 so the flag bit stays separate.
-                iRemoteControlValue12 = ((inFreq) * 320) - 30000       '25 kHz wideband
-                iRemoteControlValue12 = iRemoteControlValue12 Or &H8000    'Set 25 kHZ MSB
+                freqCode = ((inFreq) * 320) - 30000       '25 kHz wideband
+                freqCode = freqCode Or &H8000    'Set 25 kHZ MSB
             End If
 
         Else                                        'UHF Model
-            strNum = (Val(inFreq) * 1000000)
-            iActDiv25kHZ = ((strNum + 1562.5) \ 3125)
+            freqHz = (Val(inFreq) * 1000000)
+            iActDiv25kHZ = ((freqHz + 1562.5) \ 3125)
             ' UHF narrow codes use a 6.25 kHz grid, so 450.0 MHz gives 450 * 160 - 47616 = 24384.
-            iActDiv12kHZ = ((strNum + 3125) \ 6250)
-            iActMod25kHZ = (Math.Abs(strNum - (iActDiv25kHZ * 3125)))
-            iActMod12kHZ = (Math.Abs(strNum - (iActDiv12kHZ * 6250)))
+            iActDiv12kHZ = ((freqHz + 3125) \ 6250)
+            iActMod25kHZ = (Math.Abs(freqHz - (iActDiv25kHZ * 3125)))
+            iActMod12kHZ = (Math.Abs(freqHz - (iActDiv12kHZ * 6250)))
             If iActMod12kHZ = 0 Then
-                iRemoteControlValue12 = ((inFreq) * 160) - 47616       '12.5kHz narrowband
+                freqCode = ((inFreq) * 160) - 47616       '12.5kHz narrowband
             ElseIf iActMod25kHZ = 0 Then
                 ' Example: 450.003125 MHz gives 144001 - 125000 = 19001, then Or &H8000.
-                iRemoteControlValue12 = ((inFreq) * 320) - 125000       '25 kHz wideband
-                iRemoteControlValue12 = iRemoteControlValue12 Or &H8000    'Set 25 kHZ MSB
+                freqCode = ((inFreq) * 320) - 125000       '25 kHz wideband
+                freqCode = freqCode Or &H8000    'Set 25 kHZ MSB
             End If
         End If
-        Return iRemoteControlValue12
+        Return freqCode
 
     End Function
 
@@ -411,7 +411,7 @@ Module Types
     ''' back as different frequencies.
     ''' </summary>
     Public Function freqToStr(ByRef inFreq As Integer) As String
-        Dim ichkWide As Boolean = False, actFreq As Double, strval As Double
+        Dim ichkWide As Boolean = False, actFreq As Double, freqMHz As Double
         ' Codes of 0 or below, including the 0 strToFreq returns for an unusable entry, come back
         ' as an empty string.
         If inFreq <= 0 Then Return ""   'Prevents exeptions
@@ -423,19 +423,19 @@ Module Types
         End If
         If VHFmodel Then
             If ichkWide Then
-                strval = ((actFreq + 30000) * 0.003125)
+                freqMHz = ((actFreq + 30000) * 0.003125)
             Else
-                strval = ((actFreq + 47616) * 0.0025)
+                freqMHz = ((actFreq + 47616) * 0.0025)
             End If
         Else
             If ichkWide Then
-                strval = ((actFreq + 125000) * 0.003125)
+                freqMHz = ((actFreq + 125000) * 0.003125)
             Else
-                strval = ((actFreq + 47616) * 0.00625)
+                freqMHz = ((actFreq + 47616) * 0.00625)
             End If
         End If
         ' Six decimal places hold a 3.125 kHz step exactly, e.g. "150.003125".
-        Return FormatNumber(strval, 6)
+        Return FormatNumber(freqMHz, 6)
     End Function
 
     ''' <summary>
@@ -540,26 +540,26 @@ Module Types
     ''' Same lookup as ChkTableFreq, but for a table number passed in directly. Returns 0 with a
     ''' warning when it is not listed.
     ''' </summary>
-    Public Function TableFreqStr(ByVal Index As Integer) As Integer
-        Dim Table As Integer, Tout As String = ""
+    Public Function TableFreqStr(ByVal tableNumber As Integer) As Integer
+        Dim tableIndex As Integer, Tout As String = ""
         If VHFmodel = True Then
-            For Table = 0 To VHF_Freq_Table.Count - 1
-                If Val(Index) = VHF_Freq_Table(Table) Then Exit For
+            For tableIndex = 0 To VHF_Freq_Table.Count - 1
+                If Val(tableNumber) = VHF_Freq_Table(tableIndex) Then Exit For
             Next
-            If Table > VHF_Freq_Table.Count - 1 Then
+            If tableIndex > VHF_Freq_Table.Count - 1 Then
                 MsgBox("Programmed Table Frequency is out of range. Table frequency is being changed.", vbOKOnly, "Table Number Error!")
-                Table = 0
+                tableIndex = 0
             End If
         Else                    'UHF Model
-            For Table = 0 To UHF_Freq_Table.Count - 1
-                If Val(Index) = UHF_Freq_Table(Table) Then Exit For
+            For tableIndex = 0 To UHF_Freq_Table.Count - 1
+                If Val(tableNumber) = UHF_Freq_Table(tableIndex) Then Exit For
             Next
-            If Table > UHF_Freq_Table.Count - 1 Then
+            If tableIndex > UHF_Freq_Table.Count - 1 Then
                 MsgBox("Programmed Table Frequency is out of range. Table frequency is being changed.", vbOKOnly, "Table Number Error!")
-                Table = 0
+                tableIndex = 0
             End If
         End If
-        Return Table
+        Return tableIndex
     End Function
 
 
@@ -608,9 +608,9 @@ Module Types
     End Function
 
 
-    Public Function BoolWideNarrow(ByRef var As Boolean) As String
+    Public Function BoolWideNarrow(ByRef isNarrow As Boolean) As String
         ' A True flag means narrow.
-        Return IIf(var, "Narrow", "Wide")
+        Return IIf(isNarrow, "Narrow", "Wide")
     End Function
 
 
