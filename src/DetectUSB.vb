@@ -38,11 +38,10 @@ Public Class DetectUSB
         usbDevices = usbSearcher.Get
         For Each usbDevice In usbDevices
             strTemp = usbDevice.Properties("Dependent").Value.ToString
-            ComPortString = """"
             ' Dependent is a WMI object path ending in DeviceID="...". Removing the quotes and
             ' taking the text after "=" leaves the device ID with WMI's doubled backslashes, which
             ' is the form the WQL literal below needs.
-            strTemp = Replace(strTemp, ComPortString, "")
+            strTemp = Replace(strTemp, """", "")
             parts = Split(strTemp, "=")
             strTemp = parts(1)
 

@@ -359,9 +359,8 @@ Module Types
         Dim iActDiv25kHZ, iActDiv12kHZ As Long
         Dim iActMod25kHZ, iActMod12kHZ As Long
         Dim freqCode As Integer = 0
-        ' Val returns 0 for blank or non-numeric text. Nothing becomes 0 for an Integer result, so
-        ' 0 means no usable frequency.
-        If Val(inFreq) = 0 Then Return Nothing
+        ' Val returns 0 for blank or non-numeric text, and 0 means no usable frequency.
+        If Val(inFreq) = 0 Then Return 0
 
 
         If VHFmodel = True Then                       'VHF Model
@@ -415,7 +414,7 @@ Module Types
         ' Codes of 0 or below, including the 0 strToFreq returns for an unusable entry, come back
         ' as an empty string.
         If inFreq <= 0 Then Return ""   'Prevents exeptions
-        ichkWide = IIf((inFreq And &H8000) <> 0, True, False)
+        ichkWide = (inFreq And &H8000) <> 0
         If ichkWide Then
             actFreq = (inFreq And &H7FFF)
         Else
@@ -541,10 +540,10 @@ Module Types
     ''' warning when it is not listed.
     ''' </summary>
     Public Function TableFreqStr(ByVal tableNumber As Integer) As Integer
-        Dim tableIndex As Integer, Tout As String = ""
+        Dim tableIndex As Integer
         If VHFmodel = True Then
             For tableIndex = 0 To VHF_Freq_Table.Count - 1
-                If Val(tableNumber) = VHF_Freq_Table(tableIndex) Then Exit For
+                If tableNumber = VHF_Freq_Table(tableIndex) Then Exit For
             Next
             If tableIndex > VHF_Freq_Table.Count - 1 Then
                 MsgBox("Programmed Table Frequency is out of range. Table frequency is being changed.", vbOKOnly, "Table Number Error!")
@@ -552,7 +551,7 @@ Module Types
             End If
         Else                    'UHF Model
             For tableIndex = 0 To UHF_Freq_Table.Count - 1
-                If Val(tableNumber) = UHF_Freq_Table(tableIndex) Then Exit For
+                If tableNumber = UHF_Freq_Table(tableIndex) Then Exit For
             Next
             If tableIndex > UHF_Freq_Table.Count - 1 Then
                 MsgBox("Programmed Table Frequency is out of range. Table frequency is being changed.", vbOKOnly, "Table Number Error!")
@@ -569,10 +568,7 @@ Module Types
     ''' </summary>
     Public Function TableFreqStrOLD(ByRef Index As Integer) As String
         Dim Table As Integer = BcdToBin(RadioData.ChanStruct(Index, 0)) * 100 + BcdToBin(RadioData.ChanStruct(Index, 1)) - 1
-        Dim retval As String
-        retval = FormatFreq(RadioData.FreqTable(Table))
-
-        Return retval
+        Return FormatFreq(RadioData.FreqTable(Table))
     End Function
 
     ''' <summary>
