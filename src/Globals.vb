@@ -1498,7 +1498,6 @@ Module Globals
         RadioList(23).CallBox = False
         RadioList(23).ScanChan = False
         RadioList(23).Zfixed = False
-        RadioList(23).MURS = False
         RadioList(23).NRB_Series = False
         RadioList(23).R_Series = True
         RadioList(23).MURS = False
@@ -1527,7 +1526,6 @@ Module Globals
         RadioList(41).CallBox = False
         RadioList(41).ScanChan = False
         RadioList(41).Zfixed = False
-        RadioList(41).MURS = False
         RadioList(41).NRB_Series = False
         RadioList(41).R_Series = True
         RadioList(41).MURS = False
@@ -1612,7 +1610,6 @@ Module Globals
         RadioList(27).CallBox = False
         RadioList(27).ScanChan = False
         RadioList(27).Zfixed = False
-        RadioList(27).MURS = False
         RadioList(27).NRB_Series = False
         RadioList(27).R_Series = True
         RadioList(27).MURS = False
@@ -1641,7 +1638,6 @@ Module Globals
         RadioList(44).CallBox = False
         RadioList(44).ScanChan = False
         RadioList(44).Zfixed = False
-        RadioList(44).MURS = False
         RadioList(44).NRB_Series = False
         RadioList(44).R_Series = True
         RadioList(44).MURS = False
@@ -1670,7 +1666,6 @@ Module Globals
         RadioList(25).CallBox = False
         RadioList(25).ScanChan = False
         RadioList(25).Zfixed = False
-        RadioList(25).MURS = False
         RadioList(25).NRB_Series = False
         RadioList(25).R_Series = True
         RadioList(25).MURS = False
@@ -1699,7 +1694,6 @@ Module Globals
         RadioList(43).CallBox = False
         RadioList(43).ScanChan = False
         RadioList(43).Zfixed = False
-        RadioList(43).MURS = False
         RadioList(43).NRB_Series = False
         RadioList(43).R_Series = True
         RadioList(43).MURS = False
@@ -1728,7 +1722,6 @@ Module Globals
         RadioList(28).CallBox = False
         RadioList(28).ScanChan = False
         RadioList(28).Zfixed = False
-        RadioList(28).MURS = False
         RadioList(28).NRB_Series = False
         RadioList(28).R_Series = True
         RadioList(28).MURS = False
@@ -1757,7 +1750,6 @@ Module Globals
         RadioList(51).CallBox = False
         RadioList(51).ScanChan = False
         RadioList(51).Zfixed = False
-        RadioList(51).MURS = False
         RadioList(51).NRB_Series = False
         RadioList(51).R_Series = True
         RadioList(51).MURS = False
