@@ -24,9 +24,9 @@ Module DiskLayer
     '-------------------------------------------------------------------------------
     ' Function:  writeData
     '
-    ' Purpose:   Writes data from an input buffer to the specified file.
+    ' Purpose:   Writes the file record DestRadio to the specified file.
     '
-    ' Input:     ByRef dataIn - Buffer containing data to write.
+    ' Input:     ByRef dataIn - Not read; the record written is DestRadio.
     '            ByRef path - String containing full path of output file.
     '
     ' Returns:   Boolean value indicating success or failure of operation.
@@ -87,9 +87,10 @@ Handler:
     '-------------------------------------------------------------------------------
     ' Function:  readData
     '
-    ' Purpose:   Reads radio data from specified file into an input buffer.
+    ' Purpose:   Reads radio data from specified file into SourceRadio2, then copies its
+    '            1024-byte Buf into the start of a new Comm.inbuf.
     '
-    ' Input:     ByRef dataIn - Buffer to contain data to write.
+    ' Input:     ByRef dataIn - Not read or filled; the data goes to SourceRadio2 and inbuf.
     '            ByRef path - String containing full path of input file.
     '
     ' Returns:   Boolean value indicating success or failure of operation.
@@ -137,7 +138,7 @@ Handler:
             For i = 0 To 1023
                 FW_SRC_Buf(i) = SourceRadio2.Buf(i)
             Next
-            RadioType = SourceRadio2.RadioType 'need to change to one byte
+            RadioType = SourceRadio2.RadioType
             ModelName = SourceRadio2.ModelName
             ' The name comes space-padded from a fixed-length field. Trimming lets the exact
             ' matches below succeed.
@@ -156,7 +157,6 @@ Handler:
         ' Drops the top bit, then reads the hex digits as decimal: &H92 gives &H12, then "12",
         ' then 12. Val stops at a letter, so &H1A gives 1.
         RadioType = CByte(Val(Hex(RadioType And &H7F)))
-        ' convert the model name to numeric value for radio type
 
         If MURS_Programmer = True Then
             ' Case-sensitive exact match on the trimmed name. Any other model is rejected in MURS
@@ -251,9 +251,9 @@ Handler:
     '-------------------------------------------------------------------------------
     ' Function:  readHexData
     '
-    ' Purpose:   Reads radio data from specified file into an input buffer.
+    ' Purpose:   Reads radio data from specified file into Comm.OutBuf.
     '
-    ' Input:     ByRef dataIn - Buffer to contain data to write.
+    ' Input:     ByRef dataIn - Not read or filled; the data goes to OutBuf.
     '            ByRef path - String containing full path of input file.
     '
     ' Returns:   Boolean value indicating success or failure of operation.

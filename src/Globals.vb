@@ -17,7 +17,7 @@ Module Globals
     'File Headers also include radio information which allows for a better way
     'to insure the proper radio type is being accessed.
     'It is duplicated to aid in view of source code using the older data type
-    'as well as making sure copy cpde is working properly
+    'as well as making sure copy code is working properly
     Public Structure Radio2DataType
         ''' <summary>
         ''' VBFixedString and VBFixedArray only take effect in Visual Basic file I/O (FilePut and
@@ -72,7 +72,7 @@ Module Globals
     'File Headers also include radio information which allows for a better way
     'to insure the proper radio type is being accessed.
     'It is duplicated to aid in view of source code using the older data type
-    'as well as making sure copy cpde is working properly
+    'as well as making sure copy code is working properly
 
     Public Structure RadioListItemType
         ''' <summary>
@@ -129,7 +129,7 @@ Module Globals
     Public Const RTX454 As Short = 2
     Public Const JMX444 As Short = 3
     Public Const JMX141 As Short = 4
-    Public Const SST444 As Short = 5 '  PCPS Dipslay but Working with SST444D Display
+    Public Const SST444 As Short = 5 '  PCPS Display but Working with SST444D Display
     Public Const SST444D As Short = 6
     Public Const JMX141D As Short = 7
     Public Const PBS446D As Short = 9
@@ -168,7 +168,7 @@ Module Globals
     ''' a separate numeric set: cmd_Read "*03" is not Command_Read_PM (2).
     ''' </summary>
     Public Const cmd_Write As String = "*02"
-    'cmd_Write is for writing to Program RAM while cmd_Write_Flash command is for writeing to system flash for setting PCB info.
+    'cmd_Write is for writing to Program RAM while cmd_Write_Flash command is for writing to system flash for setting PCB info.
     Public Const cmd_Read As String = "*03"
     Public Const cmd_RCD_Msg As String = "*60"
     Public Const cmd_Play_Msg As String = "*61"
@@ -209,7 +209,7 @@ Module Globals
     ''' Any code index above this one selects a DQC entry in QC_DQC_Table.
     ''' </summary>
     Public Const LAST_CTCSS_QC_CODE As Short = 51S
-    'QC 254.1() is 51 except that the subaudible decoder and encoder circuit is shuttoff
+    'QC 254.1() is 51 except that the subaudible decoder and encoder circuit is shut off
     'Global Constant Declarations
     Public Const DTMFstr As String = "0123456789ABCD"
     Public Const DTMFstr2 As String = "0123456789ABCD*#"
@@ -2635,7 +2635,7 @@ DONE:       i += 1
     Public Const EE_FINGER As Integer = 196
     Public Const EE_EEDLFW As Integer = 199
     'Scanlist data Starts at 212
-    Public Const EE_ScanListLen As Integer = 212 'EE_ScanListLen has list length value and list follows from EE_ScanList incridmental +1
+    Public Const EE_ScanListLen As Integer = 212 'EE_ScanListLen has list length value and list follows from EE_ScanList incremental +1
     ''' <summary>
     ''' The scan list occupies bytes 213 through 222, ten entries, ending where EE_Scan_ResDel
     ''' begins.
@@ -2694,7 +2694,7 @@ DONE:       i += 1
     Public Const EE_DtmfOn As Integer = 862
     Public Const EE_DtmfOff As Integer = 863
 
-    'NVM locations for EEprom debug parametrs that may change depending on system performance measurements
+    'NVM locations for EEprom debug parameters that may change depending on system performance measurements
     Public Const EE_Saved_RefFreq1 As Integer = 864
     Public Const EE_Saved_LowCallToneDev_ As Integer = 866
     Public Const EE_Saved_TX_High_Pwr As Integer = 868 '12 bits, #FFF max

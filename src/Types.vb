@@ -413,7 +413,7 @@ Module Types
         Dim ichkWide As Boolean = False, actFreq As Double, freqMHz As Double
         ' Codes of 0 or below, including the 0 strToFreq returns for an unusable entry, come back
         ' as an empty string.
-        If inFreq <= 0 Then Return ""   'Prevents exeptions
+        If inFreq <= 0 Then Return ""   'Prevents exceptions
         ichkWide = (inFreq And &H8000) <> 0
         If ichkWide Then
             actFreq = (inFreq And &H7FFF)
@@ -466,7 +466,7 @@ Module Types
     ''' Shared by every lookup in this module. RadioData.Initialize must run before its arrays are
     ''' used.
     ''' </summary>
-    Public RadioData As t_Radio   'Everything for one radio channel
+    Public RadioData As t_Radio   'Everything for one radio
 
     ''' <summary>
     ''' Packed BCD to binary, e.g. &amp;H47 gives 47. Nibbles above 9 are not rejected: &amp;H1A
