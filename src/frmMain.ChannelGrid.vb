@@ -60,7 +60,7 @@ Partial Public Class frmMain
         End If
 
         dgvChannel.RowCount = MaxChans + CtrlModf
-        SetColWidth()
+        SetRowHeaders()
         tmsTuneRadio.Enabled = True
 
         rtbNumPosns.Text = RadioData.UserPrefs.ChnlLim
@@ -134,7 +134,7 @@ NextFreq:
 #End Region
 
 #Region "DataGridView properties changed to read DataGridView by row"
-    Private Sub SetColWidth()
+    Private Sub SetRowHeaders()
         Dim j As Short = 1
         ' Headers are set before detail rows are inserted. Inserted rows get no header, and the
         ' labelled rows keep their label as they move down.
@@ -168,11 +168,11 @@ NextFreq:
         Dim SqlchStr As String = ""
         Dim ToneStr As String = ""
         Dim FreqStr As String = ""
-        Dim TempPwr As Byte
+        Dim SccByte As Byte
         Dim TempStr As String = ""
         Dim TempInt As Integer
         Dim mypwr As String = ""
-        Dim Temp As Short
+        Dim TableIndex As Short
         Dim dotstr As String = ""
         Dim ctr As Short
 
@@ -203,8 +203,8 @@ NextFreq:
             Else
                 ' Analog codes use only the low byte, converted from BCD to an index into the
                 ' receive squelch list.
-                TempPwr = TempInt And &HFF ' rxSCC
-                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(TempPwr))))
+                SccByte = TempInt And &HFF ' rxSCC
+                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(SccByte))))
             End If
             MakeConvString.Add(FreqStr)
             MakeConvString.Add(SqlchStr)
@@ -218,8 +218,8 @@ NextFreq:
                     ' digital code
                     SqlchStr = "DQC " & Strings.Right("00" & Oct(TempInt And &H1FF), 3)
                 Else
-                    TempPwr = TempInt And &HFF ' txSCC
-                    SqlchStr = CStr(frmConvChnl.cmbTxScc.Items(BcdToBin(TempPwr)))
+                    SccByte = TempInt And &HFF ' txSCC
+                    SqlchStr = CStr(frmConvChnl.cmbTxScc.Items(BcdToBin(SccByte)))
                 End If
                 MakeConvString.Add(FreqStr)
                 MakeConvString.Add(SqlchStr)
@@ -231,46 +231,46 @@ NextFreq:
             ' Using the table for freq select.
             If VHFmodel = True Then
                 'find VHF table entry
-                For Temp = 0 To Globals.VHF_Freq_Table.Count - 1
-                    ' When no entry matches, the loop ends with Temp equal to Count, which the
-                    ' next test catches.
-                    If Val(TempStr) = VHF_Freq_Table(Temp) Then
+                For TableIndex = 0 To Globals.VHF_Freq_Table.Count - 1
+                    ' When no entry matches, the loop ends with TableIndex equal to Count, which
+                    ' the next test catches.
+                    If Val(TempStr) = VHF_Freq_Table(TableIndex) Then
                         Exit For
                     End If
                 Next
-                If Temp > Globals.VHF_Freq_Table.Count - 1 Then
+                If TableIndex > Globals.VHF_Freq_Table.Count - 1 Then
                     Dim msg As String = "Programmed Table Frequency of channel "
                     msg = msg & (Index + 1).ToString() & " is out of range. Table " &
                           "frequency is being changed."
 
                     MsgBox(msg, , "Table Number Error!")
-                    Temp = 0
+                    TableIndex = 0
                     ' The first table value is written back into the channel. Its four digits are
                     ' split into two BCD bytes, so 0123 is stored as "01" and "23".
-                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(VHF_Freq_Table(Temp), "0000"), 2), Byte))
-                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(VHF_Freq_Table(Temp), "0000"), 2), Byte))
+                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(VHF_Freq_Table(TableIndex), "0000"), 2), Byte))
+                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(VHF_Freq_Table(TableIndex), "0000"), 2), Byte))
                 End If
             Else
                 'find UHF table entry
-                For Temp = 0 To UHF_Freq_Table.Count - 1
-                    If Val(TempStr) = UHF_Freq_Table(Temp) Then
+                For TableIndex = 0 To UHF_Freq_Table.Count - 1
+                    If Val(TempStr) = UHF_Freq_Table(TableIndex) Then
                         Exit For
                     End If
                 Next
-                If Temp > UHF_Freq_Table.Count - 1 Then
+                If TableIndex > UHF_Freq_Table.Count - 1 Then
                     Dim msg As String = "Programmed Table Frequency of channel "
                     msg = msg & (Index + 1).ToString() & " is out of range. Table " & "frequency is being changed."
 
 
                     MsgBox(msg, , "Table Number Error!")
-                    Temp = 0
-                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(UHF_Freq_Table(Temp), "0000"), 2), Byte))
-                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(UHF_Freq_Table(Temp), "0000"), 2), Byte))
+                    TableIndex = 0
+                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(UHF_Freq_Table(TableIndex), "0000"), 2), Byte))
+                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(UHF_Freq_Table(TableIndex), "0000"), 2), Byte))
                 End If
             End If
             ' get the table frequency
-            FreqStr = FormatFreq(RadioData.FreqTable(Temp))
-            TblNumb = dot_star_tag(RadioData.FreqTable(Temp), RadioData.BWTable(Temp), dotstr, mypwr)
+            FreqStr = FormatFreq(RadioData.FreqTable(TableIndex))
+            TblNumb = dot_star_tag(RadioData.FreqTable(TableIndex), RadioData.BWTable(TableIndex), dotstr, mypwr)
             ' Only the dotstr and mypwr outputs of dot_star_tag are kept; its return value is
             ' overwritten.
             TblNumb = dotstr + mypwr
@@ -280,8 +280,8 @@ NextFreq:
                 ' digital code
                 SqlchStr = "DQC " & Strings.Right("00" & Oct(TempInt And &H1FF), 3)
             Else
-                TempPwr = TempInt And &HFF
-                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(TempPwr))))
+                SccByte = TempInt And &HFF
+                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(SccByte))))
             End If
             MakeConvString.Add(FreqStr)
             MakeConvString.Add(SqlchStr)

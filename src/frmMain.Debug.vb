@@ -35,7 +35,7 @@ Partial Public Class frmMain
     ''' What WndProc does when the cable is pulled, to try the reconnection without unplugging.
     ''' </summary>
     Private Sub tsmTestDisconnect_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsmTestDisconnect.Click
-        FindPorts()
+        ReopenSerialPort()
         DisableMenusNoComm()
         USBComPort = 0
         SerialPort1.Close()

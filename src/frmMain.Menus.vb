@@ -455,13 +455,13 @@ Partial Public Class frmMain
 	End Sub
 	
 	Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mradioProgram.Click, AutoRead.Click, mradioTerminal.Click
-		Dim TypeMismatch As Boolean
-		Dim tmpHandle As Integer
+		Dim ModelMatches As Boolean
+		Dim IniFileNum As Integer
 		
 		Dim DecText As String = ""
 		Dim DecValue As Single, ActualFw As Single
 		Dim RcvRType As Byte
-		Dim MemMapId As Integer
+		Dim MapId As Integer
 		
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Name. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		Select Case eventSender.Name
@@ -487,18 +487,18 @@ Partial Public Class frmMain
 					Exit Sub
 				End If
 				
-				If ListenForModel(RcvRType, DecText, DecValue, MemMapId) = False Then
+				If ListenForModel(RcvRType, DecText, DecValue, MapId) = False Then
 					Beep()
 					MsgBox("Radio is not detected!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "No Radio!")
 					Me.Show()
 					EnableMenus("")
 					Exit Sub
 				Else
-					' TypeMismatch ends True only when the model the radio reports equals
+					' ModelMatches ends True only when the model the radio reports equals
 					' ModelName. False stops programming below.
-					TypeMismatch = True
+					ModelMatches = True
 					If DecText <> ModelName Then
-						TypeMismatch = False
+						ModelMatches = False
 					End If
 					
 					' Blocks programming when the radio reports a lower type code than the loaded
@@ -511,7 +511,7 @@ Partial Public Class frmMain
 						Exit Sub
 					End If
 					
-					If TypeMismatch = False Then
+					If ModelMatches = False Then
 						MsgBox("Warning! " & ModelName & " cannot be programmed into " & DecText, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "Radio Programming Error!")
 						Me.Show()
 						EnableMenus("")
@@ -519,7 +519,7 @@ Partial Public Class frmMain
 					End If
 				End If
 				
-				If ProgramRadio(RcvRType, DecText, DecValue, MemMapId) = True Then
+				If ProgramRadio(RcvRType, DecText, DecValue, MapId) = True Then
 					EnableMenus("")
 					MsgBox("Radio Programming Complete.", MsgBoxStyle.OKOnly, "Radio Programming")
 				Else
@@ -537,13 +537,13 @@ Partial Public Class frmMain
 					AutoRead.Checked = True
 					ProgCfg = 0
 				End If
-				tmpHandle = FreeFile()
-				FileOpen(tmpHandle, AppPath & "\rcps.ini", OpenMode.Binary)
+				IniFileNum = FreeFile()
+				FileOpen(IniFileNum, AppPath & "\rcps.ini", OpenMode.Binary)
 				IniData.CurrComPort = CurrComPort
 				IniData.CurrFingerCode = CurrFingerCode & ProgCfg
 				IniData.ModelName = ModelName
-				FilePut(tmpHandle, IniData)
-				FileClose(tmpHandle)
+				FilePut(IniFileNum, IniData)
+				FileClose(IniFileNum)
 			Case "mradioTerminal"
 				If mradioTerminal.Checked = True Then
 					En_Dis_Menus(True, mradioTerminal)

@@ -222,7 +222,7 @@ Partial Public Class frmMain
     End Sub
     ' set up the terminal session for the current port
     ' returns false if the port could not be reopened
-    Public Function FindPorts() As Boolean
+    Public Function ReopenSerialPort() As Boolean
         Dim r As Boolean = True
         Dim IsOpen As Boolean
         Try
@@ -257,7 +257,7 @@ Partial Public Class frmMain
     End Function
 
     Protected Overrides Sub WndProc(ByRef m As Message)
-        Static c As Boolean = True        'so we know that our listener started while doing the first sweep thru
+        Static firstDisconnect As Boolean = True        'so we know that our listener started while doing the first sweep thru
         If m.Msg = WM_DEVICECHANGE Then 'WM_DEVICECHANGE = &H219
             ' Only a WParam of 7 is handled; every other device-change code falls through to the
             ' base handler.
@@ -266,16 +266,16 @@ Partial Public Class frmMain
                     Try
                         ' Device-change messages are ignored while FindPorts3 is sweeping.
                         If Searching4Com = False Then
-                            If FindPorts() = False Then     'make a new connection
+                            If ReopenSerialPort() = False Then     'make a new connection
                                 DisableMenusNoComm()
                                 StartThread()
                                 DisableMenusNoComm()
                                 ' Cleared so the port number is looked up afresh on the next
                                 ' connection.
                                 USBComPort = 0
-                                If CBool(c) = True Then
+                                If CBool(firstDisconnect) = True Then
                                     SerialPort1.Close()     ' get rid of a jumping port situation on startup
-                                    c = False
+                                    firstDisconnect = False
                                 End If
                             End If
                         End If
@@ -349,16 +349,16 @@ Partial Public Class frmMain
                 ' Read again because more bytes may have arrived since the check above; this count
                 ' decides how much is read.
                 byteCt = SerialPort1.BytesToRead()
-                ' inBuf(byteCt) holds byteCt + 1 bytes; only the first byteCt are filled and
+                ' received(byteCt) holds byteCt + 1 bytes; only the first byteCt are filled and
                 ' shown.
-                Dim inBuf(byteCt) As Byte
-                SerialPort1.Read(inBuf, 0, byteCt)
+                Dim received(byteCt) As Byte
+                SerialPort1.Read(received, 0, byteCt)
 
                 ' Each byte becomes one character through Chr, so values above 127 follow the
                 ' current ANSI code page.
-                Echo = Chr(inBuf(0))        ' shows that something was heard
+                Echo = Chr(received(0))        ' shows that something was heard
                 For i = 1 To byteCt - 1
-                    Echo = Echo + Chr(inBuf(i))
+                    Echo = Echo + Chr(received(i))
                 Next i
                 rtbTerminal.Invoke(New Action(Of String)(AddressOf rtbTerminal.AppendText), Echo)
             End If
@@ -525,7 +525,7 @@ Partial Public Class frmMain
 
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        Dim r As Short
+        Dim Response As Short
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
             MsgBox("The Scan channel cannot be deleted.", MsgBoxStyle.OkOnly, "Delete Error!")
             ' -1 makes the range check below reject the Scan and WX rows.
@@ -542,9 +542,9 @@ Partial Public Class frmMain
             Beep()
             Exit Sub
         End If
-        r = CShort((MsgBox("Are you sure you want to delete channel " & chanselect.ToString() & "?", MsgBoxStyle.YesNo, "Delete Channel?")))
+        Response = CShort((MsgBox("Are you sure you want to delete channel " & chanselect.ToString() & "?", MsgBoxStyle.YesNo, "Delete Channel?")))
         ' 6 is the Yes button result.
-        If r = 6 Then
+        If Response = 6 Then
             ' Only the first two fields of the channel's row are zeroed; the other fields are left
             ' as they were.
             RadioData.ChanStruct(Index, 0) = 0      'clearing the parameters is good enough.

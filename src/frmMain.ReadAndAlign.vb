@@ -115,10 +115,10 @@ Partial Class frmMain
 	''' This method detects the radio and runs the dsPIC33F upgrade for it.
 	''' </summary>
 	Private Sub tsmNXDN_Firmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmNXDN_Firmware.Click
-		Dim myByte As Byte
-		Dim myfreq As Single
-		Dim myInt As Integer
-		If Not ListenForModel(myByte, ModelName, myfreq, myInt) Then
+		Dim RcvRType As Byte
+		Dim DecValue As Single
+		Dim MapId As Integer
+		If Not ListenForModel(RcvRType, ModelName, DecValue, MapId) Then
 			Beep()
 			MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
 			Me.Show()
@@ -138,9 +138,9 @@ Partial Class frmMain
 	''' This method starts a firmware upgrade from a file for a detected radio.
 	''' </summary>
 	Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmradioFirmware.Click
-		Dim myByte As Byte
-		Dim myfreq As Single
-		Dim myInt As Integer
+		Dim RcvRType As Byte
+		Dim DecValue As Single
+		Dim MapId As Integer
 		' Uploading firmware files via audio jack no longer be used to upgrade firmware for iii, v , v+, vlf, vhf, uhf+ volume 2, uhf+ volume 1, 6800, and legacy.
 		' Most of these radios require a USB cable to load firmware.
 		If ConnType = 2 Then
@@ -148,7 +148,7 @@ Partial Class frmMain
 					vbCrLf & "Please use the USB Connector for firmware upgrade.", MsgBoxStyle.Critical, "Cannot Upgrade Firmware!")
 			Exit Sub
 		End If
-		If Not ListenForModel(myByte, ModelName, myfreq, myInt) Then
+		If Not ListenForModel(RcvRType, ModelName, DecValue, MapId) Then
 			Beep()
 			MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
 			Me.Cursor = System.Windows.Forms.Cursors.Default

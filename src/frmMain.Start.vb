@@ -75,7 +75,7 @@ Partial Public Class frmMain
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
         ' The transmitter must not stay keyed.
         If tmsTuneRadio.Checked Then cmdExit_Click(cmdExit, EventArgs.Empty)
-        If Thread IsNot Nothing AndAlso Thread.IsAlive Then Thread.Abort()
+        If UsbDetectThread IsNot Nothing AndAlso UsbDetectThread.IsAlive Then UsbDetectThread.Abort()
         If SerialPort1.IsOpen Then SerialPort1.Close()
     End Sub
 
@@ -87,10 +87,10 @@ Partial Public Class frmMain
     ''' Starts listening for the USB cable on a background thread, unless a listener runs already.
     ''' </summary>
     Public Sub StartThread()
-        If Thread IsNot Nothing AndAlso Thread.IsAlive Then Exit Sub
-        Thread = New Threading.Thread(AddressOf USBDetect.FindPorts)
-        Thread.IsBackground = True
-        Thread.Start()
+        If UsbDetectThread IsNot Nothing AndAlso UsbDetectThread.IsAlive Then Exit Sub
+        UsbDetectThread = New Threading.Thread(AddressOf USBDetect.FindPorts)
+        UsbDetectThread.IsBackground = True
+        UsbDetectThread.Start()
     End Sub
 
     Private Sub USBDetect_FoundUSB() Handles USBDetect.FoundUSB

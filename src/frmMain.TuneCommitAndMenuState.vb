@@ -369,7 +369,7 @@ Partial Public Class frmMain
     Private Function CommitDTMFData() As Boolean
         CommitDTMFData = False
 
-        Dim MsecVal As Short
+        Dim Steps As Short
         Select Case NowTuning   'sanity check
             Case Is = 32 'Sidetone Level
                 If (Not CompareMinMaxRTB(rtbSidetoneLvl)) Then
@@ -398,16 +398,16 @@ Partial Public Class frmMain
         ' Converts milliseconds to 1/32-second ticks, rounded to the nearest tick and capped at
         ' 255 (about 7968 ms). Example: 500 ms gives 16 ticks; 100 ms gives 3.2, which rounds to
         ' 3.
-        MsecVal = CType(Fix(CInt(Val(rtbTwoToneEnStartDel.Text) / 1000 * 32)), Short)
-        If MsecVal > 255 Then MsecVal = 255
-        RadioData.UserPrefs.TwoToneEnStartDel = CByte(MsecVal)
+        Steps = CType(Fix(CInt(Val(rtbTwoToneEnStartDel.Text) / 1000 * 32)), Short)
+        If Steps > 255 Then Steps = 255
+        RadioData.UserPrefs.TwoToneEnStartDel = CByte(Steps)
         ' Writes back the value the radio will actually hold, so a typed 100 ms shows as 93 after
         ' saving.
         rtbTwoToneEnStartDel.Text = CStr(Int(RadioData.UserPrefs.TwoToneEnStartDel / 32 * 1000))
         rtbTwoToneEnStartDel.SelectionAlignment = HorizontalAlignment.Center
-        MsecVal = Fix(CType((Val(rtbDTMFStartDly.Text) / 1000 * 32), Short))
-        If MsecVal > 255 Then MsecVal = 255
-        RadioData.UserPrefs.DtmfDel = CByte(MsecVal)
+        Steps = Fix(CType((Val(rtbDTMFStartDly.Text) / 1000 * 32), Short))
+        If Steps > 255 Then Steps = 255
+        RadioData.UserPrefs.DtmfDel = CByte(Steps)
         ' Int returns a Double, and the string "7960" is converted to a number for the comparison.
         ' The 255-tick maximum gives Int(255 / 32 * 1000) = 7968, which is shown as 8000; 254
         ' ticks shows 7937.
@@ -416,17 +416,17 @@ Partial Public Class frmMain
         Else : rtbDTMFStartDly.Text = CStr(Int(RadioData.UserPrefs.DtmfDel / 32 * 1000))
         End If
         rtbDTMFStartDly.SelectionAlignment = HorizontalAlignment.Center
-        MsecVal = Fix(CType((Val(rtbDTMFOnTime.Text) / 1000 * 32), Short))
-        If MsecVal > 255 Then MsecVal = 255
-        RadioData.UserPrefs.DtmfOn = CByte(MsecVal)
+        Steps = Fix(CType((Val(rtbDTMFOnTime.Text) / 1000 * 32), Short))
+        If Steps > 255 Then Steps = 255
+        RadioData.UserPrefs.DtmfOn = CByte(Steps)
         If (Int(RadioData.UserPrefs.DtmfOn / 32 * 1000) > "7960") Then
             rtbDTMFOnTime.Text = "8000"
         Else : rtbDTMFOnTime.Text = CStr(Int(RadioData.UserPrefs.DtmfOn / 32 * 1000))
         End If
         rtbDTMFOnTime.SelectionAlignment = HorizontalAlignment.Center
-        MsecVal = Fix(CType((Val(rtbDTMFOffTime.Text) / 1000 * 32), Short))
-        If MsecVal > 255 Then MsecVal = 255
-        RadioData.UserPrefs.DtmfOff = CByte(MsecVal)
+        Steps = Fix(CType((Val(rtbDTMFOffTime.Text) / 1000 * 32), Short))
+        If Steps > 255 Then Steps = 255
+        RadioData.UserPrefs.DtmfOff = CByte(Steps)
         If Int(RadioData.UserPrefs.DtmfOff / 32 * 1000) > "7960" Then
             rtbDTMFOffTime.Text = "8000"
         Else : rtbDTMFOffTime.Text = CStr(Int(RadioData.UserPrefs.DtmfOff / 32 * 1000))

@@ -169,7 +169,7 @@ Partial Public Class frmMain
     '---------------------------------------
     'Declare a thread to run transmitting firmware
     '---------------------------------------
-    Private Thread As Thread
+    Private UsbDetectThread As Thread
 
     ''' <summary>
     ''' &amp;H219 is the Win32 WM_DEVICECHANGE message number. A window procedure that compares
