@@ -7,7 +7,6 @@ Partial Public Class frmMain
     Public Function LoadMainFormData() As Boolean
         Dim Index As Integer
         Dim TempLen As Short
-        Dim Temp As Boolean = False
         Dim Ret As Boolean = False
         ' Reading stays True only while cmbType's selection is changed here; it is cleared before
         ' any channel data is shown.
@@ -65,7 +64,6 @@ Partial Public Class frmMain
 
         rtbNumPosns.Text = RadioData.UserPrefs.ChnlLim
         rtbNumPosns.SelectionAlignment = HorizontalAlignment.Center
-        Dim ChnlOff As Integer = RadioData.UserPrefs.ChnlLim
 
         For ctlr = 0 To MaxChans - 1
             ' Only the first ChnlLim channels are marked "On"; the rest stay blank but are still

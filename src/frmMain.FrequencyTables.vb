@@ -1,14 +1,3 @@
-Imports System
-Imports System.IO.Ports
-Imports System.Runtime.InteropServices
-Imports System.Drawing.Printing
-Imports System.Math
-Imports System.Security.Cryptography
-Imports System.Management
-Imports Microsoft.Win32
-Imports Microsoft.VisualBasic.Logging
-Imports Microsoft.VisualBasic
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 

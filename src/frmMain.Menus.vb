@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports DRADAFEN.Types
-
 Imports VB = Microsoft.VisualBasic
 
 Partial Public Class frmMain
@@ -459,14 +457,13 @@ Partial Public Class frmMain
 		Dim IniFileNum As Integer
 		
 		Dim DecText As String = ""
-		Dim DecValue As Single, ActualFw As Single
+		Dim DecValue As Single
 		Dim RcvRType As Byte
 		Dim MapId As Integer
 		
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Name. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		Select Case eventSender.Name
 			Case "mradioProgram"
-				ActualFw = fwrev
 				' Menus stay disabled through the checks and the write. The failure paths below
 				' re-enable them.
 				DisableMenus()

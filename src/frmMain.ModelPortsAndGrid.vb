@@ -1,5 +1,4 @@
 Imports System.Management
-Imports DRADAFEN.Types
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
@@ -124,7 +123,6 @@ Partial Public Class frmMain
     Public Function CommitMainFormData() As Boolean
         Dim mf As Boolean
         ' prepare to write config data stored in the FormData structure
-        Dim trustee As Byte = 0
 
         ' Only trailing spaces are dropped; leading spaces are kept.
         RadioData.UserPrefs.EECust = RTrim(txtCustID.Text)
@@ -190,7 +188,6 @@ Partial Public Class frmMain
                 _menuEdit_0.Enabled = True
                 rtbTerminal.Visible = False
                 Me.Cursor = Cursors.Default
-            Finally
             End Try
         ElseIf lblComStatus.Text = "Connected" Then
             If Not SerialPort1.IsOpen Then
@@ -208,7 +205,6 @@ Partial Public Class frmMain
                 rtbTerminal.Visible = False
                 pnlMain.Visible = True
                 Me.Cursor = Cursors.Default
-            Finally
             End Try
         End If
 

@@ -241,12 +241,11 @@ Partial Class frmMain
 	''' </summary>
 	Private Sub Load_rtb_Helps()
 		' Help Forms
-		Dim myfont, myfont2, myfont3, myfont4, myFont5 As Drawing.Font
+		Dim myfont3, myFont5 As Drawing.Font
 		' Create rtb variable to speed access.
 		With rtbFreqHlp
 			.Clear()
 			.SelectionIndent = CInt(.SelectionHangingIndent = 0)
-			myfont = .SelectionFont
 			' Each SelectedText assignment inserts at the caret and leaves the caret after it, so
 			' the text appears in the order it is assigned. An indent or font set before an
 			' assignment applies to the text that follows.
@@ -270,7 +269,6 @@ Partial Class frmMain
 		With rtbQCDevHlp
 			.Clear()
 			.SelectionIndent = 0 : .SelectionHangingIndent = 0
-			myfont2 = .SelectionFont
 			.SelectedText = vbCr & _
 			"This radio was factory aligned for Tone Deviation and should require NO adjustment." & _
 			vbCr & vbCr
@@ -323,7 +321,6 @@ Partial Class frmMain
 		With rtbDTMFDevHelp
 			.Clear()
 			.SelectionIndent = CInt(.SelectionHangingIndent = 0)
-			myfont4 = .SelectionFont
 			.SelectionIndent = 0 : .SelectionHangingIndent = 0
 			.SelectedText = vbCr & _
 			"This radio was factory aligned for DTMF Deviation and should require NO adjustment." & _
@@ -496,11 +493,8 @@ Partial Class frmMain
 		LoadDTMFData = True
 	End Function
 	Private Function LoadPowerData() As Boolean
-		Dim resFreq As Single
 		LoadPowerData = False
 		loading = True
-		'Determine which default value were used for the Alignment.
-		resFreq = IIf(VHFmodel, 48 * 100, 32 * 100)
 		_cmdSave_5.Enabled = False 'Set the tuner buttons
 		cmdCancel_5.Enabled = False
 		_cmdTune_5.Enabled = True
