@@ -7,7 +7,6 @@ Partial Public Class frmMain
     Public Function LoadMainFormData() As Boolean
         Dim Index As Integer
         Dim TempLen As Short
-        Dim Ret As Boolean = False
         ' Reading stays True only while cmbType's selection is changed here; it is cleared before
         ' any channel data is shown.
         Reading = True
@@ -33,14 +32,13 @@ Partial Public Class frmMain
         EnableMenus("")
         pnlMain2.Visible = True
         Refresh()
-        Ret = True
         ' Every path reaches this line, so the result is always True.
-        LoadMainFormData = Ret
+        LoadMainFormData = True
     End Function
 
     Private Sub LoadChannelData()
         Dim ctlr As Integer
-        Dim CCArray As New ArrayList
+        Dim CCArray As ArrayList
         Dim Offset As Integer = 0
         Dim CtrlModf As Integer = 0
         txtCustID.Text = RadioData.UserPrefs.EECust
@@ -268,9 +266,9 @@ NextFreq:
             End If
             ' get the table frequency
             FreqStr = FormatFreq(RadioData.FreqTable(TableIndex))
-            TblNumb = dot_star_tag(RadioData.FreqTable(TableIndex), RadioData.BWTable(TableIndex), dotstr, mypwr)
+            dot_star_tag(RadioData.FreqTable(TableIndex), RadioData.BWTable(TableIndex), dotstr, mypwr)
             ' Only the dotstr and mypwr outputs of dot_star_tag are kept; its return value is
-            ' overwritten.
+            ' not used.
             TblNumb = dotstr + mypwr
             ' get rxSCC
             TempInt = (RadioData.ChanStruct(Index, 4) And &H81) * 256 + RadioData.ChanStruct(Index, 5) ' rxSCC
@@ -428,7 +426,6 @@ NextFreq:
     Public Function MakeConvScanString() As String
         ' function converts the SCAN list data to a char
         ' string for diplay purposes
-        Dim SumMsg As String
         Dim Temp2 As String = ""
         Dim Temp As Short
 
@@ -440,8 +437,7 @@ NextFreq:
             ' This drops the trailing ", ". An empty list leaves the string empty.
             Temp2 = Strings.Left(Temp2, Len(Temp2) - 2)
         End If
-        SumMsg = Temp2
-        MakeConvScanString = SumMsg
+        MakeConvScanString = Temp2
 
     End Function
 #End Region

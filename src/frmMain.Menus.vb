@@ -23,9 +23,6 @@ Partial Public Class frmMain
 	
 	Public Function OpenINI(ByVal sender As Object) As Boolean
 		Dim IniFileNum As Integer
-		Dim rtnCode As Boolean
-		
-		rtnCode = True
 		
 		If comavail = True Then
 			
@@ -70,7 +67,7 @@ Partial Public Class frmMain
 			sender.SelectedIndex = 0
 		End If
 		
-		Return rtnCode
+		Return True
 	End Function
 	
 	''' <summary>
@@ -123,7 +120,6 @@ Partial Public Class frmMain
 				CurrFingerCode = "   "
 				ModelName = "ALLARIA-141D" 'Other then valid radio type
 				
-				IniFileNum = FreeFile()
 				FileOpen(IniFileNum, MyPath & "\rcps.ini", OpenMode.Binary) 'Open INI defaults file
 				
 				IniData.CurrComPort = CurrComPort
@@ -152,10 +148,9 @@ Partial Public Class frmMain
 	End Sub
 	
 	Public Sub menuHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles menuHelp.Click
-		Dim HelpDoc As String, eMsg As String
+		Dim eMsg As String
 		Dim retval As Integer
-        HelpDoc = Application.StartupPath & "\ALLARIA-PCPS_Programmer.pdf"
-		retval = StartDoc(HelpDoc)
+		retval = StartDoc(Application.StartupPath & "\ALLARIA-PCPS_Programmer.pdf")
 		' Return values of 32 or less are failure codes and are mapped to text here. Anything
 		' above 32 counts as success and shows nothing.
 		If retval <= 32 Then

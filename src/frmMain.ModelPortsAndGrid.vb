@@ -8,7 +8,6 @@ Partial Public Class frmMain
 
     Public Function ModelProperties() As Boolean
         ' radio model properties
-        Dim mymodel As Boolean = True
 
         VHFmodel = IIf(RadioList(SearchResult).Band = 1, True, False)
         BaseStation = RadioList(SearchResult).Base
@@ -106,8 +105,8 @@ Partial Public Class frmMain
         'initialize frequency table
         Init_Freq_Table_NB2()
 
-        ' Always True; nothing in this function sets it False.
-        Return mymodel
+        ' Always True; nothing in this function returns False.
+        Return True
 
     End Function
 
@@ -121,7 +120,6 @@ Partial Public Class frmMain
 
 
     Public Function CommitMainFormData() As Boolean
-        Dim mf As Boolean
         ' prepare to write config data stored in the FormData structure
 
         ' Only trailing spaces are dropped; leading spaces are kept.
@@ -137,9 +135,7 @@ Partial Public Class frmMain
             Return False
         End Try
 
-        mf = True
-
-        Return mf
+        Return True
 
     End Function
     Private Sub LoadToolTips()
@@ -219,7 +215,6 @@ Partial Public Class frmMain
     ' set up the terminal session for the current port
     ' returns false if the port could not be reopened
     Public Function ReopenSerialPort() As Boolean
-        Dim r As Boolean = True
         Dim IsOpen As Boolean
         Try
             ' If IsOpen throws, IsOpen stays False and the port is treated as closed.
@@ -248,7 +243,7 @@ Partial Public Class frmMain
                 StartThread()
             End If
         End If
-        Return r
+        Return True
 
     End Function
 

@@ -10,7 +10,6 @@ Partial Class frmMain
 		Dim retCode As Integer
 		Dim Msg As Integer
 		Dim myExe As String
-		Dim myExeExists As Boolean
 		Dim Radio9xx As Byte
 		Dim whichProg As Short
 		'Check to see if the radio can be read by using the KPT programmer.
@@ -28,10 +27,8 @@ Partial Class frmMain
 			Exit Sub
 		End If
 		'Find out what radio is connected.
-		Dim Temp As String = "*07"
-		Dim templen As Integer = 8
 		' The model is taken from characters 3 and 4 of the reply in Echo.
-		SendCommandToRadio(Temp, templen, Echo, 6)
+		SendCommandToRadio("*07", 8, Echo, 6)
 		whichProg = CShort(Types.str2num(Mid(Echo, 3, 2)))
 		' This default holds for every model except &H52, the only branch that overrides it, so it
 		' must be set before the If.
@@ -79,8 +76,7 @@ Partial Class frmMain
 						System.Windows.Forms.Application.DoEvents()
 					End Try
 					myExe = MyPath2 & "\RALREDOR D-Series Programmer.exe"
-					myExeExists = System.IO.File.Exists(myExe)
-					If myExeExists Then
+					If System.IO.File.Exists(myExe) Then
 						' Shell returns a non-zero process ID when it starts the program. A
 						' missing file is mapped to 0 so that both failures take the "not found"
 						' path below.
@@ -94,7 +90,7 @@ Partial Class frmMain
 						'Terminate the D-Series Programmer because the RPT-PCPS-9.7 is now open.
 						End
 					Else
-						Msg = MsgBox("The programmer is trying to start the RPT-PCPS-9.7 programmer. The programmer is not found.", MsgBoxStyle.OkCancel, "Application Error")
+						MsgBox("The programmer is trying to start the RPT-PCPS-9.7 programmer. The programmer is not found.", MsgBoxStyle.OkCancel, "Application Error")
 						Me.BringToFront()
 						ResetStatusBar()
 						Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -607,16 +603,12 @@ Partial Class frmMain
 	''' This method leaves the alignment screens and returns to the edit view.
 	''' </summary>
 	Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
-		Dim Temp As String
-		Dim templen As Integer
 		' Any tuning in progress is cancelled before transmit is stopped and "*00" is sent. Both
 		' of those steps happen only when the status label reads exactly "Connected".
 		cmdCancel_Click(sender, e)
 		If Me.lblComStatus.Text = "Connected" Then
 			DeactivateRadioTx()
-			Temp = "*00"
-			templen = 0
-			SendCommandToRadio(Temp, templen, Echo, 6)
+			SendCommandToRadio("*00", 0, Echo, 6)
 		End If
 		' While frmConvChnl is shown, exit only beeps and the form stays on the alignment screens.
 		If My.Forms.frmConvChnl.Visible = True Then

@@ -510,13 +510,11 @@ Partial Public Class frmMain
             Cursor = Cursors.Default
             Exit Sub
         Else
-            Dim TXString As String
             SendInitRadio(11)
             TuningComm.ActivateRadioTx()
-            TXString = "*14"
             ' Unlike TuneFreq, no starting value is sent here. The radio first receives a value on
             ' a slider move that passes the every-other gate in hsbAdjust_Scroll.
-            SendCommandToRadio(TXString, 6, Echo, 1)
+            SendCommandToRadio("*14", 6, Echo, 1)
             _cmdSave_3.Enabled = True
             cmdCancel_3.Enabled = True
             _cmdTune_3.Enabled = False

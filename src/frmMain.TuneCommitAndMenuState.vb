@@ -2,8 +2,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     Private Sub TuneVoice()
-        Dim SendString, Tone1 As String
-        Dim NumberOfBytes As Integer
+        Dim SendString As String
 
         ' All options are locked and only the checked one is re-enabled, so the selection cannot
         ' change while the radio transmits.
@@ -68,9 +67,7 @@ Partial Public Class frmMain
 
         ' Both digital modes send *53 before the *13 tuning command.
         If NowTuning = 14 Or NowTuning = 15 Then
-            Tone1 = "*53"
-            NumberOfBytes = 6
-            SendCommandToRadio(Tone1, NumberOfBytes, Echo, 1)
+            SendCommandToRadio("*53", 6, Echo, 1)
         End If
         SendCommandToRadio(SendString, 6, Echo, 2)
         _cmdSave_4.Enabled = True
@@ -178,8 +175,7 @@ Partial Public Class frmMain
                 SendInitRadio(11)
                 ActivateRadioTx()
                 ' Sent before *13 for both two-tone deviations.
-                Dim DTMFData = "*820A00"
-                SendCommandToRadio(DTMFData, 4, Echo, 2)
+                SendCommandToRadio("*820A00", 4, Echo, 2)
                 Dim SendString = "*13"
                 SendCommandToRadio(SendString, 6, Echo, 2)
                 Me._cmdTune_7.Enabled = False
