@@ -120,7 +120,7 @@ NextFreq:
                 If WXIndex < 7 Then
                     Me.dgvChannel.Rows(11 + Offset).Cells(1).Value = frmPersonality.cmbWxFreq.Items.Item(BcdToBin(CType(WXIndex, Byte)))
                 Else
-                    Me.dgvChannel.Rows(11 + Offset).Cells(1).Value = frmPersonality.cmbWxFreq.Items.Item(BcdToBin(CType(7, Byte)))
+                    Me.dgvChannel.Rows(11 + Offset).Cells(1).Value = frmPersonality.cmbWxFreq.Items.Item(BcdToBin(7))
                 End If
             End If
         End If
@@ -200,7 +200,7 @@ NextFreq:
                 ' Analog codes use only the low byte, converted from BCD to an index into the
                 ' receive squelch list.
                 SccByte = TempInt And &HFF ' rxSCC
-                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(SccByte))))
+                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(BcdToBin(SccByte)))
             End If
             MakeConvString.Add(FreqStr)
             MakeConvString.Add(SqlchStr)
@@ -277,7 +277,7 @@ NextFreq:
                 SqlchStr = "DQC " & Strings.Right("00" & Oct(TempInt And &H1FF), 3)
             Else
                 SccByte = TempInt And &HFF
-                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(SccByte))))
+                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(BcdToBin(SccByte)))
             End If
             MakeConvString.Add(FreqStr)
             MakeConvString.Add(SqlchStr)

@@ -33,7 +33,7 @@ Partial Public Class frmMain
 				CurrComPort = CShort(IniData.CurrComPort)
 				CurrFingerCode = RTrim(IniData.CurrFingerCode)
 				ModelName = RTrim(IniData.ModelName)
-				ComSpeed = CInt(RTrim(IniData.ComSpeed))
+				ComSpeed = IniData.ComSpeed
 				iniCfg1 = IniData.iniCfg1
 				iniCfg2 = IniData.iniCfg2
 				FileClose(IniFileNum)
@@ -274,7 +274,7 @@ Partial Public Class frmMain
 					Exit Sub
 				End If
 				
-				EnableMenus((eventSender.Name))
+				EnableMenus(eventSender.Name)
 
 			Case "mfileSave"
 				If CommitMainFormData() = True Then

@@ -9,7 +9,7 @@ Partial Public Class frmMain
     Public Function ModelProperties() As Boolean
         ' radio model properties
 
-        VHFmodel = IIf(RadioList(SearchResult).Band = 1, True, False)
+        VHFmodel = RadioList(SearchResult).Band = VHF_BAND
         BaseStation = RadioList(SearchResult).Base
         CallBox = RadioList(SearchResult).CallBox
         RadioType = RadioList(SearchResult).RadioType
@@ -264,7 +264,7 @@ Partial Public Class frmMain
                                 ' Cleared so the port number is looked up afresh on the next
                                 ' connection.
                                 USBComPort = 0
-                                If CBool(firstDisconnect) = True Then
+                                If firstDisconnect Then
                                     SerialPort1.Close()     ' get rid of a jumping port situation on startup
                                     firstDisconnect = False
                                 End If
@@ -533,7 +533,7 @@ Partial Public Class frmMain
             Beep()
             Exit Sub
         End If
-        Response = CShort((MsgBox("Are you sure you want to delete channel " & chanselect.ToString() & "?", MsgBoxStyle.YesNo, "Delete Channel?")))
+        Response = CShort(MsgBox("Are you sure you want to delete channel " & chanselect.ToString() & "?", MsgBoxStyle.YesNo, "Delete Channel?"))
         ' 6 is the Yes button result.
         If Response = 6 Then
             ' Only the first two fields of the channel's row are zeroed; the other fields are left

@@ -409,10 +409,10 @@ Partial Public Class frmMain
         ' Only every other event that gets past InProcess reaches the radio. In a run of four
         ' events, the first and third are sent and the second and fourth only update the text.
         If BusyScrolling = 0 Then
-            BusyScrolling += CByte(1)
+            BusyScrolling += 1
             SendDatatoRadio(FormattedString)
         Else
-            BusyScrolling = CByte(0)
+            BusyScrolling = 0
         End If
         InProcess = False
         Cursor = Cursors.Default

@@ -394,14 +394,14 @@ Partial Public Class frmMain
         ' Converts milliseconds to 1/32-second ticks, rounded to the nearest tick and capped at
         ' 255 (about 7968 ms). Example: 500 ms gives 16 ticks; 100 ms gives 3.2, which rounds to
         ' 3.
-        Steps = CType(Fix(CInt(Val(rtbTwoToneEnStartDel.Text) / 1000 * 32)), Short)
+        Steps = CType(CInt(Val(rtbTwoToneEnStartDel.Text) / 1000 * 32), Short)
         If Steps > 255 Then Steps = 255
         RadioData.UserPrefs.TwoToneEnStartDel = CByte(Steps)
         ' Writes back the value the radio will actually hold, so a typed 100 ms shows as 93 after
         ' saving.
         rtbTwoToneEnStartDel.Text = CStr(Int(RadioData.UserPrefs.TwoToneEnStartDel / 32 * 1000))
         rtbTwoToneEnStartDel.SelectionAlignment = HorizontalAlignment.Center
-        Steps = Fix(CType((Val(rtbDTMFStartDly.Text) / 1000 * 32), Short))
+        Steps = CType((Val(rtbDTMFStartDly.Text) / 1000 * 32), Short)
         If Steps > 255 Then Steps = 255
         RadioData.UserPrefs.DtmfDel = CByte(Steps)
         ' Int returns a Double, and the string "7960" is converted to a number for the comparison.
@@ -412,7 +412,7 @@ Partial Public Class frmMain
         Else : rtbDTMFStartDly.Text = CStr(Int(RadioData.UserPrefs.DtmfDel / 32 * 1000))
         End If
         rtbDTMFStartDly.SelectionAlignment = HorizontalAlignment.Center
-        Steps = Fix(CType((Val(rtbDTMFOnTime.Text) / 1000 * 32), Short))
+        Steps = CType((Val(rtbDTMFOnTime.Text) / 1000 * 32), Short)
         If Steps > 255 Then Steps = 255
         RadioData.UserPrefs.DtmfOn = CByte(Steps)
         If (Int(RadioData.UserPrefs.DtmfOn / 32 * 1000) > "7960") Then
@@ -420,7 +420,7 @@ Partial Public Class frmMain
         Else : rtbDTMFOnTime.Text = CStr(Int(RadioData.UserPrefs.DtmfOn / 32 * 1000))
         End If
         rtbDTMFOnTime.SelectionAlignment = HorizontalAlignment.Center
-        Steps = Fix(CType((Val(rtbDTMFOffTime.Text) / 1000 * 32), Short))
+        Steps = CType((Val(rtbDTMFOffTime.Text) / 1000 * 32), Short)
         If Steps > 255 Then Steps = 255
         RadioData.UserPrefs.DtmfOff = CByte(Steps)
         If Int(RadioData.UserPrefs.DtmfOff / 32 * 1000) > "7960" Then
