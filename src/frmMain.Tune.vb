@@ -507,7 +507,6 @@ Partial Public Class frmMain
             lblSelect.Enabled = True
             cmdReset.Enabled = True
             cmdReset.BringToFront()
-            Cursor = Cursors.Default
             Exit Sub
         Else
             SendInitRadio(11)
@@ -519,7 +518,6 @@ Partial Public Class frmMain
             cmdCancel_3.Enabled = True
             _cmdTune_3.Enabled = False
             If _hsbAdjust_3.Minimum <= OldValue And _hsbAdjust_3.Maximum >= OldValue Then
-                _hsbAdjust_3.Value = CInt(OldValue)
                 _hsbAdjust_3.Value = CInt(OldValue)
             Else
                 ' Falls back to the slider midpoint and shows it, so the text box and slider agree
