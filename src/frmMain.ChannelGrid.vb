@@ -444,28 +444,27 @@ NextFreq:
 
 #Region "Enable/Disable Menu Events when keys pressed in main CPS"
     Private Sub frmMain_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        ' Key values: 112 is F1, 115 is F4, 9 is Tab, 27 is Esc, 85 is U and 84 is T.
-        If e.KeyValue = 112 Then
+        If e.KeyValue = Keys.F1 Then
             ' F1 key help
             menuHelp.PerformClick()
-        ElseIf e.Alt And e.KeyCode = 115 Then
+        ElseIf e.Alt And e.KeyCode = Keys.F4 Then
             Close() ' terminate program when Alt-F4 is pressed
-        ElseIf e.Control And e.KeyValue = 65536 And e.KeyValue = 9 And (_menuEdit_0.Enabled = False) Then
+        ElseIf e.Control And e.KeyValue = 65536 And e.KeyValue = Keys.Tab And (_menuEdit_0.Enabled = False) Then
             Exit Sub
-        ElseIf e.Control And e.Shift And e.KeyCode = 9 Then
+        ElseIf e.Control And e.Shift And e.KeyCode = Keys.Tab Then
             ' ctrl+shift+tab: go to terminal mode
             If pnlTune.Visible = False Then
                 mRadio_Click(mradioTerminal, New System.EventArgs)
             End If
-        ElseIf e.KeyValue = 27 Then
+        ElseIf e.KeyValue = Keys.Escape Then
             ' handle ESC Key (terminal mode is disabled when ESC pressed)
             If mradioTerminal.Checked Then
                 mRadio_Click(mradioTerminal, New System.EventArgs)
             End If
-        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = 85) Then
+        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = Keys.U) Then
             Refresh()
             tsmradioFirmware_Click(sender, New System.EventArgs)
-        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = 84) Then
+        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = Keys.T) Then
             Refresh()
             mEdit_Click(tmsTuneRadio, New System.EventArgs)
         Else

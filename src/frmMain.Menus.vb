@@ -155,29 +155,29 @@ Partial Public Class frmMain
 		' above 32 counts as success and shows nothing.
 		If retval <= 32 Then
 			Select Case retval
-				Case 2
+				Case SE_ERR_FNF
 					eMsg = "File not found"
-				Case 3
+				Case SE_ERR_PNF
 					eMsg = "Path not found"
-				Case 5
+				Case SE_ERR_ACCESSDENIED
 					eMsg = "Access denied"
-				Case 8
+				Case SE_ERR_OOM
 					eMsg = "Out of memory"
-				Case 32
+				Case SE_ERR_DLLNOTFOUND
 					eMsg = "DLL not found"
-				Case 26
+				Case SE_ERR_SHARE
 					eMsg = "A sharing violation occurred"
-				Case 27
+				Case SE_ERR_ASSOCINCOMPLETE
 					eMsg = "Incomplete or invalid file association"
-				Case 28
+				Case SE_ERR_DDETIMEOUT
 					eMsg = "DDE Time out"
-				Case 29
+				Case SE_ERR_DDEFAIL
 					eMsg = "DDE transaction failed"
-				Case 30
+				Case SE_ERR_DDEBUSY
 					eMsg = "DDE busy"
-				Case 31
+				Case SE_ERR_NOASSOC
 					eMsg = "No association for file extension"
-				Case 11
+				Case ERROR_BAD_FORMAT
 					eMsg = "Invalid EXE file or error in EXE image"
 				Case Else
 					eMsg = "Unknown error"
@@ -332,7 +332,7 @@ Partial Public Class frmMain
 					'TUNERADIO
 					If ListenForModel(RcvRType, DecText, DecValue, MemMapId) = False Then
 						Beep()
-						MsgBox("Radio is not detected or is busy! Please wait" & Chr(13) & Chr(10) & "before trying again.", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "No Radio!")
+						MsgBox("Radio is not detected or is busy! Please wait" & vbCrLf & "before trying again.", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "No Radio!")
 						Me.Show()
 						Exit Sub
 					Else
@@ -494,9 +494,9 @@ Partial Public Class frmMain
 					End If
 					
 					' Blocks programming when the radio reports a lower type code than the loaded
-					' data, unless the radio reports &H25 or the loaded type is &H34. Either
-					' exemption lets the write go ahead.
-					If RcvRType < RadioType And Not (RcvRType = &H25S) And Not (RadioType = &H34S) Then
+					' data, unless the radio reports ALLARIA_PBS_37 or the loaded type is
+					' ALLARIA_PBS_52. Either exemption lets the write go ahead.
+					If RcvRType < RadioType And Not (RcvRType = ALLARIA_PBS_37) And Not (RadioType = ALLARIA_PBS_52) Then
 						MsgBox("Warning! Firmware Version " & RadioType & " cannot be programmed into a radio with version " & RcvRType & " Firmware.", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "Radio Programming Error!")
 						Me.Show()
 						EnableMenus("")

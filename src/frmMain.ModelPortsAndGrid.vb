@@ -167,7 +167,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub rtbTerminal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTerminal.KeyPress
         ' Tab is swallowed so it is neither sent to the radio nor moves focus out of the terminal.
-        If e.KeyChar = Chr(9) Then          'tab
+        If e.KeyChar = ControlChars.Tab Then          'tab
             e.Handled = True
         ElseIf ConnType = 2 Then                'BSR
             If Not SerialPort1.IsOpen Then
@@ -206,7 +206,7 @@ Partial Public Class frmMain
 
         ' Clears the key so nothing is typed into rtbTerminal locally; text only appears there
         ' when the radio echoes it back through DataReceived.
-        e.KeyChar = Chr(0)
+        e.KeyChar = ControlChars.NullChar
     End Sub
 
     Private Sub rtb_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -534,8 +534,7 @@ Partial Public Class frmMain
             Exit Sub
         End If
         Response = CShort(MsgBox("Are you sure you want to delete channel " & chanselect.ToString() & "?", MsgBoxStyle.YesNo, "Delete Channel?"))
-        ' 6 is the Yes button result.
-        If Response = 6 Then
+        If Response = MsgBoxResult.Yes Then
             ' Only the first two fields of the channel's row are zeroed; the other fields are left
             ' as they were.
             RadioData.ChanStruct(Index, 0) = 0      'clearing the parameters is good enough.

@@ -35,7 +35,7 @@ Partial Class frmMain
 		Start_of_App = 32768
 		If (whichProg = 10) Then
 			' Reply 10 is replaced by &HB7 so that, after the mask and decimal reading below, it
-			' lands on Case &H25 and is read here.
+			' lands on Case ALLARIA_PBS_37 and is read here.
 			whichProg = &HB7
 			KL25Processor = True
 			CY8C6Processor = False
@@ -47,13 +47,13 @@ Partial Class frmMain
 			KL25Processor = False
 			CY8C6Processor = False
 		End If
-		' The model byte's hex digits are read back as a decimal number, which is why the Case
-		' values are written in hex. For example, &HB7 And &H7F is &H37, Hex gives "37", and Val
-		' gives 37, which is &H25. Likewise &H52 reads as 52, which is &H34. Val stops at the
-		' first non-digit, so a byte such as &H3A reads as 3.
+		' The model byte's hex digits are read back as a decimal number. For example, &HB7 And
+		' &H7F is &H37, Hex gives "37", and Val gives 37, which is ALLARIA_PBS_37. Likewise &H52
+		' reads as 52, which is ALLARIA_PBS_52. Val stops at the first non-digit, so a byte such as
+		' &H3A reads as 3.
 		Radio9xx = Val(Hex(whichProg And &H7F)) '' mask off the BPE bit (bit 7) we only care about the Model Number
 		Select Case Radio9xx
-			Case &H25, &H34
+			Case ALLARIA_PBS_37, ALLARIA_PBS_52
 				' The connected radio's model is known from here on.
 				WaitForModel = False
 				ReadRadio()
