@@ -180,7 +180,7 @@ NextFreq:
 
         TblNumb = "None"
 
-        ' get the CTCSS frequency
+        ' get the receive frequency bytes
         TempStr = Format(BcdToBin(RadioData.ChanStruct(Index, 0)), "00") &
                   Format(BcdToBin(RadioData.ChanStruct(Index, 1)), "00")
         ' A leading digit of zero in the two BCD-decoded bytes selects a frequency-table entry.
@@ -425,7 +425,7 @@ NextFreq:
     End Function
     Public Function MakeConvScanString() As String
         ' function converts the SCAN list data to a char
-        ' string for diplay purposes
+        ' string for display purposes
         Dim Temp2 As String = ""
         Dim Temp As Short
 

@@ -244,7 +244,7 @@ Partial Public Class frmMain
     Private Function Init_Channels() As Boolean
 
         '// **************************************************************************************************
-        '// ** DEFAULT FREQUENCY TABLE DEFINITION
+        '// ** LOAD THE MODEL'S DEFAULT DATA FILE
         '// **************************************************************************************************
 
         If Not readData(RadioData, Application.StartupPath & "\" & RTrim(RadioList(SearchResult).DefNamePref) & "_default.rdf") Then

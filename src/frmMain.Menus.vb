@@ -118,7 +118,7 @@ Partial Public Class frmMain
 				' 12.
 				CurrComPort = CShort(Mid(cbComPorts.Items(cbComPorts.SelectedIndex).ToString, 5))
 				CurrFingerCode = "   "
-				ModelName = "ALLARIA-141D" 'Other then valid radio type
+				ModelName = "ALLARIA-141D" 'Other than valid radio type
 				
 				FileOpen(IniFileNum, MyPath & "\rcps.ini", OpenMode.Binary) 'Open INI defaults file
 				

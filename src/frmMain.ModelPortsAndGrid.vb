@@ -210,7 +210,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub rtb_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
-        sender.Focus()      'enables us to work without the need for clicking it's parent first
+        sender.Focus()      'enables us to work without the need for clicking its parent first
     End Sub
     ' set up the terminal session for the current port
     ' returns false if the port could not be reopened
@@ -231,7 +231,7 @@ Partial Public Class frmMain
                 Return False
             End Try
             Try
-                SerialPort1.Open()    'reopen it to "clean" it, thus letting use go back onto com port again
+                SerialPort1.Open()    'reopen it to "clean" it, thus letting us go back onto com port again
             Catch ex As Exception
                 Return False
             End Try
@@ -255,7 +255,7 @@ Partial Public Class frmMain
             Select Case m.WParam  'W is 7 when disconnecting, when connecting it is 6
                 Case 7
                     Try
-                        ' Device-change messages are ignored while FindPorts3 is sweeping.
+                        ' Device-change messages are ignored while DetectUSB's search is sweeping.
                         If Searching4Com = False Then
                             If ReopenSerialPort() = False Then     'make a new connection
                                 DisableMenusNoComm()

@@ -1,6 +1,5 @@
 Partial Class frmMain
 	Inherits System.Windows.Forms.Form
-#Region "Windows Form Designer generated code "
 	''' <summary>
 	''' This method pings the radio, asks for its model, sets the processor flags, and then reads
 	''' the radio, hands it to the other programmer, or rejects it.
@@ -213,12 +212,12 @@ Partial Class frmMain
 		rtbDigFreqAdj.Visible = False
 		rbDigFreqAdj.Visible = False
 		_OptSelect_1.Text = "Frequency Adjustment"
+		' Set a Flag that we are loading data...
+		' This is used below by the Change events.
 		' LoadPowerData clears this flag itself when it finishes, so any load placed after it runs
 		' with loading already False.
 		loading = True
 		cmdDTMF.Visible = True
-		' Set a Flag that we are loading data...
-		' This is used below by the Change events.
 		LoadCommonData()
 		LoadFreqData()
 		LoadToneData()
@@ -512,7 +511,7 @@ Partial Class frmMain
 	''' updates the frequency text to match.
 	''' </summary>
 	Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFreq.Click, cmdTone.Click, cmdDev.Click, cmdDTMF.Click, cmdPower.Click
-		' Step 1. Set all panels to disabled
+		' Set all panels to disabled
 		pnlFreq.Enabled = False
 		pnlTone.Enabled = False
 		pnlDev.Enabled = False
@@ -577,7 +576,7 @@ Partial Class frmMain
 	''' </summary>
 	Public Sub SetAlignFreqText(ByVal sender As Object)
 		' Set text depending on the sender
-		' Step 1. Take care of the lows/highs
+		' Take care of the lows/highs
 		Select Case sender.text
 			Case Is = "&Power"
 				' On the Power panel, only options 20 and 21 use the low alignment frequency.
@@ -618,5 +617,4 @@ Partial Class frmMain
 			mEdit_Click(tmsTuneRadio, New System.EventArgs())
 		End If
 	End Sub
-#End Region
 End Class

@@ -164,7 +164,7 @@ Partial Public Class frmMain
     Private Declare Function GetDesktopWindow Lib "user32" () As Integer
 
     '---------------------------------------
-    'Declare a thread to run transmitting firmware
+    'The thread that runs USBDetect.FindPorts, waiting for the USB cable
     '---------------------------------------
     Private UsbDetectThread As Thread
 
