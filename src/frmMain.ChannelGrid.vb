@@ -7,8 +7,6 @@ Partial Public Class frmMain
     Public Function LoadMainFormData() As Boolean
         Dim Index As Integer
         Dim TempLen As Short
-        Dim Temp As Boolean = False
-        Dim Ret As Boolean = False
         ' Reading stays True only while cmbType's selection is changed here; it is cleared before
         ' any channel data is shown.
         Reading = True
@@ -34,14 +32,13 @@ Partial Public Class frmMain
         EnableMenus("")
         pnlMain2.Visible = True
         Refresh()
-        Ret = True
         ' Every path reaches this line, so the result is always True.
-        LoadMainFormData = Ret
+        LoadMainFormData = True
     End Function
 
     Private Sub LoadChannelData()
         Dim ctlr As Integer
-        Dim CCArray As New ArrayList
+        Dim CCArray As ArrayList
         Dim Offset As Integer = 0
         Dim CtrlModf As Integer = 0
         txtCustID.Text = RadioData.UserPrefs.EECust
@@ -60,12 +57,11 @@ Partial Public Class frmMain
         End If
 
         dgvChannel.RowCount = MaxChans + CtrlModf
-        SetColWidth()
+        SetRowHeaders()
         tmsTuneRadio.Enabled = True
 
         rtbNumPosns.Text = RadioData.UserPrefs.ChnlLim
         rtbNumPosns.SelectionAlignment = HorizontalAlignment.Center
-        Dim ChnlOff As Integer = RadioData.UserPrefs.ChnlLim
 
         For ctlr = 0 To MaxChans - 1
             ' Only the first ChnlLim channels are marked "On"; the rest stay blank but are still
@@ -124,7 +120,7 @@ NextFreq:
                 If WXIndex < 7 Then
                     Me.dgvChannel.Rows(11 + Offset).Cells(1).Value = frmPersonality.cmbWxFreq.Items.Item(BcdToBin(CType(WXIndex, Byte)))
                 Else
-                    Me.dgvChannel.Rows(11 + Offset).Cells(1).Value = frmPersonality.cmbWxFreq.Items.Item(BcdToBin(CType(7, Byte)))
+                    Me.dgvChannel.Rows(11 + Offset).Cells(1).Value = frmPersonality.cmbWxFreq.Items.Item(BcdToBin(7))
                 End If
             End If
         End If
@@ -134,7 +130,7 @@ NextFreq:
 #End Region
 
 #Region "DataGridView properties changed to read DataGridView by row"
-    Private Sub SetColWidth()
+    Private Sub SetRowHeaders()
         Dim j As Short = 1
         ' Headers are set before detail rows are inserted. Inserted rows get no header, and the
         ' labelled rows keep their label as they move down.
@@ -168,11 +164,11 @@ NextFreq:
         Dim SqlchStr As String = ""
         Dim ToneStr As String = ""
         Dim FreqStr As String = ""
-        Dim TempPwr As Byte
+        Dim SccByte As Byte
         Dim TempStr As String = ""
         Dim TempInt As Integer
         Dim mypwr As String = ""
-        Dim Temp As Short
+        Dim TableIndex As Short
         Dim dotstr As String = ""
         Dim ctr As Short
 
@@ -184,7 +180,7 @@ NextFreq:
 
         TblNumb = "None"
 
-        ' get the CTCSS frequency
+        ' get the receive frequency bytes
         TempStr = Format(BcdToBin(RadioData.ChanStruct(Index, 0)), "00") &
                   Format(BcdToBin(RadioData.ChanStruct(Index, 1)), "00")
         ' A leading digit of zero in the two BCD-decoded bytes selects a frequency-table entry.
@@ -203,8 +199,8 @@ NextFreq:
             Else
                 ' Analog codes use only the low byte, converted from BCD to an index into the
                 ' receive squelch list.
-                TempPwr = TempInt And &HFF ' rxSCC
-                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(TempPwr))))
+                SccByte = TempInt And &HFF ' rxSCC
+                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(BcdToBin(SccByte)))
             End If
             MakeConvString.Add(FreqStr)
             MakeConvString.Add(SqlchStr)
@@ -218,8 +214,8 @@ NextFreq:
                     ' digital code
                     SqlchStr = "DQC " & Strings.Right("00" & Oct(TempInt And &H1FF), 3)
                 Else
-                    TempPwr = TempInt And &HFF ' txSCC
-                    SqlchStr = CStr(frmConvChnl.cmbTxScc.Items(BcdToBin(TempPwr)))
+                    SccByte = TempInt And &HFF ' txSCC
+                    SqlchStr = CStr(frmConvChnl.cmbTxScc.Items(BcdToBin(SccByte)))
                 End If
                 MakeConvString.Add(FreqStr)
                 MakeConvString.Add(SqlchStr)
@@ -231,48 +227,48 @@ NextFreq:
             ' Using the table for freq select.
             If VHFmodel = True Then
                 'find VHF table entry
-                For Temp = 0 To Globals.VHF_Freq_Table.Count - 1
-                    ' When no entry matches, the loop ends with Temp equal to Count, which the
-                    ' next test catches.
-                    If Val(TempStr) = VHF_Freq_Table(Temp) Then
+                For TableIndex = 0 To Globals.VHF_Freq_Table.Count - 1
+                    ' When no entry matches, the loop ends with TableIndex equal to Count, which
+                    ' the next test catches.
+                    If Val(TempStr) = VHF_Freq_Table(TableIndex) Then
                         Exit For
                     End If
                 Next
-                If Temp > Globals.VHF_Freq_Table.Count - 1 Then
+                If TableIndex > Globals.VHF_Freq_Table.Count - 1 Then
                     Dim msg As String = "Programmed Table Frequency of channel "
                     msg = msg & (Index + 1).ToString() & " is out of range. Table " &
                           "frequency is being changed."
 
                     MsgBox(msg, , "Table Number Error!")
-                    Temp = 0
+                    TableIndex = 0
                     ' The first table value is written back into the channel. Its four digits are
                     ' split into two BCD bytes, so 0123 is stored as "01" and "23".
-                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(VHF_Freq_Table(Temp), "0000"), 2), Byte))
-                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(VHF_Freq_Table(Temp), "0000"), 2), Byte))
+                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(VHF_Freq_Table(TableIndex), "0000"), 2), Byte))
+                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(VHF_Freq_Table(TableIndex), "0000"), 2), Byte))
                 End If
             Else
                 'find UHF table entry
-                For Temp = 0 To UHF_Freq_Table.Count - 1
-                    If Val(TempStr) = UHF_Freq_Table(Temp) Then
+                For TableIndex = 0 To UHF_Freq_Table.Count - 1
+                    If Val(TempStr) = UHF_Freq_Table(TableIndex) Then
                         Exit For
                     End If
                 Next
-                If Temp > UHF_Freq_Table.Count - 1 Then
+                If TableIndex > UHF_Freq_Table.Count - 1 Then
                     Dim msg As String = "Programmed Table Frequency of channel "
                     msg = msg & (Index + 1).ToString() & " is out of range. Table " & "frequency is being changed."
 
 
                     MsgBox(msg, , "Table Number Error!")
-                    Temp = 0
-                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(UHF_Freq_Table(Temp), "0000"), 2), Byte))
-                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(UHF_Freq_Table(Temp), "0000"), 2), Byte))
+                    TableIndex = 0
+                    RadioData.ChanStruct(Index, 0) = BinToBcd(CType(Strings.Left(Format(UHF_Freq_Table(TableIndex), "0000"), 2), Byte))
+                    RadioData.ChanStruct(Index, 1) = BinToBcd(CType(Strings.Right(Format(UHF_Freq_Table(TableIndex), "0000"), 2), Byte))
                 End If
             End If
             ' get the table frequency
-            FreqStr = FormatFreq(RadioData.FreqTable(Temp))
-            TblNumb = dot_star_tag(RadioData.FreqTable(Temp), RadioData.BWTable(Temp), dotstr, mypwr)
+            FreqStr = FormatFreq(RadioData.FreqTable(TableIndex))
+            dot_star_tag(RadioData.FreqTable(TableIndex), RadioData.BWTable(TableIndex), dotstr, mypwr)
             ' Only the dotstr and mypwr outputs of dot_star_tag are kept; its return value is
-            ' overwritten.
+            ' not used.
             TblNumb = dotstr + mypwr
             ' get rxSCC
             TempInt = (RadioData.ChanStruct(Index, 4) And &H81) * 256 + RadioData.ChanStruct(Index, 5) ' rxSCC
@@ -280,8 +276,8 @@ NextFreq:
                 ' digital code
                 SqlchStr = "DQC " & Strings.Right("00" & Oct(TempInt And &H1FF), 3)
             Else
-                TempPwr = TempInt And &HFF
-                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(CInt(BcdToBin(TempPwr))))
+                SccByte = TempInt And &HFF
+                SqlchStr = CStr(frmConvChnl.cmbRxScc.Items(BcdToBin(SccByte)))
             End If
             MakeConvString.Add(FreqStr)
             MakeConvString.Add(SqlchStr)
@@ -429,8 +425,7 @@ NextFreq:
     End Function
     Public Function MakeConvScanString() As String
         ' function converts the SCAN list data to a char
-        ' string for diplay purposes
-        Dim SumMsg As String
+        ' string for display purposes
         Dim Temp2 As String = ""
         Dim Temp As Short
 
@@ -442,36 +437,34 @@ NextFreq:
             ' This drops the trailing ", ". An empty list leaves the string empty.
             Temp2 = Strings.Left(Temp2, Len(Temp2) - 2)
         End If
-        SumMsg = Temp2
-        MakeConvScanString = SumMsg
+        MakeConvScanString = Temp2
 
     End Function
 #End Region
 
 #Region "Enable/Disable Menu Events when keys pressed in main CPS"
     Private Sub frmMain_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
-        ' Key values: 112 is F1, 115 is F4, 9 is Tab, 27 is Esc, 85 is U and 84 is T.
-        If e.KeyValue = 112 Then
+        If e.KeyValue = Keys.F1 Then
             ' F1 key help
             menuHelp.PerformClick()
-        ElseIf e.Alt And e.KeyCode = 115 Then
+        ElseIf e.Alt And e.KeyCode = Keys.F4 Then
             Close() ' terminate program when Alt-F4 is pressed
-        ElseIf e.Control And e.KeyValue = 65536 And e.KeyValue = 9 And (_menuEdit_0.Enabled = False) Then
+        ElseIf e.Control And e.KeyValue = 65536 And e.KeyValue = Keys.Tab And (_menuEdit_0.Enabled = False) Then
             Exit Sub
-        ElseIf e.Control And e.Shift And e.KeyCode = 9 Then
+        ElseIf e.Control And e.Shift And e.KeyCode = Keys.Tab Then
             ' ctrl+shift+tab: go to terminal mode
             If pnlTune.Visible = False Then
                 mRadio_Click(mradioTerminal, New System.EventArgs)
             End If
-        ElseIf e.KeyValue = 27 Then
+        ElseIf e.KeyValue = Keys.Escape Then
             ' handle ESC Key (terminal mode is disabled when ESC pressed)
             If mradioTerminal.Checked Then
                 mRadio_Click(mradioTerminal, New System.EventArgs)
             End If
-        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = 85) Then
+        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = Keys.U) Then
             Refresh()
             tsmradioFirmware_Click(sender, New System.EventArgs)
-        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = 84) Then
+        ElseIf lblComStatus.Text = "Connected" And (e.Control And e.KeyCode = Keys.T) Then
             Refresh()
             mEdit_Click(tmsTuneRadio, New System.EventArgs)
         Else

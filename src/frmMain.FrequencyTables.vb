@@ -1,14 +1,3 @@
-Imports System
-Imports System.IO.Ports
-Imports System.Runtime.InteropServices
-Imports System.Drawing.Printing
-Imports System.Math
-Imports System.Security.Cryptography
-Imports System.Management
-Imports Microsoft.Win32
-Imports Microsoft.VisualBasic.Logging
-Imports Microsoft.VisualBasic
-
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
@@ -255,7 +244,7 @@ Partial Public Class frmMain
     Private Function Init_Channels() As Boolean
 
         '// **************************************************************************************************
-        '// ** DEFAULT FREQUENCY TABLE DEFINITION
+        '// ** LOAD THE MODEL'S DEFAULT DATA FILE
         '// **************************************************************************************************
 
         If Not readData(RadioData, Application.StartupPath & "\" & RTrim(RadioList(SearchResult).DefNamePref) & "_default.rdf") Then

@@ -1,8 +1,6 @@
 Option Strict Off
 Option Explicit On
 
-Imports DRADAFEN.Types
-
 Imports VB = Microsoft.VisualBasic
 
 Partial Public Class frmMain
@@ -25,9 +23,6 @@ Partial Public Class frmMain
 	
 	Public Function OpenINI(ByVal sender As Object) As Boolean
 		Dim IniFileNum As Integer
-		Dim rtnCode As Boolean
-		
-		rtnCode = True
 		
 		If comavail = True Then
 			
@@ -38,7 +33,7 @@ Partial Public Class frmMain
 				CurrComPort = CShort(IniData.CurrComPort)
 				CurrFingerCode = RTrim(IniData.CurrFingerCode)
 				ModelName = RTrim(IniData.ModelName)
-				ComSpeed = CInt(RTrim(IniData.ComSpeed))
+				ComSpeed = IniData.ComSpeed
 				iniCfg1 = IniData.iniCfg1
 				iniCfg2 = IniData.iniCfg2
 				FileClose(IniFileNum)
@@ -72,7 +67,7 @@ Partial Public Class frmMain
 			sender.SelectedIndex = 0
 		End If
 		
-		Return rtnCode
+		Return True
 	End Function
 	
 	''' <summary>
@@ -123,9 +118,8 @@ Partial Public Class frmMain
 				' 12.
 				CurrComPort = CShort(Mid(cbComPorts.Items(cbComPorts.SelectedIndex).ToString, 5))
 				CurrFingerCode = "   "
-				ModelName = "ALLARIA-141D" 'Other then valid radio type
+				ModelName = "ALLARIA-141D" 'Other than valid radio type
 				
-				IniFileNum = FreeFile()
 				FileOpen(IniFileNum, MyPath & "\rcps.ini", OpenMode.Binary) 'Open INI defaults file
 				
 				IniData.CurrComPort = CurrComPort
@@ -154,37 +148,36 @@ Partial Public Class frmMain
 	End Sub
 	
 	Public Sub menuHelp_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles menuHelp.Click
-		Dim HelpDoc As String, eMsg As String
+		Dim eMsg As String
 		Dim retval As Integer
-        HelpDoc = Application.StartupPath & "\ALLARIA-PCPS_Programmer.pdf"
-		retval = StartDoc(HelpDoc)
+		retval = StartDoc(Application.StartupPath & "\ALLARIA-PCPS_Programmer.pdf")
 		' Return values of 32 or less are failure codes and are mapped to text here. Anything
 		' above 32 counts as success and shows nothing.
 		If retval <= 32 Then
 			Select Case retval
-				Case 2
+				Case SE_ERR_FNF
 					eMsg = "File not found"
-				Case 3
+				Case SE_ERR_PNF
 					eMsg = "Path not found"
-				Case 5
+				Case SE_ERR_ACCESSDENIED
 					eMsg = "Access denied"
-				Case 8
+				Case SE_ERR_OOM
 					eMsg = "Out of memory"
-				Case 32
+				Case SE_ERR_DLLNOTFOUND
 					eMsg = "DLL not found"
-				Case 26
+				Case SE_ERR_SHARE
 					eMsg = "A sharing violation occurred"
-				Case 27
+				Case SE_ERR_ASSOCINCOMPLETE
 					eMsg = "Incomplete or invalid file association"
-				Case 28
+				Case SE_ERR_DDETIMEOUT
 					eMsg = "DDE Time out"
-				Case 29
+				Case SE_ERR_DDEFAIL
 					eMsg = "DDE transaction failed"
-				Case 30
+				Case SE_ERR_DDEBUSY
 					eMsg = "DDE busy"
-				Case 31
+				Case SE_ERR_NOASSOC
 					eMsg = "No association for file extension"
-				Case 11
+				Case ERROR_BAD_FORMAT
 					eMsg = "Invalid EXE file or error in EXE image"
 				Case Else
 					eMsg = "Unknown error"
@@ -281,7 +274,7 @@ Partial Public Class frmMain
 					Exit Sub
 				End If
 				
-				EnableMenus((eventSender.Name))
+				EnableMenus(eventSender.Name)
 
 			Case "mfileSave"
 				If CommitMainFormData() = True Then
@@ -339,7 +332,7 @@ Partial Public Class frmMain
 					'TUNERADIO
 					If ListenForModel(RcvRType, DecText, DecValue, MemMapId) = False Then
 						Beep()
-						MsgBox("Radio is not detected or is busy! Please wait" & Chr(13) & Chr(10) & "before trying again.", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "No Radio!")
+						MsgBox("Radio is not detected or is busy! Please wait" & vbCrLf & "before trying again.", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "No Radio!")
 						Me.Show()
 						Exit Sub
 					Else
@@ -455,18 +448,17 @@ Partial Public Class frmMain
 	End Sub
 	
 	Public Sub mRadio_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles mradioProgram.Click, AutoRead.Click, mradioTerminal.Click
-		Dim TypeMismatch As Boolean
-		Dim tmpHandle As Integer
+		Dim ModelMatches As Boolean
+		Dim IniFileNum As Integer
 		
 		Dim DecText As String = ""
-		Dim DecValue As Single, ActualFw As Single
+		Dim DecValue As Single
 		Dim RcvRType As Byte
-		Dim MemMapId As Integer
+		Dim MapId As Integer
 		
 		'UPGRADE_WARNING: Couldn't resolve default property of object eventSender.Name. Click for more: 'ms-help://MS.VSCC.v90/dv_commoner/local/redirect.htm?keyword="6A50421D-15FE-4896-8A1B-2EC21E9037B2"'
 		Select Case eventSender.Name
 			Case "mradioProgram"
-				ActualFw = fwrev
 				' Menus stay disabled through the checks and the write. The failure paths below
 				' re-enable them.
 				DisableMenus()
@@ -487,31 +479,31 @@ Partial Public Class frmMain
 					Exit Sub
 				End If
 				
-				If ListenForModel(RcvRType, DecText, DecValue, MemMapId) = False Then
+				If ListenForModel(RcvRType, DecText, DecValue, MapId) = False Then
 					Beep()
 					MsgBox("Radio is not detected!", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "No Radio!")
 					Me.Show()
 					EnableMenus("")
 					Exit Sub
 				Else
-					' TypeMismatch ends True only when the model the radio reports equals
+					' ModelMatches ends True only when the model the radio reports equals
 					' ModelName. False stops programming below.
-					TypeMismatch = True
+					ModelMatches = True
 					If DecText <> ModelName Then
-						TypeMismatch = False
+						ModelMatches = False
 					End If
 					
 					' Blocks programming when the radio reports a lower type code than the loaded
-					' data, unless the radio reports &H25 or the loaded type is &H34. Either
-					' exemption lets the write go ahead.
-					If RcvRType < RadioType And Not (RcvRType = &H25S) And Not (RadioType = &H34S) Then
+					' data, unless the radio reports ALLARIA_PBS_37 or the loaded type is
+					' ALLARIA_PBS_52. Either exemption lets the write go ahead.
+					If RcvRType < RadioType And Not (RcvRType = ALLARIA_PBS_37) And Not (RadioType = ALLARIA_PBS_52) Then
 						MsgBox("Warning! Firmware Version " & RadioType & " cannot be programmed into a radio with version " & RcvRType & " Firmware.", CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "Radio Programming Error!")
 						Me.Show()
 						EnableMenus("")
 						Exit Sub
 					End If
 					
-					If TypeMismatch = False Then
+					If ModelMatches = False Then
 						MsgBox("Warning! " & ModelName & " cannot be programmed into " & DecText, CType(MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, MsgBoxStyle), "Radio Programming Error!")
 						Me.Show()
 						EnableMenus("")
@@ -519,7 +511,7 @@ Partial Public Class frmMain
 					End If
 				End If
 				
-				If ProgramRadio(RcvRType, DecText, DecValue, MemMapId) = True Then
+				If ProgramRadio(RcvRType, DecText, DecValue, MapId) = True Then
 					EnableMenus("")
 					MsgBox("Radio Programming Complete.", MsgBoxStyle.OKOnly, "Radio Programming")
 				Else
@@ -537,13 +529,13 @@ Partial Public Class frmMain
 					AutoRead.Checked = True
 					ProgCfg = 0
 				End If
-				tmpHandle = FreeFile()
-				FileOpen(tmpHandle, AppPath & "\rcps.ini", OpenMode.Binary)
+				IniFileNum = FreeFile()
+				FileOpen(IniFileNum, AppPath & "\rcps.ini", OpenMode.Binary)
 				IniData.CurrComPort = CurrComPort
 				IniData.CurrFingerCode = CurrFingerCode & ProgCfg
 				IniData.ModelName = ModelName
-				FilePut(tmpHandle, IniData)
-				FileClose(tmpHandle)
+				FilePut(IniFileNum, IniData)
+				FileClose(IniFileNum)
 			Case "mradioTerminal"
 				If mradioTerminal.Checked = True Then
 					En_Dis_Menus(True, mradioTerminal)

@@ -1,5 +1,4 @@
 Imports System.Management
-Imports DRADAFEN.Types
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
@@ -9,9 +8,8 @@ Partial Public Class frmMain
 
     Public Function ModelProperties() As Boolean
         ' radio model properties
-        Dim mymodel As Boolean = True
 
-        VHFmodel = IIf(RadioList(SearchResult).Band = 1, True, False)
+        VHFmodel = RadioList(SearchResult).Band = VHF_BAND
         BaseStation = RadioList(SearchResult).Base
         CallBox = RadioList(SearchResult).CallBox
         RadioType = RadioList(SearchResult).RadioType
@@ -107,8 +105,8 @@ Partial Public Class frmMain
         'initialize frequency table
         Init_Freq_Table_NB2()
 
-        ' Always True; nothing in this function sets it False.
-        Return mymodel
+        ' Always True; nothing in this function returns False.
+        Return True
 
     End Function
 
@@ -122,9 +120,7 @@ Partial Public Class frmMain
 
 
     Public Function CommitMainFormData() As Boolean
-        Dim mf As Boolean
         ' prepare to write config data stored in the FormData structure
-        Dim trustee As Byte = 0
 
         ' Only trailing spaces are dropped; leading spaces are kept.
         RadioData.UserPrefs.EECust = RTrim(txtCustID.Text)
@@ -139,9 +135,7 @@ Partial Public Class frmMain
             Return False
         End Try
 
-        mf = True
-
-        Return mf
+        Return True
 
     End Function
     Private Sub LoadToolTips()
@@ -173,7 +167,7 @@ Partial Public Class frmMain
     End Sub
     Private Sub rtbTerminal_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles rtbTerminal.KeyPress
         ' Tab is swallowed so it is neither sent to the radio nor moves focus out of the terminal.
-        If e.KeyChar = Chr(9) Then          'tab
+        If e.KeyChar = ControlChars.Tab Then          'tab
             e.Handled = True
         ElseIf ConnType = 2 Then                'BSR
             If Not SerialPort1.IsOpen Then
@@ -190,7 +184,6 @@ Partial Public Class frmMain
                 _menuEdit_0.Enabled = True
                 rtbTerminal.Visible = False
                 Me.Cursor = Cursors.Default
-            Finally
             End Try
         ElseIf lblComStatus.Text = "Connected" Then
             If Not SerialPort1.IsOpen Then
@@ -208,22 +201,20 @@ Partial Public Class frmMain
                 rtbTerminal.Visible = False
                 pnlMain.Visible = True
                 Me.Cursor = Cursors.Default
-            Finally
             End Try
         End If
 
         ' Clears the key so nothing is typed into rtbTerminal locally; text only appears there
         ' when the radio echoes it back through DataReceived.
-        e.KeyChar = Chr(0)
+        e.KeyChar = ControlChars.NullChar
     End Sub
 
     Private Sub rtb_MouseHover(ByVal sender As Object, ByVal e As System.EventArgs)
-        sender.Focus()      'enables us to work without the need for clicking it's parent first
+        sender.Focus()      'enables us to work without the need for clicking its parent first
     End Sub
     ' set up the terminal session for the current port
     ' returns false if the port could not be reopened
-    Public Function FindPorts() As Boolean
-        Dim r As Boolean = True
+    Public Function ReopenSerialPort() As Boolean
         Dim IsOpen As Boolean
         Try
             ' If IsOpen throws, IsOpen stays False and the port is treated as closed.
@@ -240,7 +231,7 @@ Partial Public Class frmMain
                 Return False
             End Try
             Try
-                SerialPort1.Open()    'reopen it to "clean" it, thus letting use go back onto com port again
+                SerialPort1.Open()    'reopen it to "clean" it, thus letting us go back onto com port again
             Catch ex As Exception
                 Return False
             End Try
@@ -252,30 +243,30 @@ Partial Public Class frmMain
                 StartThread()
             End If
         End If
-        Return r
+        Return True
 
     End Function
 
     Protected Overrides Sub WndProc(ByRef m As Message)
-        Static c As Boolean = True        'so we know that our listener started while doing the first sweep thru
+        Static firstDisconnect As Boolean = True        'so we know that our listener started while doing the first sweep thru
         If m.Msg = WM_DEVICECHANGE Then 'WM_DEVICECHANGE = &H219
             ' Only a WParam of 7 is handled; every other device-change code falls through to the
             ' base handler.
             Select Case m.WParam  'W is 7 when disconnecting, when connecting it is 6
                 Case 7
                     Try
-                        ' Device-change messages are ignored while FindPorts3 is sweeping.
+                        ' Device-change messages are ignored while DetectUSB's search is sweeping.
                         If Searching4Com = False Then
-                            If FindPorts() = False Then     'make a new connection
+                            If ReopenSerialPort() = False Then     'make a new connection
                                 DisableMenusNoComm()
                                 StartThread()
                                 DisableMenusNoComm()
                                 ' Cleared so the port number is looked up afresh on the next
                                 ' connection.
                                 USBComPort = 0
-                                If CBool(c) = True Then
+                                If firstDisconnect Then
                                     SerialPort1.Close()     ' get rid of a jumping port situation on startup
-                                    c = False
+                                    firstDisconnect = False
                                 End If
                             End If
                         End If
@@ -349,16 +340,16 @@ Partial Public Class frmMain
                 ' Read again because more bytes may have arrived since the check above; this count
                 ' decides how much is read.
                 byteCt = SerialPort1.BytesToRead()
-                ' inBuf(byteCt) holds byteCt + 1 bytes; only the first byteCt are filled and
+                ' received(byteCt) holds byteCt + 1 bytes; only the first byteCt are filled and
                 ' shown.
-                Dim inBuf(byteCt) As Byte
-                SerialPort1.Read(inBuf, 0, byteCt)
+                Dim received(byteCt) As Byte
+                SerialPort1.Read(received, 0, byteCt)
 
                 ' Each byte becomes one character through Chr, so values above 127 follow the
                 ' current ANSI code page.
-                Echo = Chr(inBuf(0))        ' shows that something was heard
+                Echo = Chr(received(0))        ' shows that something was heard
                 For i = 1 To byteCt - 1
-                    Echo = Echo + Chr(inBuf(i))
+                    Echo = Echo + Chr(received(i))
                 Next i
                 rtbTerminal.Invoke(New Action(Of String)(AddressOf rtbTerminal.AppendText), Echo)
             End If
@@ -525,7 +516,7 @@ Partial Public Class frmMain
 
 
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
-        Dim r As Short
+        Dim Response As Short
         If dgvChannel.Rows(dgvChannel.CurrentCell.RowIndex).HeaderCell.Value = "Scan" Then
             MsgBox("The Scan channel cannot be deleted.", MsgBoxStyle.OkOnly, "Delete Error!")
             ' -1 makes the range check below reject the Scan and WX rows.
@@ -542,9 +533,8 @@ Partial Public Class frmMain
             Beep()
             Exit Sub
         End If
-        r = CShort((MsgBox("Are you sure you want to delete channel " & chanselect.ToString() & "?", MsgBoxStyle.YesNo, "Delete Channel?")))
-        ' 6 is the Yes button result.
-        If r = 6 Then
+        Response = CShort(MsgBox("Are you sure you want to delete channel " & chanselect.ToString() & "?", MsgBoxStyle.YesNo, "Delete Channel?"))
+        If Response = MsgBoxResult.Yes Then
             ' Only the first two fields of the channel's row are zeroed; the other fields are left
             ' as they were.
             RadioData.ChanStruct(Index, 0) = 0      'clearing the parameters is good enough.

@@ -1,6 +1,5 @@
 Partial Class frmMain
 	Inherits System.Windows.Forms.Form
-#Region "Windows Form Designer generated code "
 	''' <summary>
 	''' This method pings the radio, asks for its model, sets the processor flags, and then reads
 	''' the radio, hands it to the other programmer, or rejects it.
@@ -10,7 +9,6 @@ Partial Class frmMain
 		Dim retCode As Integer
 		Dim Msg As Integer
 		Dim myExe As String
-		Dim myExeExists As Boolean
 		Dim Radio9xx As Byte
 		Dim whichProg As Short
 		'Check to see if the radio can be read by using the KPT programmer.
@@ -28,17 +26,15 @@ Partial Class frmMain
 			Exit Sub
 		End If
 		'Find out what radio is connected.
-		Dim Temp As String = "*07"
-		Dim templen As Integer = 8
 		' The model is taken from characters 3 and 4 of the reply in Echo.
-		SendCommandToRadio(Temp, templen, Echo, 6)
+		SendCommandToRadio("*07", 8, Echo, 6)
 		whichProg = CShort(Types.str2num(Mid(Echo, 3, 2)))
 		' This default holds for every model except &H52, the only branch that overrides it, so it
 		' must be set before the If.
 		Start_of_App = 32768
 		If (whichProg = 10) Then
 			' Reply 10 is replaced by &HB7 so that, after the mask and decimal reading below, it
-			' lands on Case &H25 and is read here.
+			' lands on Case ALLARIA_PBS_37 and is read here.
 			whichProg = &HB7
 			KL25Processor = True
 			CY8C6Processor = False
@@ -50,13 +46,13 @@ Partial Class frmMain
 			KL25Processor = False
 			CY8C6Processor = False
 		End If
-		' The model byte's hex digits are read back as a decimal number, which is why the Case
-		' values are written in hex. For example, &HB7 And &H7F is &H37, Hex gives "37", and Val
-		' gives 37, which is &H25. Likewise &H52 reads as 52, which is &H34. Val stops at the
-		' first non-digit, so a byte such as &H3A reads as 3.
+		' The model byte's hex digits are read back as a decimal number. For example, &HB7 And
+		' &H7F is &H37, Hex gives "37", and Val gives 37, which is ALLARIA_PBS_37. Likewise &H52
+		' reads as 52, which is ALLARIA_PBS_52. Val stops at the first non-digit, so a byte such as
+		' &H3A reads as 3.
 		Radio9xx = Val(Hex(whichProg And &H7F)) '' mask off the BPE bit (bit 7) we only care about the Model Number
 		Select Case Radio9xx
-			Case &H25, &H34
+			Case ALLARIA_PBS_37, ALLARIA_PBS_52
 				' The connected radio's model is known from here on.
 				WaitForModel = False
 				ReadRadio()
@@ -79,8 +75,7 @@ Partial Class frmMain
 						System.Windows.Forms.Application.DoEvents()
 					End Try
 					myExe = MyPath2 & "\RALREDOR D-Series Programmer.exe"
-					myExeExists = System.IO.File.Exists(myExe)
-					If myExeExists Then
+					If System.IO.File.Exists(myExe) Then
 						' Shell returns a non-zero process ID when it starts the program. A
 						' missing file is mapped to 0 so that both failures take the "not found"
 						' path below.
@@ -94,7 +89,7 @@ Partial Class frmMain
 						'Terminate the D-Series Programmer because the RPT-PCPS-9.7 is now open.
 						End
 					Else
-						Msg = MsgBox("The programmer is trying to start the RPT-PCPS-9.7 programmer. The programmer is not found.", MsgBoxStyle.OkCancel, "Application Error")
+						MsgBox("The programmer is trying to start the RPT-PCPS-9.7 programmer. The programmer is not found.", MsgBoxStyle.OkCancel, "Application Error")
 						Me.BringToFront()
 						ResetStatusBar()
 						Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -115,10 +110,10 @@ Partial Class frmMain
 	''' This method detects the radio and runs the dsPIC33F upgrade for it.
 	''' </summary>
 	Private Sub tsmNXDN_Firmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmNXDN_Firmware.Click
-		Dim myByte As Byte
-		Dim myfreq As Single
-		Dim myInt As Integer
-		If Not ListenForModel(myByte, ModelName, myfreq, myInt) Then
+		Dim RcvRType As Byte
+		Dim DecValue As Single
+		Dim MapId As Integer
+		If Not ListenForModel(RcvRType, ModelName, DecValue, MapId) Then
 			Beep()
 			MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
 			Me.Show()
@@ -138,9 +133,9 @@ Partial Class frmMain
 	''' This method starts a firmware upgrade from a file for a detected radio.
 	''' </summary>
 	Private Sub tsmradioFirmware_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmradioFirmware.Click
-		Dim myByte As Byte
-		Dim myfreq As Single
-		Dim myInt As Integer
+		Dim RcvRType As Byte
+		Dim DecValue As Single
+		Dim MapId As Integer
 		' Uploading firmware files via audio jack no longer be used to upgrade firmware for iii, v , v+, vlf, vhf, uhf+ volume 2, uhf+ volume 1, 6800, and legacy.
 		' Most of these radios require a USB cable to load firmware.
 		If ConnType = 2 Then
@@ -148,7 +143,7 @@ Partial Class frmMain
 					vbCrLf & "Please use the USB Connector for firmware upgrade.", MsgBoxStyle.Critical, "Cannot Upgrade Firmware!")
 			Exit Sub
 		End If
-		If Not ListenForModel(myByte, ModelName, myfreq, myInt) Then
+		If Not ListenForModel(RcvRType, ModelName, DecValue, MapId) Then
 			Beep()
 			MsgBox("Radio is not detected!", MsgBoxStyle.Critical, "No Radio!")
 			Me.Cursor = System.Windows.Forms.Cursors.Default
@@ -217,12 +212,12 @@ Partial Class frmMain
 		rtbDigFreqAdj.Visible = False
 		rbDigFreqAdj.Visible = False
 		_OptSelect_1.Text = "Frequency Adjustment"
+		' Set a Flag that we are loading data...
+		' This is used below by the Change events.
 		' LoadPowerData clears this flag itself when it finishes, so any load placed after it runs
 		' with loading already False.
 		loading = True
 		cmdDTMF.Visible = True
-		' Set a Flag that we are loading data...
-		' This is used below by the Change events.
 		LoadCommonData()
 		LoadFreqData()
 		LoadToneData()
@@ -241,12 +236,11 @@ Partial Class frmMain
 	''' </summary>
 	Private Sub Load_rtb_Helps()
 		' Help Forms
-		Dim myfont, myfont2, myfont3, myfont4, myFont5 As Drawing.Font
+		Dim myfont3, myFont5 As Drawing.Font
 		' Create rtb variable to speed access.
 		With rtbFreqHlp
 			.Clear()
 			.SelectionIndent = CInt(.SelectionHangingIndent = 0)
-			myfont = .SelectionFont
 			' Each SelectedText assignment inserts at the caret and leaves the caret after it, so
 			' the text appears in the order it is assigned. An indent or font set before an
 			' assignment applies to the text that follows.
@@ -270,7 +264,6 @@ Partial Class frmMain
 		With rtbQCDevHlp
 			.Clear()
 			.SelectionIndent = 0 : .SelectionHangingIndent = 0
-			myfont2 = .SelectionFont
 			.SelectedText = vbCr & _
 			"This radio was factory aligned for Tone Deviation and should require NO adjustment." & _
 			vbCr & vbCr
@@ -323,7 +316,6 @@ Partial Class frmMain
 		With rtbDTMFDevHelp
 			.Clear()
 			.SelectionIndent = CInt(.SelectionHangingIndent = 0)
-			myfont4 = .SelectionFont
 			.SelectionIndent = 0 : .SelectionHangingIndent = 0
 			.SelectedText = vbCr & _
 			"This radio was factory aligned for DTMF Deviation and should require NO adjustment." & _
@@ -496,11 +488,8 @@ Partial Class frmMain
 		LoadDTMFData = True
 	End Function
 	Private Function LoadPowerData() As Boolean
-		Dim resFreq As Single
 		LoadPowerData = False
 		loading = True
-		'Determine which default value were used for the Alignment.
-		resFreq = IIf(VHFmodel, 48 * 100, 32 * 100)
 		_cmdSave_5.Enabled = False 'Set the tuner buttons
 		cmdCancel_5.Enabled = False
 		_cmdTune_5.Enabled = True
@@ -522,7 +511,7 @@ Partial Class frmMain
 	''' updates the frequency text to match.
 	''' </summary>
 	Private Sub cmdSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdFreq.Click, cmdTone.Click, cmdDev.Click, cmdDTMF.Click, cmdPower.Click
-		' Step 1. Set all panels to disabled
+		' Set all panels to disabled
 		pnlFreq.Enabled = False
 		pnlTone.Enabled = False
 		pnlDev.Enabled = False
@@ -587,7 +576,7 @@ Partial Class frmMain
 	''' </summary>
 	Public Sub SetAlignFreqText(ByVal sender As Object)
 		' Set text depending on the sender
-		' Step 1. Take care of the lows/highs
+		' Take care of the lows/highs
 		Select Case sender.text
 			Case Is = "&Power"
 				' On the Power panel, only options 20 and 21 use the low alignment frequency.
@@ -613,16 +602,12 @@ Partial Class frmMain
 	''' This method leaves the alignment screens and returns to the edit view.
 	''' </summary>
 	Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
-		Dim Temp As String
-		Dim templen As Integer
 		' Any tuning in progress is cancelled before transmit is stopped and "*00" is sent. Both
 		' of those steps happen only when the status label reads exactly "Connected".
 		cmdCancel_Click(sender, e)
 		If Me.lblComStatus.Text = "Connected" Then
 			DeactivateRadioTx()
-			Temp = "*00"
-			templen = 0
-			SendCommandToRadio(Temp, templen, Echo, 6)
+			SendCommandToRadio("*00", 0, Echo, 6)
 		End If
 		' While frmConvChnl is shown, exit only beeps and the form stays on the alignment screens.
 		If My.Forms.frmConvChnl.Visible = True Then
@@ -632,5 +617,4 @@ Partial Class frmMain
 			mEdit_Click(tmsTuneRadio, New System.EventArgs())
 		End If
 	End Sub
-#End Region
 End Class

@@ -409,10 +409,10 @@ Partial Public Class frmMain
         ' Only every other event that gets past InProcess reaches the radio. In a run of four
         ' events, the first and third are sent and the second and fourth only update the text.
         If BusyScrolling = 0 Then
-            BusyScrolling += CByte(1)
+            BusyScrolling += 1
             SendDatatoRadio(FormattedString)
         Else
-            BusyScrolling = CByte(0)
+            BusyScrolling = 0
         End If
         InProcess = False
         Cursor = Cursors.Default
@@ -507,21 +507,17 @@ Partial Public Class frmMain
             lblSelect.Enabled = True
             cmdReset.Enabled = True
             cmdReset.BringToFront()
-            Cursor = Cursors.Default
             Exit Sub
         Else
-            Dim TXString As String
             SendInitRadio(11)
             TuningComm.ActivateRadioTx()
-            TXString = "*14"
             ' Unlike TuneFreq, no starting value is sent here. The radio first receives a value on
             ' a slider move that passes the every-other gate in hsbAdjust_Scroll.
-            SendCommandToRadio(TXString, 6, Echo, 1)
+            SendCommandToRadio("*14", 6, Echo, 1)
             _cmdSave_3.Enabled = True
             cmdCancel_3.Enabled = True
             _cmdTune_3.Enabled = False
             If _hsbAdjust_3.Minimum <= OldValue And _hsbAdjust_3.Maximum >= OldValue Then
-                _hsbAdjust_3.Value = CInt(OldValue)
                 _hsbAdjust_3.Value = CInt(OldValue)
             Else
                 ' Falls back to the slider midpoint and shows it, so the text box and slider agree

@@ -1,8 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-Imports System.Management
-Imports System.Runtime.InteropServices
 Imports System.Threading
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class frmMain
@@ -167,9 +164,9 @@ Partial Public Class frmMain
     Private Declare Function GetDesktopWindow Lib "user32" () As Integer
 
     '---------------------------------------
-    'Declare a thread to run transmitting firmware
+    'The thread that runs USBDetect.FindPorts, waiting for the USB cable
     '---------------------------------------
-    Private Thread As Thread
+    Private UsbDetectThread As Thread
 
     ''' <summary>
     ''' &amp;H219 is the Win32 WM_DEVICECHANGE message number. A window procedure that compares
