@@ -139,7 +139,7 @@ Partial Friend Class frmAdvancedOpt
         rtbEncode2ndDur.SelectionAlignment = HorizontalAlignment.Center
     End Sub
 
-    Private Sub cmbTwoToneTable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb2ToneDecodeTable.SelectedIndexChanged
+    Private Sub cmb2ToneDecodeTable_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmb2ToneDecodeTable.SelectedIndexChanged
         Dim Index As Short = CShort(cmb2ToneDecodeTable.SelectedIndex)
 
         ' Same mapping as the encode list: 0 is the radio's own decode settings, and n selects

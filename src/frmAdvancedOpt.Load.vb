@@ -4,7 +4,7 @@ Partial Friend Class frmAdvancedOpt
     Private Function LoadPQCFormData() As Boolean
         ' Any runtime error jumps to the label at the end. The function then returns False, and
         ' the controls keep whatever was set before the failing line.
-        On Error GoTo Error_Renamed
+        On Error GoTo LoadFailed
 
         Dim tone1 As String
         Dim dur1 As String
@@ -362,19 +362,19 @@ Partial Friend Class frmAdvancedOpt
         ' This is reached only when no error occurred. The error path returns the default False.
         Return True
 
-    Error_Renamed:
+    LoadFailed:
 
 
     End Function
 
 
-    Private Sub frmPQC_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmAdvancedOpt_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         ' After Dispose the instance cannot be shown again, so each opening needs a new form.
         Dispose()
     End Sub
 
 
-    Private Sub frmPQC_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAdvancedOpt_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 
 
         If frmConvChnl.Encode Then
@@ -402,7 +402,7 @@ Partial Friend Class frmAdvancedOpt
 
 
     Private Sub LoadToolTips()
-        Dim temp As String
+        Dim tipText As String
 
         ' LoadPQCFormData reads Temp_RadioData for the customer ID label, so this must run before
         ' it.
@@ -411,116 +411,116 @@ Partial Friend Class frmAdvancedOpt
         frmConvChnl.Encode = frmConvChnl.Encode
         Dim Encode As Boolean = frmConvChnl.Encode
 
-        temp = "Nine predetermined 2-tone codes are preprogrammed into the unit and numbered." & vbNewLine & _
+        tipText = "Nine predetermined 2-tone codes are preprogrammed into the unit and numbered." & vbNewLine & _
                 "These nine codes are supported by other Ralredor radio products which have 2-tone" & vbNewLine & _
                 "signaling as an option."
-        ToolTip1.SetToolTip(cmb2ToneDecodeTable, temp)
-        ToolTip1.SetToolTip(cmbIDCode2, temp)
+        ToolTip1.SetToolTip(cmb2ToneDecodeTable, tipText)
+        ToolTip1.SetToolTip(cmbIDCode2, tipText)
 
-        temp = "The 1st tone of the 2-tone sequence can be programmed to any audio frequency between" & _
+        tipText = "The 1st tone of the 2-tone sequence can be programmed to any audio frequency between" & _
                 vbNewLine & "300 and 1500 Hz with 1 Hz resolution. In addition, its minimum on time for decoding" & vbNewLine & _
                 "can be programmed from .25 to 8 seconds."
-        ToolTip1.SetToolTip(rtbDecode1stTone, temp)
-        ToolTip1.SetToolTip(rtbEncode1stTone, temp)
-        ToolTip1.SetToolTip(rtbDecode1stDur, temp)
-        ToolTip1.SetToolTip(rtbEncode1stDur, temp)
+        ToolTip1.SetToolTip(rtbDecode1stTone, tipText)
+        ToolTip1.SetToolTip(rtbEncode1stTone, tipText)
+        ToolTip1.SetToolTip(rtbDecode1stDur, tipText)
+        ToolTip1.SetToolTip(rtbEncode1stDur, tipText)
 
-        temp = "The 2nd tone of the 2-tone sequence can be programmed to any audio frequency between" & _
+        tipText = "The 2nd tone of the 2-tone sequence can be programmed to any audio frequency between" & _
                 vbNewLine & "300 and 1500 Hz with 1 Hz resolution. In addition, its minimum on time for decoding" & vbNewLine & _
                 "can be programmed from .25 to 8 seconds."
-        ToolTip1.SetToolTip(rtbDecode2ndTone, temp)
-        ToolTip1.SetToolTip(rtbEncode2ndTone, temp)
-        ToolTip1.SetToolTip(rtbDecode2ndDur, temp)
-        ToolTip1.SetToolTip(rtbEncode2ndDur, temp)
+        ToolTip1.SetToolTip(rtbDecode2ndTone, tipText)
+        ToolTip1.SetToolTip(rtbEncode2ndTone, tipText)
+        ToolTip1.SetToolTip(rtbDecode2ndDur, tipText)
+        ToolTip1.SetToolTip(rtbEncode2ndDur, tipText)
 
-        temp = "The All Call tone (all units respond) can be programmed to any frequency between 300" & _
+        tipText = "The All Call tone (all units respond) can be programmed to any frequency between 300" & _
                 vbNewLine & "and 1500 Hz. In addition, its minimum on time for decoding can be programmed from" & vbNewLine & _
                 ".25 to 8 seconds."
-        ToolTip1.SetToolTip(rtbDecodeAllCallTone, temp)
-        ToolTip1.SetToolTip(rtbDecodeAllCallDur, temp)
+        ToolTip1.SetToolTip(rtbDecodeAllCallTone, tipText)
+        ToolTip1.SetToolTip(rtbDecodeAllCallDur, tipText)
 
-        temp = "A telephone type ring sound will be emitted by the speaker when the programmed Decode" & vbNewLine & _
+        tipText = "A telephone type ring sound will be emitted by the speaker when the programmed Decode" & vbNewLine & _
         "code, the Group Call code, or All Call code is received."
-        ToolTip1.SetToolTip(chkRingToneEnable, temp)
+        ToolTip1.SetToolTip(chkRingToneEnable, tipText)
 
 
-        temp = "The unit transmits an acknowledgement tone back to the originating unit when the" & vbNewLine & _
+        tipText = "The unit transmits an acknowledgement tone back to the originating unit when the" & vbNewLine & _
          "programmed Decode, Group, or All Call code is received. This allows the radio" & vbNewLine & _
          "transmitting the code to know that the code was successfully received."
-        ToolTip1.SetToolTip(chkTranspond, temp)
+        ToolTip1.SetToolTip(chkTranspond, tipText)
 
-        temp = "Successful decode is recognized when the first tone of the two tone pair is received" & vbNewLine & _
+        tipText = "Successful decode is recognized when the first tone of the two tone pair is received" & vbNewLine & _
              "for the All Call duration. If this option is selected, the All Call time must be" & vbNewLine & _
              "longer than the 1st Tone time."
-        ToolTip1.SetToolTip(chkGroupCall, temp)
+        ToolTip1.SetToolTip(chkGroupCall, tipText)
 
-        temp = "When the programmed tone is decoded, the unit's squelch mode is switched to carrier-only" & vbNewLine & _
+        tipText = "When the programmed tone is decoded, the unit's squelch mode is switched to carrier-only" & vbNewLine & _
                 "i.e. no squelch signaling tone/code is necessary to receive a signal. The unit stays in" & vbNewLine & _
                 "carrier-only mode until the Reset Time expires or the PTT button is depressed, then it" & vbNewLine & _
                 "reverts to its normal programmed squelch mode"
-        ToolTip1.SetToolTip(chkMonTrip, temp)
+        ToolTip1.SetToolTip(chkMonTrip, tipText)
 
-        temp = "Checking this box will enable All Call tone decode."
-        ToolTip1.SetToolTip(chkAllCall, temp)
+        tipText = "Checking this box will enable All Call tone decode."
+        ToolTip1.SetToolTip(chkAllCall, tipText)
 
-        temp = "The unit transmits an acknowledgement tone back to the originating unit when the the" & vbNewLine & _
+        tipText = "The unit transmits an acknowledgement tone back to the originating unit when the the" & vbNewLine & _
           "Turn Off Code, or the GateGuard Off Code is received. This allows the radio transmitting" & vbNewLine & _
           "the code to know that the code was successfully received."
-        ToolTip1.SetToolTip(ChkTranspondTurnOff, temp)
+        ToolTip1.SetToolTip(ChkTranspondTurnOff, tipText)
 
-        temp = "Checking this box will disable the Reminder Ring Tone."
-        ToolTip1.SetToolTip(chkDisableRingToneEnable, temp)
+        tipText = "Checking this box will disable the Reminder Ring Tone."
+        ToolTip1.SetToolTip(chkDisableRingToneEnable, tipText)
 
-        temp = "Checking this box will enable Inband Decode w/Subtone."
-        ToolTip1.SetToolTip(ChkDecod_w_Subtone, temp)
+        tipText = "Checking this box will enable Inband Decode w/Subtone."
+        ToolTip1.SetToolTip(ChkDecod_w_Subtone, tipText)
 
         If CurrentMode = 3 Then 'DTMF
-            temp = "When this field is filled in with ID codes (0-9, A, B, C, D) the sequence of 3 to 7 codes will" & vbNewLine & _
+            tipText = "When this field is filled in with ID codes (0-9, A, B, C, D) the sequence of 3 to 7 codes will" & vbNewLine & _
             "decoded at the beginning of each transmission."
         Else  'ID or 2 Tone
             ' This uses the same firmware cut-off as the encode box limit: 9 digits from 37.06,
             ' otherwise 7.
             If fwrev >= 37.06 Then
-                temp = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 9 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
+                tipText = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 9 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
             Else
-                temp = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 7 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
+                tipText = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 7 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
             End If
         End If
-        ToolTip1.SetToolTip(rtbEncodeUnitCode, temp)
+        ToolTip1.SetToolTip(rtbEncodeUnitCode, tipText)
 
         If CurrentMode = 3 Then 'DTMF
-            temp = "When this field is filled in with ID codes (0-9, A, B, C, D) the sequence of 3 to 7 codes will " & vbNewLine & _
+            tipText = "When this field is filled in with ID codes (0-9, A, B, C, D) the sequence of 3 to 7 codes will " & vbNewLine & _
             "decoded at the beginning of each transmission."
         Else  'ID or 2 Tone
             If fwrev >= 37.06 Then
-                temp = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 9 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
+                tipText = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 9 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
             Else
-                temp = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 7 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
+                tipText = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 7 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
             End If
         End If
 
         ' The decode, group and All Call boxes share one tooltip, chosen by mode and firmware.
-        ToolTip1.SetToolTip(rtbDecodeUnitCode, temp)
-        ToolTip1.SetToolTip(rtbGrpCall, temp)
-        ToolTip1.SetToolTip(rtbAllCall, temp)
+        ToolTip1.SetToolTip(rtbDecodeUnitCode, tipText)
+        ToolTip1.SetToolTip(rtbGrpCall, tipText)
+        ToolTip1.SetToolTip(rtbAllCall, tipText)
 
-        temp = "When selected, the radio will be set to Paging Decode mode any time the channel is selected."
-        ToolTip1.SetToolTip(chkSQ_Chan_Sel, temp)
+        tipText = "When selected, the radio will be set to Paging Decode mode any time the channel is selected."
+        ToolTip1.SetToolTip(chkSQ_Chan_Sel, tipText)
 
-        temp = "When selected, the radio will be set to Paging Decode mode after a period of inactivity" & vbNewLine & _
+        tipText = "When selected, the radio will be set to Paging Decode mode after a period of inactivity" & vbNewLine & _
         "greater than the Decode Reset Time."
-        ToolTip1.SetToolTip(chkAutoReset, temp)
+        ToolTip1.SetToolTip(chkAutoReset, tipText)
 
-        temp = "Sets the length of time the radio can go with no activity before Auto Reset places it into" & vbNewLine & _
+        tipText = "Sets the length of time the radio can go with no activity before Auto Reset places it into" & vbNewLine & _
         "Paging Decode mode. If Monitor Trip is set, the radio will only remain in Monitor mode for" & vbNewLine & _
         "the Reset Time if the page is not answered."
-        ToolTip1.SetToolTip(rtbResetTime, temp)
+        ToolTip1.SetToolTip(rtbResetTime, tipText)
 
 
     End Sub
 
 
-    Private Sub frmPQC_KeyDown(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmAdvancedOpt_KeyDown(ByVal Sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = Keys.F1 Then
             ' F1 goes through the main window's help menu item, so this form opens the same help
             ' as the rest of the program.

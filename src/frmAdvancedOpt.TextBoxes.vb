@@ -82,7 +82,7 @@ Partial Class frmAdvancedOpt
     rtbDecodeAllCallTone.Leave, rtbEncode1stTone.Leave, rtbEncode2ndTone.Leave, rtbDecodeAllCallDur.Leave, rtbDecode2ndDur.Leave, rtbDecode1stDur.Leave, _
     rtbEncode2ndDur.Leave, rtbEncode1stDur.Leave, rtbDecodeUnitCode.Leave, rtbAllCall.Leave, rtbGrpCall.Leave, rtbEncodeUnitCode.Leave, _
     rtbDigitalSecondary.Leave, rtbDigitalPrimary.Leave, rtbResetTime.Leave
-        Dim Temp As Integer = 0
+        Dim rawValue As Integer = 0
         'convert to integer freq
         Select Case sender.name
             Case "rtbEncode1stDur", "rtbEncode2ndDur", "rtbDecode1stDur", "rtbDecode2ndDur", "rtbDecodeAllCallDur"
@@ -90,8 +90,8 @@ Partial Class frmAdvancedOpt
                 ' 1.3 * 32 = 41.6, which CInt rounds to 42, and 42 / 32 = 1.3125 is shown as 1.31.
                 ' Val stops at a second point and reads an empty box or a lone point as 0, which
                 ' the range check below rejects.
-                Temp = CInt(Val(sender.Text) * 32)
-                sender.Text = CStr(Math.Round(Temp / 32, 2))
+                rawValue = CInt(Val(sender.Text) * 32)
+                sender.Text = CStr(Math.Round(rawValue / 32, 2))
                 ' The range check runs only when Tag is set. A value out of range is replaced by
                 ' OldValue.
                 If sender.tag <> "" Then
@@ -115,8 +115,8 @@ Partial Class frmAdvancedOpt
                         ' frmMain.Conv2ToneFreq forms the shown text. For example, 1000 gives
                         ' 3000. Val stops at a second point, and a value under 1 is taken as 1,
                         ' which the range check then rejects.
-                        Temp = CInt(3000000 / Math.Max(Val(sender.Text), 1))
-                        sender.Text = frmMain.Conv2ToneFreq(Temp)
+                        rawValue = CInt(3000000 / Math.Max(Val(sender.Text), 1))
+                        sender.Text = frmMain.Conv2ToneFreq(rawValue)
                         If sender.tag <> "" Then
                             If CompareMinMaxRTB(sender) Then
                                 OldValue = sender.text      ' update value if control focus is IN range

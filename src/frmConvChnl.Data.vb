@@ -220,9 +220,9 @@ Err_Commit_ConvData:
         rtbRxFreq.Text = ""
         rtbTxFreq.Text = ""
         ' The tooltip shows the radio's allowed band, from RADFRQL to RADFRQH.
-        Dim loose_str As String = freqToStr(RadioData.ReadOnlys.RADFRQL) & " to " & freqToStr(RadioData.ReadOnlys.RADFRQH) & " MHz"
-        ToolTip1.SetToolTip(rtbRxFreq, loose_str)
-        ToolTip1.SetToolTip(rtbTxFreq, loose_str)
+        Dim bandText As String = freqToStr(RadioData.ReadOnlys.RADFRQL) & " to " & freqToStr(RadioData.ReadOnlys.RADFRQH) & " MHz"
+        ToolTip1.SetToolTip(rtbRxFreq, bandText)
+        ToolTip1.SetToolTip(rtbTxFreq, bandText)
 
         '==================================================================================
         If MURS Or CAN_GMRS Then
@@ -276,17 +276,17 @@ Err_Commit_ConvData:
         '==================================================================================
         Dim tbcFreq As Short
         Dim strFreq As String
-        Dim strngtemp As String
+        Dim bcdDigits As String
 
         ' Bytes 0 and 1 are read as four BCD digits to tell the two storage forms apart. A zero
         ' first digit is a table entry, as in "0512". Any other first digit is a typed frequency
         ' stored in binary.
-        strngtemp = Format$(BcdToBin(RadioData.ChanStruct(SP, 0)), "00") + _
+        bcdDigits = Format$(BcdToBin(RadioData.ChanStruct(SP, 0)), "00") + _
             Format$(BcdToBin(RadioData.ChanStruct(SP, 1)), "00")
-        If (Val(strngtemp) = 0) Then
+        If (Val(bcdDigits) = 0) Then
             'This channel is a zero frequency entry
             Me.cmbRxFrqTable.SelectedIndex = 1
-        ElseIf Microsoft.VisualBasic.Left(strngtemp, 1) <> 0 Then
+        ElseIf Microsoft.VisualBasic.Left(bcdDigits, 1) <> 0 Then
             If WidebandEn Then
                 chkNarrow.Enabled = True
             Else
@@ -309,7 +309,7 @@ Err_Commit_ConvData:
                 ' When no entry matches, the loop ends with tbcFreq equal to Count. The check
                 ' below catches that case and falls back to entry 0.
                 For tbcFreq = 0 To VHF_Freq_Table.Count - 1
-                    If Val(strngtemp) = VHF_Freq_Table(tbcFreq) Then
+                    If Val(bcdDigits) = VHF_Freq_Table(tbcFreq) Then
                         Exit For
                     End If
                 Next
@@ -319,7 +319,7 @@ Err_Commit_ConvData:
                 End If
             Else
                 For tbcFreq = 0 To UHF_Freq_Table.Count - 1
-                    If Val(strngtemp) = UHF_Freq_Table(tbcFreq) Then
+                    If Val(bcdDigits) = UHF_Freq_Table(tbcFreq) Then
                         Exit For
                     End If
                 Next
@@ -350,11 +350,11 @@ Err_Commit_ConvData:
             End If
 
         Else
-            strngtemp = Format$(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") + _
+            bcdDigits = Format$(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") + _
                 Format$(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
             ' A zero first BCD digit means the Tx bytes hold a table entry, which is always
             ' simplex, so the Rx text is reused.
-            If Microsoft.VisualBasic.Left(strngtemp, 1) = 0 Then
+            If Microsoft.VisualBasic.Left(bcdDigits, 1) = 0 Then
                 Me.rtbTxFreq.Text = rtbRxFreq.Text
             Else
                 Me.rtbTxFreq.Text = freqToStr(RadioData.ChanStruct(SP, 2) * 256 + RadioData.ChanStruct(SP, 3))

@@ -11,7 +11,7 @@ Partial Friend Class frmConvChnl
     Public WithEvents chkANIonPTT As CheckBox
 
     'Edit Channels:  Loads the channel parameters for the selected channel
-    Public Sub EditConvChnlData(ByRef WhichSystem As Short, ByRef Default_Renamed As Boolean)
+    Public Sub EditConvChnlData(ByRef WhichSystem As Short, ByRef useDefaults As Boolean)
         Dim i As Short
         Dim quit As Short
         frmMain.pnlStatus.Visible = False
@@ -31,16 +31,16 @@ Partial Friend Class frmConvChnl
             i = i + 1
         Loop Until i = quit
         ' A channel whose first two ChanStruct values are both zero is treated as empty.
-        ' Default_Renamed is ByRef and is only ever set True here, so a caller passing True always
+        ' useDefaults is ByRef and is only ever set True here, so a caller passing True always
         ' gets defaults.
-        If RadioData.ChanStruct(SP, 0) = 0 And RadioData.ChanStruct(SP, 1) = 0 Then Default_Renamed = True
+        If RadioData.ChanStruct(SP, 0) = 0 And RadioData.ChanStruct(SP, 1) = 0 Then useDefaults = True
         ' Narrow is the starting state. LoadConvData or a table selection may change it.
         chkNarrow.Checked = True
         SetFrequencyTable()
         RadioSpecifics()
         Show()
 
-        If Default_Renamed = False Then
+        If useDefaults = False Then
             ' Without this flag, loading the Rx code would overwrite the stored Tx code. Loading a
             ' Tx code that differs from Rx would also drop the table selection to manual.
             loading = True   'so other event handlers know that data is being loaded by the program

@@ -119,7 +119,7 @@ Partial Friend Class frmConvChnl
             End If
         End If
     End Sub
-    Private Sub cmbSQType_(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSQType.Leave, cmbSQType.SelectedIndexChanged
+    Private Sub cmbSQType_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSQType.Leave, cmbSQType.SelectedIndexChanged
 		' Squelch types 0 and 2 do not use an RX RAN, so it is forced to 0 and locked. Other types
 		' reload the stored value for channel SP.
 		If cmbSQType.SelectedIndex = 0 Or cmbSQType.SelectedIndex = 2 Then
@@ -215,8 +215,8 @@ Partial Friend Class frmConvChnl
             Else
                 ' The two bytes are BCD, e.g. 0x45 and 0x12 give "4512". A leading "0" also falls
                 ' back to the receive frequency.
-                Dim FreqInMHz As String = Format(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") & Format(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
-                If Strings.Left(FreqInMHz, 1) = 0 Then
+                Dim bcdDigits As String = Format(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") & Format(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
+                If Strings.Left(bcdDigits, 1) = 0 Then
                     rtbTxFreq.Text = rtbRxFreq.Text
                 Else
                     ' High byte times 256 plus low byte, e.g. 0x45 and 0x12 give 0x4512.

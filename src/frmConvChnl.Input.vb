@@ -17,7 +17,7 @@ Partial Friend Class frmConvChnl
 	''' Resets the form to a blank channel with default list selections. The indexes are list
 	''' positions.
 	''' </summary>
-	Function LoadConvDefaulltData() As Boolean
+	Function LoadConvDefaultData() As Boolean
 
 		rtbRxFreq.Text = ""
 		rtbTxFreq.Text = ""
@@ -28,9 +28,9 @@ Partial Friend Class frmConvChnl
 		cmbPagingEncode.SelectedIndex = 0
 
 		' The tooltip shows the radio's allowed range, built from RADFRQL and RADFRQH.
-		Dim sngValue As String = freqToStr(RadioData.ReadOnlys.RADFRQL) & " to " & freqToStr(RadioData.ReadOnlys.RADFRQH) & " MHz"
-		ToolTip1.SetToolTip(rtbRxFreq, sngValue)
-		ToolTip1.SetToolTip(rtbTxFreq, sngValue)
+		Dim bandText As String = freqToStr(RadioData.ReadOnlys.RADFRQL) & " to " & freqToStr(RadioData.ReadOnlys.RADFRQH) & " MHz"
+		ToolTip1.SetToolTip(rtbRxFreq, bandText)
+		ToolTip1.SetToolTip(rtbTxFreq, bandText)
 
 		' MURS channels take no typed frequencies and no TX tone, and the polarity options are
 		' hidden.
@@ -87,39 +87,39 @@ Partial Friend Class frmConvChnl
 
 	Private Sub frmConvChnl_Load(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles MyBase.Load
 
-		Dim sngValue As String
+		Dim tipText As String
 
 		' Set up tooltips.
 
-		sngValue = "The Channel can be programmed for a unique TX RAN code that will be used to mute" & vbNewLine & "unwanted communications, and provide the user smoother communications," & vbNewLine & "0 to 63 (0 is no RAN)."
-		ToolTip1.SetToolTip(rtbTXRAN, sngValue)
-		sngValue = "The Channel can be programmed for a unique Call Type that will let the radio make" & vbNewLine & "an individual call or group call."
-		ToolTip1.SetToolTip(cmbCallType, sngValue)
-		sngValue = "The Channel can be programmed for a unique Destination ID that will let the radio make" & vbNewLine & "a call to a specified destination. It can be left blank, be set from 1-65,519, or set to" & vbNewLine & "65,535 for All Call."
-		ToolTip1.SetToolTip(rtbDestID, sngValue)
-		sngValue = "The channel can be programmed for a unique RX RAN code that will be used to mute unwanted" & vbNewLine & "communications, and provide the user smoother communications, 0 to 63 (0 is no RAN)"
-		ToolTip1.SetToolTip(rtbRXRAN, sngValue)
-		sngValue = "The Channel can be programmed for a unique RX Group that will let the radio receive" & vbNewLine & "Group calls. It can be set from 1-65,519."
-		ToolTip1.SetToolTip(rtbRXGroupVoice, sngValue)
-		sngValue = "The Channel can be programmed for a unique Squelch Type that will be used to mute unwanted" & vbNewLine & "communications, and provide the user smoother communications, RAN, ID, RAN + ID or Off."
-		ToolTip1.SetToolTip(cmbSQType, sngValue)
-		sngValue = "Select a number between -2 and 5 to adjust the receiver carrier squelch setting. A number" & vbNewLine & "-2 will set the squelch sensitivity to allow a weak, distant signal to be  received. A number" & vbNewLine & "5 will set the squelch sensitivity to block out all but strong, near range signals."
-		ToolTip1.SetToolTip(cmbSquelch, sngValue)
-		sngValue = "Selects frequency and bandwidth from a list."
-		ToolTip1.SetToolTip(cmbRxFrqTable, sngValue)
-		sngValue = "Selects subaudible tone/code from list. If a tone/code is selected the received" & vbNewLine & "signal must have the proper subaudible tone/code to be heard. None means no" & vbNewLine & "subaudible tone/code is required for the signal to be heard."
-		ToolTip1.SetToolTip(cmbRxScc, sngValue)
-		sngValue = "Selects subaudible tone/code from list. This is required if a receiver is set for" & vbNewLine & "tone/code decoding. Then receivers setup to receive the selected subaudible tone" & vbNewLine & "will be able to receive the signal."
-		ToolTip1.SetToolTip(cmbTxScc, sngValue)
-		sngValue = "Inverts polarity of digital signaling for use with other radios which require it."
-		ToolTip1.SetToolTip(chkQCDecodePol, sngValue)
-		sngValue = "Optimizes the unit for narrowband (12.5 kHz Bandwidth, +/-2.5 kHz deviation)" & vbNewLine & "operation. If the station license calls for narrowband operation, this option" & vbNewLine & "must be selected to meet FCC regulations."
-		ToolTip1.SetToolTip(chkNarrow, sngValue)
-		sngValue = "The unit can be programmed for either high (2-watt)(UHF only) or low (1-watt) power" & vbNewLine & "operation. High power will allow slightly greater range, but will reduce battery life."
-		ToolTip1.SetToolTip(optHiPwr, sngValue)
-		ToolTip1.SetToolTip(optLoPwr, sngValue)
-		sngValue = "If Paging Encode has been set for DTMF or Selcall, the encode string can be transmitted" & vbNewLine & "each time the radio PTT button is pressed"
-		ToolTip1.SetToolTip(chkANIonPTT, sngValue)
+		tipText = "The Channel can be programmed for a unique TX RAN code that will be used to mute" & vbNewLine & "unwanted communications, and provide the user smoother communications," & vbNewLine & "0 to 63 (0 is no RAN)."
+		ToolTip1.SetToolTip(rtbTXRAN, tipText)
+		tipText = "The Channel can be programmed for a unique Call Type that will let the radio make" & vbNewLine & "an individual call or group call."
+		ToolTip1.SetToolTip(cmbCallType, tipText)
+		tipText = "The Channel can be programmed for a unique Destination ID that will let the radio make" & vbNewLine & "a call to a specified destination. It can be left blank, be set from 1-65,519, or set to" & vbNewLine & "65,535 for All Call."
+		ToolTip1.SetToolTip(rtbDestID, tipText)
+		tipText = "The channel can be programmed for a unique RX RAN code that will be used to mute unwanted" & vbNewLine & "communications, and provide the user smoother communications, 0 to 63 (0 is no RAN)"
+		ToolTip1.SetToolTip(rtbRXRAN, tipText)
+		tipText = "The Channel can be programmed for a unique RX Group that will let the radio receive" & vbNewLine & "Group calls. It can be set from 1-65,519."
+		ToolTip1.SetToolTip(rtbRXGroupVoice, tipText)
+		tipText = "The Channel can be programmed for a unique Squelch Type that will be used to mute unwanted" & vbNewLine & "communications, and provide the user smoother communications, RAN, ID, RAN + ID or Off."
+		ToolTip1.SetToolTip(cmbSQType, tipText)
+		tipText = "Select a number between -2 and 5 to adjust the receiver carrier squelch setting. A number" & vbNewLine & "-2 will set the squelch sensitivity to allow a weak, distant signal to be  received. A number" & vbNewLine & "5 will set the squelch sensitivity to block out all but strong, near range signals."
+		ToolTip1.SetToolTip(cmbSquelch, tipText)
+		tipText = "Selects frequency and bandwidth from a list."
+		ToolTip1.SetToolTip(cmbRxFrqTable, tipText)
+		tipText = "Selects subaudible tone/code from list. If a tone/code is selected the received" & vbNewLine & "signal must have the proper subaudible tone/code to be heard. None means no" & vbNewLine & "subaudible tone/code is required for the signal to be heard."
+		ToolTip1.SetToolTip(cmbRxScc, tipText)
+		tipText = "Selects subaudible tone/code from list. This is required if a receiver is set for" & vbNewLine & "tone/code decoding. Then receivers setup to receive the selected subaudible tone" & vbNewLine & "will be able to receive the signal."
+		ToolTip1.SetToolTip(cmbTxScc, tipText)
+		tipText = "Inverts polarity of digital signaling for use with other radios which require it."
+		ToolTip1.SetToolTip(chkQCDecodePol, tipText)
+		tipText = "Optimizes the unit for narrowband (12.5 kHz Bandwidth, +/-2.5 kHz deviation)" & vbNewLine & "operation. If the station license calls for narrowband operation, this option" & vbNewLine & "must be selected to meet FCC regulations."
+		ToolTip1.SetToolTip(chkNarrow, tipText)
+		tipText = "The unit can be programmed for either high (2-watt)(UHF only) or low (1-watt) power" & vbNewLine & "operation. High power will allow slightly greater range, but will reduce battery life."
+		ToolTip1.SetToolTip(optHiPwr, tipText)
+		ToolTip1.SetToolTip(optLoPwr, tipText)
+		tipText = "If Paging Encode has been set for DTMF or Selcall, the encode string can be transmitted" & vbNewLine & "each time the radio PTT button is pressed"
+		ToolTip1.SetToolTip(chkANIonPTT, tipText)
 
 		' Channel data is loaded only after all tips are set.
 		EditConvChnlData(chanselect, False)
@@ -128,14 +128,14 @@ Partial Friend Class frmConvChnl
 
 	Public Sub EnterFreqCR(ByRef sender As RichTextBox)
 
-		Dim sngValue As Double
+		Dim freqHz As Double
 		Dim myChar As String
 		Dim subscript As Integer
 		Dim resultword As String = ""
-		Dim strIndx As Long
-		Dim strDiv As Long
-		Dim strRemainder As Long
-		Dim strDivRemainder As Long
+		Dim fineSteps As Long
+		Dim gridSteps As Long
+		Dim fineRemainder As Long
+		Dim gridRemainder As Long
 
 		' Undo the Return clamp from rtb_KeyDown so the box accepts typing again.
 		sender.MaxLength = MyLength
@@ -156,20 +156,21 @@ Partial Friend Class frmConvChnl
 
 			If VHFmodel Then
 
-				sngValue = Val(resultword) * 1000000
-				' In Hz, e.g. 150.0025 MHz is 150002500. strIndx and strDiv are step counts near
-				' the value, so a zero remainder means an exact multiple of 3125 Hz or 2500 Hz.
+				freqHz = Val(resultword) * 1000000
+				' In Hz, e.g. 150.0025 MHz is 150002500. fineSteps and gridSteps are the nearest whole
+				' numbers of 3125 Hz and 2500 Hz steps, and the remainders are the distances from them,
+				' rounded to whole Hz, so a zero remainder means a multiple of 3125 Hz or 2500 Hz.
 				' 150002500 / 2500 = 60001, so it is accepted. 150003125 is a multiple of 3125
 				' only (48001 steps) and is accepted just on Narr_3125_Model.
-				strIndx = (sngValue + 1562.5) \ 3125
-				strDiv = (sngValue + 1250) \ 2500
-				strRemainder = Math.Abs(sngValue - (CDbl(strIndx * 3125)))
-				strDivRemainder = Math.Abs(sngValue - (CDbl(strDiv * 2500)))
+				fineSteps = (freqHz + 1562.5) \ 3125
+				gridSteps = (freqHz + 1250) \ 2500
+				fineRemainder = Math.Abs(freqHz - (CDbl(fineSteps * 3125)))
+				gridRemainder = Math.Abs(freqHz - (CDbl(gridSteps * 2500)))
 
-				If strDivRemainder = 0 Then
+				If gridRemainder = 0 Then
 					' Six decimals, e.g. 150.0025 shows as 150.002500.
 					sender.Text = Format(Val(sender.Text), "###.000000")
-				ElseIf strRemainder = 0 Then
+				ElseIf fineRemainder = 0 Then
 					If Narr_3125_Model Then
 						sender.Text = Format(Val(sender.Text), "###.000000")
 					Else
@@ -185,17 +186,17 @@ Partial Friend Class frmConvChnl
 					Exit Sub
 				End If
 			Else
-				sngValue = Val(resultword) * 1000000
-				strIndx = (sngValue + 1562.5) \ 3125
+				freqHz = Val(resultword) * 1000000
+				fineSteps = (freqHz + 1562.5) \ 3125
 				' Other models use a 6250 Hz grid instead of 2500 Hz, e.g. 462.5625 MHz =
 				' 462562500 Hz = 74010 × 6250.
-				strDiv = (sngValue + 3125) \ 6250
-				strRemainder = Math.Abs(sngValue - (CDbl(strIndx * 3125)))
-				strDivRemainder = Math.Abs(sngValue - (CDbl(strDiv * 6250)))
+				gridSteps = (freqHz + 3125) \ 6250
+				fineRemainder = Math.Abs(freqHz - (CDbl(fineSteps * 3125)))
+				gridRemainder = Math.Abs(freqHz - (CDbl(gridSteps * 6250)))
 
-				If strDivRemainder = 0 Then
+				If gridRemainder = 0 Then
 					sender.Text = Format(Val(sender.Text), "###.000000")
-				ElseIf strRemainder = 0 Then
+				ElseIf fineRemainder = 0 Then
 					If Narr_3125_Model Then
 						sender.Text = Format(Val(sender.Text), "###.000000")
 					Else
@@ -445,9 +446,9 @@ Partial Friend Class frmConvChnl
 						e.Handled = True
 					End If
 				ElseIf sender.name = "rtbTxFreq" Then
-					Dim sngValue As Short
+					Dim KeyAscii As Short
 
-					sngValue = CShort(Asc(e.KeyChar))
+					KeyAscii = CShort(Asc(e.KeyChar))
 
 					If e.KeyChar = "=" Then
 						rtbTxFreq.Text = rtbRxFreq.Text
@@ -467,11 +468,11 @@ Partial Friend Class frmConvChnl
 					' EnterFreq rejects '=' and '+' as non-digits, so only their copy effect
 					' remains and the character is never typed.
 					EnterFreq(e, sender)
-					If sngValue = 13 Or e.KeyChar = Chr(0) Then
-						sngValue = 0
+					If KeyAscii = 13 Or e.KeyChar = Chr(0) Then
+						KeyAscii = 0
 					End If
-					e.KeyChar = Chr(sngValue)
-					If sngValue = 0 Then
+					e.KeyChar = Chr(KeyAscii)
+					If KeyAscii = 0 Then
 						e.Handled = True
 					End If
 				End If
