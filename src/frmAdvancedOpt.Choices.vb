@@ -1,11 +1,3 @@
-#Region "Imports"
-
-Imports System.ComponentModel
-Imports System.Text.RegularExpressions
-Imports DRADAFEN.Types.SubToneFreqs
-
-#End Region
-
 Partial Friend Class frmAdvancedOpt
     Inherits System.Windows.Forms.Form
 
@@ -14,9 +6,6 @@ Partial Friend Class frmAdvancedOpt
     Public WithEvents _LblUOM_0 As System.Windows.Forms.Label
     Public WithEvents chkAutoReset As System.Windows.Forms.CheckBox
     Public WithEvents chkSQ_Chan_Sel As System.Windows.Forms.CheckBox
-#End Region
-
-#Region "Declarations - Globals"
 #End Region
 
 #Region "Control Events - Form Events"
@@ -192,9 +181,6 @@ Partial Friend Class frmAdvancedOpt
         ' a caller cannot tell from the result whether the settings were saved.
         Me.Close()
     End Sub
-
-#End Region
-#Region "Events - Text Boxes"
 
 #End Region
 

@@ -97,7 +97,7 @@ Partial Class frmAdvancedOpt
                         ' capped. For example, 1.5 s is stored as 48, and the cap gives 7.96 * 32
                         ' = 254.72.
                         If Val(rtbEncode1stDur.Text) > 7.96 Then
-                            Temp_RadioData.EncodeInfo(SP).Duration1 = CSng(CSng("7.96") * 32)
+                            Temp_RadioData.EncodeInfo(SP).Duration1 = CSng("7.96") * 32
                         Else
                             Temp_RadioData.EncodeInfo(SP).Duration1 = CDbl(rtbEncode1stDur.Text) * 32
                         End If
@@ -107,7 +107,7 @@ Partial Class frmAdvancedOpt
 
                     If rtbEncode2ndDur.Text <> "" Then
                         If Val(rtbEncode2ndDur.Text) > 7.96 Then
-                            Temp_RadioData.EncodeInfo(SP).Duration2 = CSng(CSng("7.96") * 32)
+                            Temp_RadioData.EncodeInfo(SP).Duration2 = CSng("7.96") * 32
                         Else
                             Temp_RadioData.EncodeInfo(SP).Duration2 = CDbl(rtbEncode2ndDur.Text) * 32
                         End If
@@ -359,7 +359,7 @@ Partial Class frmAdvancedOpt
 
                 If rtbDecode1stDur.Text <> "" Then
                     If Val(rtbDecode1stDur.Text) > 7.96 Then
-                        Temp_RadioData.DecodeInfo(SP).Duration1 = CSng(CSng("7.96") * 32)
+                        Temp_RadioData.DecodeInfo(SP).Duration1 = CSng("7.96") * 32
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration1 = CDbl(rtbDecode1stDur.Text) * 32
                     End If
@@ -369,7 +369,7 @@ Partial Class frmAdvancedOpt
 
                 If rtbDecode2ndDur.Text <> "" Then
                     If Val(rtbDecode2ndDur.Text) > 7.96 Then
-                        Temp_RadioData.DecodeInfo(SP).Duration2 = CSng(CSng("7.96") * 32)
+                        Temp_RadioData.DecodeInfo(SP).Duration2 = CSng("7.96") * 32
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration2 = CDbl(rtbDecode2ndDur.Text) * 32
                     End If

@@ -95,9 +95,9 @@ Partial Friend Class frmAdvancedOpt
                         tone1 = "    " & FormatNumber(Math.Round(RadioData.TwoToneTable(k).Tone1, 1), 1) & " Hz"
                         ' Durations are stored in 1/32 second steps and shown to two decimals. For
                         ' example, 8 gives 0.25 Sec and 256 gives 8 Sec.
-                        dur1 = "  " & CDbl(Math.Round(CDbl(RadioData.TwoToneTable(k).Duration1) / 32, 2)) & " Sec"
-                        tone2 = "    " & FormatNumber(Math.Round(CDbl(RadioData.TwoToneTable(k).Tone2), 1), 1) & " Hz"
-                        dur2 = "  " & CDbl(Math.Round(CDbl(RadioData.TwoToneTable(k).Duration2) / 32, 2)) & " Sec"
+                        dur1 = "  " & Math.Round(RadioData.TwoToneTable(k).Duration1 / 32, 2) & " Sec"
+                        tone2 = "    " & FormatNumber(Math.Round(RadioData.TwoToneTable(k).Tone2, 1), 1) & " Hz"
+                        dur2 = "  " & Math.Round(RadioData.TwoToneTable(k).Duration2 / 32, 2) & " Sec"
                         ' Row k + 1 shows code k + 91, so the list index equals the stored table
                         ' number. Index 0 is "custom", index 1 is code 91 from TwoToneTable(0),
                         ' and index 9 is code 99.
@@ -325,9 +325,9 @@ Partial Friend Class frmAdvancedOpt
                 For k = 0 To 8
 
                     tone1 = "    " & FormatNumber(Math.Round(RadioData.TwoToneTable(k).Tone1, 1), 1) & " Hz"
-                    dur1 = "  " & CDbl(Math.Round(CDbl(RadioData.TwoToneTable(k).Duration1) / 32, 2)) & " Sec"
-                    tone2 = "    " & FormatNumber(Math.Round(CDbl(RadioData.TwoToneTable(k).Tone2), 1), 1) & " Hz"
-                    dur2 = "  " & CDbl(Math.Round(CDbl(RadioData.TwoToneTable(k).Duration2) / 32, 2)) & " Sec"
+                    dur1 = "  " & Math.Round(RadioData.TwoToneTable(k).Duration1 / 32, 2) & " Sec"
+                    tone2 = "    " & FormatNumber(Math.Round(RadioData.TwoToneTable(k).Tone2, 1), 1) & " Hz"
+                    dur2 = "  " & Math.Round(RadioData.TwoToneTable(k).Duration2 / 32, 2) & " Sec"
                     cmb2ToneDecodeTable.Items.Insert(k + 1, (k + 91) & tone1 & dur1 & tone2 & dur2)
 
                 Next
@@ -407,9 +407,6 @@ Partial Friend Class frmAdvancedOpt
         ' LoadPQCFormData reads Temp_RadioData for the customer ID label, so this must run before
         ' it.
         Temp_RadioData = RadioData
-
-        frmConvChnl.Encode = frmConvChnl.Encode
-        Dim Encode As Boolean = frmConvChnl.Encode
 
         tipText = "Nine predetermined 2-tone codes are preprogrammed into the unit and numbered." & vbNewLine & _
                 "These nine codes are supported by other Ralredor radio products which have 2-tone" & vbNewLine & _

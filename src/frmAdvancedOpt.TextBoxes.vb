@@ -46,7 +46,6 @@ Partial Class frmAdvancedOpt
                 e.Handled = True
                 If sender.text = vbCr Or sender.text = vbLf Then
                     sender.text = "0"   ' If return was pressed the set value = "0" UNLESS THE FIELD IS BLANK
-                Else
                 End If
 
                 e.KeyChar = ""
@@ -101,7 +100,7 @@ Partial Class frmAdvancedOpt
                     End If
                 End If
 
-            Case "rtbDecode1stTone", "rtbDecode2ndTone", "rtbDecodeAllCallTone", "rtbEncode1stTone", "rtbEncode1stTone", "rtbEncode2ndTone"
+            Case "rtbDecode1stTone", "rtbDecode2ndTone", "rtbDecodeAllCallTone", "rtbEncode1stTone", "rtbEncode2ndTone"
                 If sender.text <> "" Then
                     ' Val reads only the leading number, so "00", "0.0" or text with no leading
                     ' digits count as zero and clear the box.
@@ -150,14 +149,10 @@ Partial Class frmAdvancedOpt
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim t As String
-        Dim ctrl As Control
         ' Shows the name of the focused control. When there is no active control, the failed
         ' lookup is swallowed.
-        ctrl = Me.ActiveControl
         Try
-            t = ctrl.Name
-            Label1.Text = t
+            Label1.Text = Me.ActiveControl.Name
         Catch
         End Try
     End Sub

@@ -18,7 +18,6 @@ Partial Friend Class frmConvChnl
 
         '=== Rx Frequency ==========================================================
         Dim tbcFreq As Integer
-        Dim strFreq As String
 
         ' Index 0 means the frequency is typed into rtbRxFreq. Index n picks table entry n - 1.
         If Me.cmbRxFrqTable.SelectedIndex <> 0 Then 'check to see if freq is in table
@@ -55,7 +54,7 @@ Partial Friend Class frmConvChnl
             Me.Temp_RadioData.ChanStruct(SP, 4) = CByte(((tbcFreq \ 256) And &HFF))
             Me.Temp_RadioData.ChanStruct(SP, 5) = CByte(tbcFreq And &HFF)
         Else
-            Me.Temp_RadioData.ChanStruct(SP, 4) = CByte(0)
+            Me.Temp_RadioData.ChanStruct(SP, 4) = 0
             Me.Temp_RadioData.ChanStruct(SP, 5) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code decode polarity=================================================
@@ -69,7 +68,7 @@ Partial Friend Class frmConvChnl
             Me.Temp_RadioData.ChanStruct(SP, 6) = CByte(((tbcFreq \ 256) And &HFF))
             Me.Temp_RadioData.ChanStruct(SP, 7) = CByte(tbcFreq And &HFF)
         Else
-            Me.Temp_RadioData.ChanStruct(SP, 6) = CByte(0)
+            Me.Temp_RadioData.ChanStruct(SP, 6) = 0
             Me.Temp_RadioData.ChanStruct(SP, 7) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code encode polarity=================================================
@@ -96,7 +95,6 @@ Err_Check_ConvData:
 
         '=== X-Platform ===============================================================
         Dim tbcFreq As Integer
-        Dim strFreq As String
 
         '=== Rx Frequency ==========================================================
         If Me.cmbRxFrqTable.SelectedIndex <> 0 Then 'check to see if freq is in table
@@ -123,7 +121,7 @@ Err_Check_ConvData:
             RadioData.ChanStruct(SP, 4) = CByte(((tbcFreq \ 256) And &HFF))
             RadioData.ChanStruct(SP, 5) = CByte(tbcFreq And &HFF)
         Else
-            RadioData.ChanStruct(SP, 4) = CByte(0)
+            RadioData.ChanStruct(SP, 4) = 0
             RadioData.ChanStruct(SP, 5) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code decode polarity=================================================
@@ -136,7 +134,7 @@ Err_Check_ConvData:
             RadioData.ChanStruct(SP, 6) = CByte(((tbcFreq \ 256) And &HFF))
             RadioData.ChanStruct(SP, 7) = CByte(tbcFreq And &HFF)
         Else
-            RadioData.ChanStruct(SP, 6) = CByte(0)
+            RadioData.ChanStruct(SP, 6) = 0
             RadioData.ChanStruct(SP, 7) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code encode polarity=================================================
@@ -275,7 +273,6 @@ Err_Commit_ConvData:
 
         '==================================================================================
         Dim tbcFreq As Short
-        Dim strFreq As String
         Dim bcdDigits As String
 
         ' Bytes 0 and 1 are read as four BCD digits to tell the two storage forms apart. A zero

@@ -13,7 +13,6 @@ Partial Friend Class frmConvChnl
     'Edit Channels:  Loads the channel parameters for the selected channel
     Public Sub EditConvChnlData(ByRef WhichSystem As Short, ByRef useDefaults As Boolean)
         Dim i As Short
-        Dim quit As Short
         frmMain.pnlStatus.Visible = False
         ' WhichSystem is 1-based; SP is the zero-based row into ChanStruct.
         SP = WhichSystem - 1
@@ -23,13 +22,12 @@ Partial Friend Class frmConvChnl
         lblCustID.Text = "Customer ID:  " & RadioData.UserPrefs.EECust
         i = 0
         ' Eight entries, "-2" through "5", so list index = squelch level + 2.
-        quit = 8
         cmbSquelch.Items.Clear()
         Do
             ' should allow range of -2 to 5
             cmbSquelch.Items.Add(CStr(i - 2))
             i = i + 1
-        Loop Until i = quit
+        Loop Until i = 8
         ' A channel whose first two ChanStruct values are both zero is treated as empty.
         ' useDefaults is ByRef and is only ever set True here, so a caller passing True always
         ' gets defaults.

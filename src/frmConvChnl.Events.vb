@@ -103,11 +103,9 @@ Partial Friend Class frmConvChnl
 		'Given the Combo Box index (in the scan list) return a variable containing the DQC
 		'e.g. SCC = "Scan List 2-2" DQC = 2 + 32768 then return 32770.
 		
-		Dim tmpStr As String
 		' The last three characters of the item are read as an octal literal, e.g. an item ending
 		' "017" gives 15 and the function returns 32783.
-		tmpStr = "&O" & Trim(Strings.Right(cmbRxScc.Items.Item(Index), 3))
-		DQCCodeFromIndex = 32768 + CInt(tmpStr)
+		DQCCodeFromIndex = 32768 + CInt("&O" & Trim(Strings.Right(cmbRxScc.Items.Item(Index), 3)))
 	End Function
     Private Sub frmConvChnl_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = System.Windows.Forms.Keys.F1 Then
@@ -123,7 +121,7 @@ Partial Friend Class frmConvChnl
 		' Squelch types 0 and 2 do not use an RX RAN, so it is forced to 0 and locked. Other types
 		' reload the stored value for channel SP.
 		If cmbSQType.SelectedIndex = 0 Or cmbSQType.SelectedIndex = 2 Then
-			rtbRXRAN.Text = CStr(0)
+			rtbRXRAN.Text = "0"
 			rtbRXRAN.Enabled = False
 		Else
 			rtbRXRAN.Enabled = True
@@ -179,10 +177,10 @@ Partial Friend Class frmConvChnl
 		
 		cmbRxFrqTable.Items.Clear()
 		' Index 0 is the "0" entry, meaning no table frequency. Table entries start at index 1.
-		cmbRxFrqTable.Items.Add(CStr("0"))
+		cmbRxFrqTable.Items.Add("0")
 		
 		For i = 1 To N_Table_Freqs
-            cmbRxFrqTable.Items.Add((frmMain.dot_star_tag(RadioData.FreqTable(i - 1), RadioData.BWTable(i - 1), "", "")))
+            cmbRxFrqTable.Items.Add(frmMain.dot_star_tag(RadioData.FreqTable(i - 1), RadioData.BWTable(i - 1), "", ""))
         Next i
 		
 		'remove stuff if priorIndex was greater in size...
@@ -267,15 +265,11 @@ Partial Friend Class frmConvChnl
         frmAdvancedOpt.ShowDialog()
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim StatusInfo As Control
-        Dim stri As String
         ' ActiveControl can be Nothing. The empty Catch keeps the timer from failing when there is
         ' no name to read.
-        StatusInfo = Me.ActiveControl
         Try
-            stri = StatusInfo.Name
-            Label1.Text = stri
-        Catch ex As Exception
+            Label1.Text = Me.ActiveControl.Name
+        Catch
 
         End Try
 

@@ -1,17 +1,8 @@
 Option Strict Off
 Option Explicit On
-#Region "Uses"
-Imports System.ComponentModel
-#End Region
 
 Partial Friend Class frmConvChnl
 	Inherits System.Windows.Forms.Form
-#Region "Class Data"
-	
-#End Region
-
-#Region "Windows Form Designer generated code "
-#End Region 
 	
 	''' <summary>
 	''' Resets the form to a blank channel with default list selections. The indexes are list
@@ -62,9 +53,7 @@ Partial Friend Class frmConvChnl
 
 			' msgtext is shown ahead of the prompt. OK keeps the form open for more editing, and
 			' Cancel closes it without committing.
-			Dim msgresponse As Short = MsgBox(msgtext & " Press ""OK"" to return to editing, or ""Cancel"" to exit discarding any changes.", MsgBoxStyle.OkCancel, msgtitle)
-
-			If msgresponse = MsgBoxResult.Cancel Then
+			If MsgBox(msgtext & " Press ""OK"" to return to editing, or ""Cancel"" to exit discarding any changes.", MsgBoxStyle.OkCancel, msgtitle) = MsgBoxResult.Cancel Then
 
 				Me.Close()
 
@@ -164,8 +153,8 @@ Partial Friend Class frmConvChnl
 				' only (48001 steps) and is accepted just on Narr_3125_Model.
 				fineSteps = (freqHz + 1562.5) \ 3125
 				gridSteps = (freqHz + 1250) \ 2500
-				fineRemainder = Math.Abs(freqHz - (CDbl(fineSteps * 3125)))
-				gridRemainder = Math.Abs(freqHz - (CDbl(gridSteps * 2500)))
+				fineRemainder = Math.Abs(freqHz - fineSteps * 3125)
+				gridRemainder = Math.Abs(freqHz - gridSteps * 2500)
 
 				If gridRemainder = 0 Then
 					' Six decimals, e.g. 150.0025 shows as 150.002500.
@@ -191,8 +180,8 @@ Partial Friend Class frmConvChnl
 				' Other models use a 6250 Hz grid instead of 2500 Hz, e.g. 462.5625 MHz =
 				' 462562500 Hz = 74010 × 6250.
 				gridSteps = (freqHz + 3125) \ 6250
-				fineRemainder = Math.Abs(freqHz - (CDbl(fineSteps * 3125)))
-				gridRemainder = Math.Abs(freqHz - (CDbl(gridSteps * 6250)))
+				fineRemainder = Math.Abs(freqHz - fineSteps * 3125)
+				gridRemainder = Math.Abs(freqHz - gridSteps * 6250)
 
 				If gridRemainder = 0 Then
 					sender.Text = Format(Val(sender.Text), "###.000000")
@@ -232,10 +221,8 @@ Partial Friend Class frmConvChnl
 
 	Public Sub EnterFreq(ByRef e As System.Windows.Forms.KeyPressEventArgs, ByRef sender As RichTextBox)
 
-		Dim KeyAscii As Char = e.KeyChar
-
 		' Backspace is left untouched so it edits normally.
-		Select Case KeyAscii
+		Select Case e.KeyChar
 			Case Chr(8)
 
 				Return

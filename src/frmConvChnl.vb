@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Friend Class frmConvChnl
     Inherits System.Windows.Forms.Form
@@ -80,7 +79,6 @@ Partial Friend Class frmConvChnl
     Dim loading As Boolean
     Dim MyLength As Integer
     Dim freqset As Byte
-    Dim tempDigitalMode As Boolean
     ''' <summary>
     ''' This field is Public, so code outside the form can read or replace this radio data while the
     ''' dialog is open.
