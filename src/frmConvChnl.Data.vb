@@ -47,7 +47,7 @@ Partial Friend Class frmConvChnl
         ' Indices 0 to 51 are tone entries, stored as the BCD of the index in the low byte with a
         ' zero high byte. Higher indices are digital codes, stored as a 16-bit value from
         ' DQCCodeFromIndex.
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             ' LoadConvData reads this byte as a digital code only when bit &H80 is set. It takes
             ' bit 0 as the code's ninth bit and bit &H40 as polarity.
@@ -63,7 +63,7 @@ Partial Friend Class frmConvChnl
 
         '===PL to HEX===============================================================
         tbcFreq = Me.cmbTxScc.SelectedIndex
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             Me.Temp_RadioData.ChanStruct(SP, 6) = CByte(((tbcFreq \ 256) And &HFF))
             Me.Temp_RadioData.ChanStruct(SP, 7) = CByte(tbcFreq And &HFF)
@@ -116,7 +116,7 @@ Err_Check_ConvData:
 
         '===PL to HEX===============================================================
         tbcFreq = Me.cmbRxScc.SelectedIndex
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             RadioData.ChanStruct(SP, 4) = CByte(((tbcFreq \ 256) And &HFF))
             RadioData.ChanStruct(SP, 5) = CByte(tbcFreq And &HFF)
@@ -129,7 +129,7 @@ Err_Check_ConvData:
 
         '===PL to HEX===============================================================
         tbcFreq = Me.cmbTxScc.SelectedIndex
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             RadioData.ChanStruct(SP, 6) = CByte(((tbcFreq \ 256) And &HFF))
             RadioData.ChanStruct(SP, 7) = CByte(tbcFreq And &HFF)

@@ -117,13 +117,13 @@ Partial Friend Class frmConvChnl
             End If
 
             'enable QC Decode polarity check if qualifier chosen is 52 or above
-            If cmbRxScc.SelectedIndex > 51 Then
+            If cmbRxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
                 chkQCDecodePol.Enabled = True
             Else
                 chkQCDecodePol.Enabled = False
             End If
 
-            If cmbTxScc.SelectedIndex > 51 Then
+            If cmbTxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
                 chkQCEncodePol.Enabled = True
             Else
                 chkQCEncodePol.Enabled = False
@@ -140,7 +140,7 @@ Partial Friend Class frmConvChnl
         If loading = False Then cmbTxScc.SelectedIndex = cmbRxScc.SelectedIndex
 
         'enable QC Decode polarity check if qualifier chosen is 52 or above
-        If cmbRxScc.SelectedIndex > 51 Then
+        If cmbRxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
             ' Table channels never allow polarity inversion.
             If cmbRxFrqTable.SelectedIndex <> 0 Then
                 chkQCDecodePol.CheckState = CheckState.Unchecked
@@ -166,7 +166,7 @@ Partial Friend Class frmConvChnl
         End If
 
         'enable QC Encode polarity check if qualifier chosen is 52 or above
-        If cmbTxScc.SelectedIndex > 51 Then
+        If cmbTxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
             If cmbRxFrqTable.SelectedIndex <> 0 Then
                 chkQCEncodePol.CheckState = CheckState.Unchecked
                 chkQCEncodePol.Enabled = False

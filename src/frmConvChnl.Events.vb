@@ -111,8 +111,7 @@ Partial Friend Class frmConvChnl
         If e.KeyValue = System.Windows.Forms.Keys.F1 Then
             frmMain.menuHelp.PerformClick()
         Else
-            ' Key value 115 is F4, so Alt+F4 closes the form.
-            If e.Alt = True And e.KeyValue = 115 Then
+            If e.Alt = True And e.KeyValue = Keys.F4 Then
                 Me.Close()
             End If
         End If

@@ -223,13 +223,13 @@ Partial Friend Class frmConvChnl
 
 		' Backspace is left untouched so it edits normally.
 		Select Case e.KeyChar
-			Case Chr(8)
+			Case ControlChars.Back
 
 				Return
 
-			Case Chr(13)
+			Case ControlChars.Cr
 
-				e.KeyChar = Chr(0)
+				e.KeyChar = ControlChars.NullChar
 
 				EnterFreqCR(sender)
 
@@ -237,7 +237,7 @@ Partial Friend Class frmConvChnl
 
 				' Only one decimal point is allowed.
 				If InStr(1, sender.Text, ".", CompareMethod.Text) <> 0 Then
-					e.KeyChar = Chr(0)
+					e.KeyChar = ControlChars.NullChar
 				End If
 
 			Case Else
@@ -293,16 +293,16 @@ Partial Friend Class frmConvChnl
 		Select Case sender.name
 			Case "rtbDTMF"
 				Select Case e.KeyChar
-					Case Chr(8)
+					Case ControlChars.Back
 
-					Case Chr(27)
+					Case Chr(Keys.Escape)
 						sender.text = OldValue
-					Case Chr(13)
+					Case ControlChars.Cr
 						e.Handled = True
 						If (sender.text = vbCr) Or (sender.text = vbLf) Then
 							sender.text = "0"
 						End If
-						e.KeyChar = Chr(0)
+						e.KeyChar = ControlChars.NullChar
 						sender.MaxLength = MyLength
 						rtb_Leave(sender, New System.EventArgs)
 						OldValue = sender.text
@@ -315,19 +315,19 @@ Partial Friend Class frmConvChnl
 				sender.SelectionAlignment = HorizontalAlignment.Center
 			Case "rtbIDCode"
 				Select Case e.KeyChar
-					Case Chr(8)
+					Case ControlChars.Back
 
-					Case Chr(27)
+					Case Chr(Keys.Escape)
 						sender.text = OldValue
 					Case " "c
 						sender.text = ""
-						e.KeyChar = Chr(0)
-					Case Chr(13)
+						e.KeyChar = ControlChars.NullChar
+					Case ControlChars.Cr
 						e.Handled = True
 						If (sender.text = vbCr) Or (sender.text = vbLf) Then
 							sender.text = "0"
 						End If
-						e.KeyChar = Chr(0)
+						e.KeyChar = ControlChars.NullChar
 						sender.MaxLength = MyLength
 						rtb_Leave(sender, New System.EventArgs)
 					Case Else
@@ -340,22 +340,22 @@ Partial Friend Class frmConvChnl
 
 			Case "rtbRXGroupVoice"
 				Select Case e.KeyChar
-					Case Chr(8)
+					Case ControlChars.Back
 
 					' Escape restores the value captured on entry.
-					Case Chr(27)
+					Case Chr(Keys.Escape)
 						sender.text = OldValue
 					' Space clears the whole field, which lets the ID be left blank.
 					Case " "c
 						sender.text = ""
-						e.KeyChar = Chr(0)
-					Case Chr(13)
+						e.KeyChar = ControlChars.NullChar
+					Case ControlChars.Cr
 						e.Handled = True
 						' A field holding only a line break becomes "0" rather than staying blank.
 						If (sender.text = vbCr) Or (sender.text = vbLf) Then
 							sender.text = "0"
 						End If
-						e.KeyChar = Chr(0)
+						e.KeyChar = ControlChars.NullChar
 						sender.MaxLength = MyLength
 						rtb_Leave(sender, New System.EventArgs)
 					Case Else
@@ -369,19 +369,19 @@ Partial Friend Class frmConvChnl
 
 			Case "rtbDestID"
 				Select Case e.KeyChar
-					Case Chr(8)
+					Case ControlChars.Back
 
-					Case Chr(27)
+					Case Chr(Keys.Escape)
 						sender.text = OldValue
 					Case " "c
 						sender.text = ""
-						e.KeyChar = Chr(0)
-					Case Chr(13)
+						e.KeyChar = ControlChars.NullChar
+					Case ControlChars.Cr
 						e.Handled = True
 						If (sender.text = vbCr) Or (sender.text = vbLf) Then
 							sender.text = "0"
 						End If
-						e.KeyChar = Chr(0)
+						e.KeyChar = ControlChars.NullChar
 						sender.MaxLength = MyLength
 						rtb_Leave(sender, New System.EventArgs)
 					Case Else
@@ -394,16 +394,16 @@ Partial Friend Class frmConvChnl
 			Case "rtbTXRAN", "rtbRXRAN", "rtbTXTimeOut"
 
 				Select Case e.KeyChar
-					Case Chr(8)
+					Case ControlChars.Back
 
-					Case Chr(27)
+					Case Chr(Keys.Escape)
 						sender.text = OldValue
-					Case Chr(13)
+					Case ControlChars.Cr
 						e.Handled = True
 						If (sender.text = vbCr) Or (sender.text = vbLf) Then
 							sender.text = "0"
 						End If
-						e.KeyChar = Chr(0)
+						e.KeyChar = ControlChars.NullChar
 						sender.MaxLength = MyLength
 						rtb_Leave(sender, New System.EventArgs)
 					Case Else
@@ -425,7 +425,7 @@ Partial Friend Class frmConvChnl
 					EnterFreq(e, sender)
 					' EnterFreq has already validated on Return, and nulls a key it refuses, such as
 					' a second decimal point. Mapping the key to a handled null keeps it out of the box.
-					If KeyAscii = 13 Or e.KeyChar = Chr(0) Then
+					If KeyAscii = Keys.Return Or e.KeyChar = ControlChars.NullChar Then
 						KeyAscii = 0
 					End If
 					e.KeyChar = Chr(KeyAscii)
@@ -455,7 +455,7 @@ Partial Friend Class frmConvChnl
 					' EnterFreq rejects '=' and '+' as non-digits, so only their copy effect
 					' remains and the character is never typed.
 					EnterFreq(e, sender)
-					If KeyAscii = 13 Or e.KeyChar = Chr(0) Then
+					If KeyAscii = Keys.Return Or e.KeyChar = ControlChars.NullChar Then
 						KeyAscii = 0
 					End If
 					e.KeyChar = Chr(KeyAscii)
