@@ -32,8 +32,9 @@ Partial Class frmAdvancedOpt
 
         'Separate selcall and 2-tone encode parameters
         If frmConvChnl.Encode Then 'transmit tab
-            ' The transmit tab handles the MCS-2000/PRO5150 series here and the R-Series in the
-            ' ElseIf below. Each uses CurrentMode 3, 2 and 1 for its signalling type.
+            ' The transmit tab handles the MCS-2000/PRO5150 series here, where CurrentMode 3, 2 and
+            ' 1 are Selcall, DTMF and 2-tone, and the R-Series in the ElseIf below, where 2 is
+            ' Selcall and 1 is DTMF.
             If R_Series = False Then 'MCS-2000/PRO5150 SERIES
                 If CurrentMode = 3 Then 'SELCALL
                     If rtbEncodeUnitCode.Text = "" Then 'found error
@@ -114,11 +115,11 @@ Partial Class frmAdvancedOpt
                     End If
 
                 End If 'current mode
-            ElseIf R_Series Then 'R-SERIES (no selcall)
+            ElseIf R_Series Then 'R-SERIES (no 2-tone)
 
                 ' On the R-Series, the code entered in this mode is converted with hex2num, not
                 ' with the keypad list used in the next mode.
-                If CurrentMode = 2 Then 'DTMF
+                If CurrentMode = 2 Then 'SELCALL
                     If rtbEncodeUnitCode.Text = "" Then 'found error
                         msgtext = "Selcall Unit code must be entered. "
                         msgtitle = "Selcall Form Error"
@@ -138,7 +139,7 @@ Partial Class frmAdvancedOpt
                         Next i
                     End If 'rtbEncodeUnitcode error
 
-                ElseIf CurrentMode = 1 Then '2-TONE
+                ElseIf CurrentMode = 1 Then 'DTMF
                     'rtbEncodeunitcode can lose focus and leave event will execute (theoretically, only because it is no visible - but it is..weird
                     If rtbEncodeUnitCode.Focused Then rtb_Leave(rtbEncodeUnitCode, New System.EventArgs) 'assume leave will definitely occur
                     If rtbEncodeUnitCode.Text = "" Then 'found error

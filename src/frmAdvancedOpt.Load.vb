@@ -39,7 +39,7 @@ Partial Friend Class frmAdvancedOpt
                 pnl2Tone.Visible = True
                 lbl2Tone_Encode.Visible = True
 
-                If CurrentMode = 3 Then 'DTMF
+                If CurrentMode = 3 Then 'Selcall
                     lblDTMF_Encode.Text = "Selcall"
                     pnlDTMF_Encode.Enabled = True
                     pnl2Tone.Enabled = False
@@ -59,7 +59,7 @@ Partial Friend Class frmAdvancedOpt
                     rtbEncodeUnitCode.Text = temp
                     rtbEncodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
 
-                ElseIf CurrentMode = 2 Then 'ID Code
+                ElseIf CurrentMode = 2 Then 'DTMF
                     lblDTMF_Encode.Text = "DTMF"
                     pnlDTMF_Encode.Enabled = True
                     pnl2Tone.Enabled = False
@@ -122,7 +122,7 @@ Partial Friend Class frmAdvancedOpt
                 ' In R Series the two-tone panel is hidden and there is no two-tone branch. Here 2
                 ' uses the Selcall alphabet and 1 the DTMF alphabet, where other radios use 3 and
                 ' 2.
-                If CurrentMode = 2 Then  'DTMF
+                If CurrentMode = 2 Then  'Selcall
                     lblDTMF_Encode.Text = "Selcall"
                     pnlDTMF_Encode.Enabled = True
                     pnl2Tone.Enabled = False
@@ -134,7 +134,7 @@ Partial Friend Class frmAdvancedOpt
                     rtbEncodeUnitCode.Text = temp
                     rtbEncodeUnitCode.SelectionAlignment = HorizontalAlignment.Center
 
-                ElseIf CurrentMode = 1 Then  'ID Code
+                ElseIf CurrentMode = 1 Then  'DTMF
                     lblDTMF_Encode.Text = "DTMF"
                     pnlDTMF_Encode.Enabled = True
                     pnl2Tone.Enabled = False
@@ -167,7 +167,7 @@ Partial Friend Class frmAdvancedOpt
             rtbDecodeAllCallTone.Text = ""
             rtbDecodeAllCallDur.Text = ""
 
-            If CurrentMode = 3 Then 'DTMF
+            If CurrentMode = 3 Then 'Selcall
 
                 lblDTMFDecode2.Text = "Selcall"
                 pnlDTMFDecode1.Enabled = True
@@ -234,7 +234,7 @@ Partial Friend Class frmAdvancedOpt
                     temp = ""
                 End If
 
-            ElseIf CurrentMode = 2 Then  'ID Codes
+            ElseIf CurrentMode = 2 Then  'DTMF
 
                 lblDTMFDecode2.Text = "DTMF"
                 pnlDTMFDecode1.Enabled = True
@@ -471,10 +471,10 @@ Partial Friend Class frmAdvancedOpt
         tipText = "Checking this box will enable Inband Decode w/Subtone."
         ToolTip1.SetToolTip(ChkDecod_w_Subtone, tipText)
 
-        If CurrentMode = 3 Then 'DTMF
+        If CurrentMode = 3 Then 'Selcall
             tipText = "When this field is filled in with ID codes (0-9, A, B, C, D) the sequence of 3 to 7 codes will" & vbNewLine & _
             "decoded at the beginning of each transmission."
-        Else  'ID or 2 Tone
+        Else  'DTMF or 2 Tone
             ' This uses the same firmware cut-off as the encode box limit: 9 digits from 37.06,
             ' otherwise 7.
             If fwrev >= 37.06 Then
@@ -485,10 +485,10 @@ Partial Friend Class frmAdvancedOpt
         End If
         ToolTip1.SetToolTip(rtbEncodeUnitCode, tipText)
 
-        If CurrentMode = 3 Then 'DTMF
+        If CurrentMode = 3 Then 'Selcall
             tipText = "When this field is filled in with ID codes (0-9, A, B, C, D) the sequence of 3 to 7 codes will " & vbNewLine & _
             "decoded at the beginning of each transmission."
-        Else  'ID or 2 Tone
+        Else  'DTMF or 2 Tone
             If fwrev >= 37.06 Then
                 tipText = "When this field is filled in with DTMF codes (0-9,# ,* ,A ,B ,C ,D) the sequence of 3 to 9 codes" & vbNewLine & "will be decoded at the beginning of each transmission."
             Else

@@ -45,7 +45,7 @@ Partial Class frmAdvancedOpt
             Case Chr(Keys.Enter)
                 e.Handled = True
                 If sender.text = vbCr Or sender.text = vbLf Then
-                    sender.text = "0"   ' If return was pressed the set value = "0" UNLESS THE FIELD IS BLANK
+                    sender.text = "0"   ' A box holding only a line break becomes "0" rather than staying blank
                 End If
 
                 e.KeyChar = ""

@@ -93,7 +93,6 @@ Err_Check_ConvData:
     Public Function CommitConvData() As Boolean
         On Error GoTo Err_Commit_ConvData
 
-        '=== X-Platform ===============================================================
         Dim tbcFreq As Integer
 
         '=== Rx Frequency ==========================================================

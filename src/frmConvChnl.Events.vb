@@ -101,7 +101,6 @@ Partial Friend Class frmConvChnl
 
 	Private Function DQCCodeFromIndex(ByRef Index As Short) As Integer
 		'Given the Combo Box index (in the scan list) return a variable containing the DQC
-		'e.g. SCC = "Scan List 2-2" DQC = 2 + 32768 then return 32770.
 		
 		' The last three characters of the item are read as an octal literal, e.g. an item ending
 		' "017" gives 15 and the function returns 32783.
@@ -182,7 +181,7 @@ Partial Friend Class frmConvChnl
             cmbRxFrqTable.Items.Add(frmMain.dot_star_tag(RadioData.FreqTable(i - 1), RadioData.BWTable(i - 1), "", ""))
         Next i
 		
-		'remove stuff if priorIndex was greater in size...
+		'remove any items past the N_Table_Freqs table entries...
 		For i = cmbRxFrqTable.Items.Count - 1 To N_Table_Freqs + 1 Step -1
 			cmbRxFrqTable.Items.RemoveAt(i)
 		Next i

@@ -85,7 +85,9 @@ Partial Friend Class frmConvChnl
     ''' </summary>
     Public Temp_RadioData As Types.t_Radio
     ''' <summary>
-    ''' These public fields start as False and 0 until code outside the form sets them.
+    ''' The form sets these public fields itself: Encode when a paging settings button is clicked,
+    ''' EncodeMode and DecodeMode when the channel is loaded or a paging list selection changes.
+    ''' frmAdvancedOpt reads them.
     ''' </summary>
     Public Encode As Boolean
     Public EncodeMode As Short
