@@ -32,8 +32,9 @@ Partial Class frmAdvancedOpt
 
         'Separate selcall and 2-tone encode parameters
         If frmConvChnl.Encode Then 'transmit tab
-            ' The transmit tab handles the MCS-2000/PRO5150 series here and the R-Series in the
-            ' ElseIf below. Each uses CurrentMode 3, 2 and 1 for its signalling type.
+            ' The transmit tab handles the MCS-2000/PRO5150 series here, where CurrentMode 3, 2 and
+            ' 1 are Selcall, DTMF and 2-tone, and the R-Series in the ElseIf below, where 2 is
+            ' Selcall and 1 is DTMF.
             If R_Series = False Then 'MCS-2000/PRO5150 SERIES
                 If CurrentMode = 3 Then 'SELCALL
                     If rtbEncodeUnitCode.Text = "" Then 'found error
@@ -97,7 +98,7 @@ Partial Class frmAdvancedOpt
                         ' capped. For example, 1.5 s is stored as 48, and the cap gives 7.96 * 32
                         ' = 254.72.
                         If Val(rtbEncode1stDur.Text) > 7.96 Then
-                            Temp_RadioData.EncodeInfo(SP).Duration1 = CSng(CSng("7.96") * 32)
+                            Temp_RadioData.EncodeInfo(SP).Duration1 = CSng("7.96") * 32
                         Else
                             Temp_RadioData.EncodeInfo(SP).Duration1 = CDbl(rtbEncode1stDur.Text) * 32
                         End If
@@ -107,18 +108,18 @@ Partial Class frmAdvancedOpt
 
                     If rtbEncode2ndDur.Text <> "" Then
                         If Val(rtbEncode2ndDur.Text) > 7.96 Then
-                            Temp_RadioData.EncodeInfo(SP).Duration2 = CSng(CSng("7.96") * 32)
+                            Temp_RadioData.EncodeInfo(SP).Duration2 = CSng("7.96") * 32
                         Else
                             Temp_RadioData.EncodeInfo(SP).Duration2 = CDbl(rtbEncode2ndDur.Text) * 32
                         End If
                     End If
 
                 End If 'current mode
-            ElseIf R_Series Then 'R-SERIES (no selcall)
+            ElseIf R_Series Then 'R-SERIES (no 2-tone)
 
                 ' On the R-Series, the code entered in this mode is converted with hex2num, not
                 ' with the keypad list used in the next mode.
-                If CurrentMode = 2 Then 'DTMF
+                If CurrentMode = 2 Then 'SELCALL
                     If rtbEncodeUnitCode.Text = "" Then 'found error
                         msgtext = "Selcall Unit code must be entered. "
                         msgtitle = "Selcall Form Error"
@@ -138,7 +139,7 @@ Partial Class frmAdvancedOpt
                         Next i
                     End If 'rtbEncodeUnitcode error
 
-                ElseIf CurrentMode = 1 Then '2-TONE
+                ElseIf CurrentMode = 1 Then 'DTMF
                     'rtbEncodeunitcode can lose focus and leave event will execute (theoretically, only because it is no visible - but it is..weird
                     If rtbEncodeUnitCode.Focused Then rtb_Leave(rtbEncodeUnitCode, New System.EventArgs) 'assume leave will definitely occur
                     If rtbEncodeUnitCode.Text = "" Then 'found error
@@ -359,7 +360,7 @@ Partial Class frmAdvancedOpt
 
                 If rtbDecode1stDur.Text <> "" Then
                     If Val(rtbDecode1stDur.Text) > 7.96 Then
-                        Temp_RadioData.DecodeInfo(SP).Duration1 = CSng(CSng("7.96") * 32)
+                        Temp_RadioData.DecodeInfo(SP).Duration1 = CSng("7.96") * 32
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration1 = CDbl(rtbDecode1stDur.Text) * 32
                     End If
@@ -369,7 +370,7 @@ Partial Class frmAdvancedOpt
 
                 If rtbDecode2ndDur.Text <> "" Then
                     If Val(rtbDecode2ndDur.Text) > 7.96 Then
-                        Temp_RadioData.DecodeInfo(SP).Duration2 = CSng(CSng("7.96") * 32)
+                        Temp_RadioData.DecodeInfo(SP).Duration2 = CSng("7.96") * 32
                     Else
                         Temp_RadioData.DecodeInfo(SP).Duration2 = CDbl(rtbDecode2ndDur.Text) * 32
                     End If

@@ -45,8 +45,7 @@ Partial Class frmAdvancedOpt
             Case Chr(Keys.Enter)
                 e.Handled = True
                 If sender.text = vbCr Or sender.text = vbLf Then
-                    sender.text = "0"   ' If return was pressed the set value = "0" UNLESS THE FIELD IS BLANK
-                Else
+                    sender.text = "0"   ' A box holding only a line break becomes "0" rather than staying blank
                 End If
 
                 e.KeyChar = ""
@@ -82,7 +81,7 @@ Partial Class frmAdvancedOpt
     rtbDecodeAllCallTone.Leave, rtbEncode1stTone.Leave, rtbEncode2ndTone.Leave, rtbDecodeAllCallDur.Leave, rtbDecode2ndDur.Leave, rtbDecode1stDur.Leave, _
     rtbEncode2ndDur.Leave, rtbEncode1stDur.Leave, rtbDecodeUnitCode.Leave, rtbAllCall.Leave, rtbGrpCall.Leave, rtbEncodeUnitCode.Leave, _
     rtbDigitalSecondary.Leave, rtbDigitalPrimary.Leave, rtbResetTime.Leave
-        Dim Temp As Integer = 0
+        Dim rawValue As Integer = 0
         'convert to integer freq
         Select Case sender.name
             Case "rtbEncode1stDur", "rtbEncode2ndDur", "rtbDecode1stDur", "rtbDecode2ndDur", "rtbDecodeAllCallDur"
@@ -90,8 +89,8 @@ Partial Class frmAdvancedOpt
                 ' 1.3 * 32 = 41.6, which CInt rounds to 42, and 42 / 32 = 1.3125 is shown as 1.31.
                 ' Val stops at a second point and reads an empty box or a lone point as 0, which
                 ' the range check below rejects.
-                Temp = CInt(Val(sender.Text) * 32)
-                sender.Text = CStr(Math.Round(Temp / 32, 2))
+                rawValue = CInt(Val(sender.Text) * 32)
+                sender.Text = CStr(Math.Round(rawValue / 32, 2))
                 ' The range check runs only when Tag is set. A value out of range is replaced by
                 ' OldValue.
                 If sender.tag <> "" Then
@@ -101,7 +100,7 @@ Partial Class frmAdvancedOpt
                     End If
                 End If
 
-            Case "rtbDecode1stTone", "rtbDecode2ndTone", "rtbDecodeAllCallTone", "rtbEncode1stTone", "rtbEncode1stTone", "rtbEncode2ndTone"
+            Case "rtbDecode1stTone", "rtbDecode2ndTone", "rtbDecodeAllCallTone", "rtbEncode1stTone", "rtbEncode2ndTone"
                 If sender.text <> "" Then
                     ' Val reads only the leading number, so "00", "0.0" or text with no leading
                     ' digits count as zero and clear the box.
@@ -115,8 +114,8 @@ Partial Class frmAdvancedOpt
                         ' frmMain.Conv2ToneFreq forms the shown text. For example, 1000 gives
                         ' 3000. Val stops at a second point, and a value under 1 is taken as 1,
                         ' which the range check then rejects.
-                        Temp = CInt(3000000 / Math.Max(Val(sender.Text), 1))
-                        sender.Text = frmMain.Conv2ToneFreq(Temp)
+                        rawValue = CInt(3000000 / Math.Max(Val(sender.Text), 1))
+                        sender.Text = frmMain.Conv2ToneFreq(rawValue)
                         If sender.tag <> "" Then
                             If CompareMinMaxRTB(sender) Then
                                 OldValue = sender.text      ' update value if control focus is IN range
@@ -150,14 +149,10 @@ Partial Class frmAdvancedOpt
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim t As String
-        Dim ctrl As Control
         ' Shows the name of the focused control. When there is no active control, the failed
         ' lookup is swallowed.
-        ctrl = Me.ActiveControl
         Try
-            t = ctrl.Name
-            Label1.Text = t
+            Label1.Text = Me.ActiveControl.Name
         Catch
         End Try
     End Sub

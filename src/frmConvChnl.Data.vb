@@ -18,7 +18,6 @@ Partial Friend Class frmConvChnl
 
         '=== Rx Frequency ==========================================================
         Dim tbcFreq As Integer
-        Dim strFreq As String
 
         ' Index 0 means the frequency is typed into rtbRxFreq. Index n picks table entry n - 1.
         If Me.cmbRxFrqTable.SelectedIndex <> 0 Then 'check to see if freq is in table
@@ -48,14 +47,14 @@ Partial Friend Class frmConvChnl
         ' Indices 0 to 51 are tone entries, stored as the BCD of the index in the low byte with a
         ' zero high byte. Higher indices are digital codes, stored as a 16-bit value from
         ' DQCCodeFromIndex.
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             ' LoadConvData reads this byte as a digital code only when bit &H80 is set. It takes
             ' bit 0 as the code's ninth bit and bit &H40 as polarity.
             Me.Temp_RadioData.ChanStruct(SP, 4) = CByte(((tbcFreq \ 256) And &HFF))
             Me.Temp_RadioData.ChanStruct(SP, 5) = CByte(tbcFreq And &HFF)
         Else
-            Me.Temp_RadioData.ChanStruct(SP, 4) = CByte(0)
+            Me.Temp_RadioData.ChanStruct(SP, 4) = 0
             Me.Temp_RadioData.ChanStruct(SP, 5) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code decode polarity=================================================
@@ -64,12 +63,12 @@ Partial Friend Class frmConvChnl
 
         '===PL to HEX===============================================================
         tbcFreq = Me.cmbTxScc.SelectedIndex
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             Me.Temp_RadioData.ChanStruct(SP, 6) = CByte(((tbcFreq \ 256) And &HFF))
             Me.Temp_RadioData.ChanStruct(SP, 7) = CByte(tbcFreq And &HFF)
         Else
-            Me.Temp_RadioData.ChanStruct(SP, 6) = CByte(0)
+            Me.Temp_RadioData.ChanStruct(SP, 6) = 0
             Me.Temp_RadioData.ChanStruct(SP, 7) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code encode polarity=================================================
@@ -94,9 +93,7 @@ Err_Check_ConvData:
     Public Function CommitConvData() As Boolean
         On Error GoTo Err_Commit_ConvData
 
-        '=== X-Platform ===============================================================
         Dim tbcFreq As Integer
-        Dim strFreq As String
 
         '=== Rx Frequency ==========================================================
         If Me.cmbRxFrqTable.SelectedIndex <> 0 Then 'check to see if freq is in table
@@ -118,12 +115,12 @@ Err_Check_ConvData:
 
         '===PL to HEX===============================================================
         tbcFreq = Me.cmbRxScc.SelectedIndex
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             RadioData.ChanStruct(SP, 4) = CByte(((tbcFreq \ 256) And &HFF))
             RadioData.ChanStruct(SP, 5) = CByte(tbcFreq And &HFF)
         Else
-            RadioData.ChanStruct(SP, 4) = CByte(0)
+            RadioData.ChanStruct(SP, 4) = 0
             RadioData.ChanStruct(SP, 5) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code decode polarity=================================================
@@ -131,12 +128,12 @@ Err_Check_ConvData:
 
         '===PL to HEX===============================================================
         tbcFreq = Me.cmbTxScc.SelectedIndex
-        If (tbcFreq > 51) Then
+        If (tbcFreq > LAST_CTCSS_QC_CODE) Then
             tbcFreq = DQCCodeFromIndex(CShort(tbcFreq))
             RadioData.ChanStruct(SP, 6) = CByte(((tbcFreq \ 256) And &HFF))
             RadioData.ChanStruct(SP, 7) = CByte(tbcFreq And &HFF)
         Else
-            RadioData.ChanStruct(SP, 6) = CByte(0)
+            RadioData.ChanStruct(SP, 6) = 0
             RadioData.ChanStruct(SP, 7) = BinToBcd(CByte(tbcFreq))
         End If
         '===MU Code encode polarity=================================================
@@ -220,9 +217,9 @@ Err_Commit_ConvData:
         rtbRxFreq.Text = ""
         rtbTxFreq.Text = ""
         ' The tooltip shows the radio's allowed band, from RADFRQL to RADFRQH.
-        Dim loose_str As String = freqToStr(RadioData.ReadOnlys.RADFRQL) & " to " & freqToStr(RadioData.ReadOnlys.RADFRQH) & " MHz"
-        ToolTip1.SetToolTip(rtbRxFreq, loose_str)
-        ToolTip1.SetToolTip(rtbTxFreq, loose_str)
+        Dim bandText As String = freqToStr(RadioData.ReadOnlys.RADFRQL) & " to " & freqToStr(RadioData.ReadOnlys.RADFRQH) & " MHz"
+        ToolTip1.SetToolTip(rtbRxFreq, bandText)
+        ToolTip1.SetToolTip(rtbTxFreq, bandText)
 
         '==================================================================================
         If MURS Or CAN_GMRS Then
@@ -275,18 +272,17 @@ Err_Commit_ConvData:
 
         '==================================================================================
         Dim tbcFreq As Short
-        Dim strFreq As String
-        Dim strngtemp As String
+        Dim bcdDigits As String
 
         ' Bytes 0 and 1 are read as four BCD digits to tell the two storage forms apart. A zero
         ' first digit is a table entry, as in "0512". Any other first digit is a typed frequency
         ' stored in binary.
-        strngtemp = Format$(BcdToBin(RadioData.ChanStruct(SP, 0)), "00") + _
+        bcdDigits = Format$(BcdToBin(RadioData.ChanStruct(SP, 0)), "00") + _
             Format$(BcdToBin(RadioData.ChanStruct(SP, 1)), "00")
-        If (Val(strngtemp) = 0) Then
+        If (Val(bcdDigits) = 0) Then
             'This channel is a zero frequency entry
             Me.cmbRxFrqTable.SelectedIndex = 1
-        ElseIf Microsoft.VisualBasic.Left(strngtemp, 1) <> 0 Then
+        ElseIf Microsoft.VisualBasic.Left(bcdDigits, 1) <> 0 Then
             If WidebandEn Then
                 chkNarrow.Enabled = True
             Else
@@ -309,7 +305,7 @@ Err_Commit_ConvData:
                 ' When no entry matches, the loop ends with tbcFreq equal to Count. The check
                 ' below catches that case and falls back to entry 0.
                 For tbcFreq = 0 To VHF_Freq_Table.Count - 1
-                    If Val(strngtemp) = VHF_Freq_Table(tbcFreq) Then
+                    If Val(bcdDigits) = VHF_Freq_Table(tbcFreq) Then
                         Exit For
                     End If
                 Next
@@ -319,7 +315,7 @@ Err_Commit_ConvData:
                 End If
             Else
                 For tbcFreq = 0 To UHF_Freq_Table.Count - 1
-                    If Val(strngtemp) = UHF_Freq_Table(tbcFreq) Then
+                    If Val(bcdDigits) = UHF_Freq_Table(tbcFreq) Then
                         Exit For
                     End If
                 Next
@@ -350,11 +346,11 @@ Err_Commit_ConvData:
             End If
 
         Else
-            strngtemp = Format$(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") + _
+            bcdDigits = Format$(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") + _
                 Format$(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
             ' A zero first BCD digit means the Tx bytes hold a table entry, which is always
             ' simplex, so the Rx text is reused.
-            If Microsoft.VisualBasic.Left(strngtemp, 1) = 0 Then
+            If Microsoft.VisualBasic.Left(bcdDigits, 1) = 0 Then
                 Me.rtbTxFreq.Text = rtbRxFreq.Text
             Else
                 Me.rtbTxFreq.Text = freqToStr(RadioData.ChanStruct(SP, 2) * 256 + RadioData.ChanStruct(SP, 3))

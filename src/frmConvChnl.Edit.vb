@@ -11,9 +11,8 @@ Partial Friend Class frmConvChnl
     Public WithEvents chkANIonPTT As CheckBox
 
     'Edit Channels:  Loads the channel parameters for the selected channel
-    Public Sub EditConvChnlData(ByRef WhichSystem As Short, ByRef Default_Renamed As Boolean)
+    Public Sub EditConvChnlData(ByRef WhichSystem As Short, ByRef useDefaults As Boolean)
         Dim i As Short
-        Dim quit As Short
         frmMain.pnlStatus.Visible = False
         ' WhichSystem is 1-based; SP is the zero-based row into ChanStruct.
         SP = WhichSystem - 1
@@ -23,24 +22,23 @@ Partial Friend Class frmConvChnl
         lblCustID.Text = "Customer ID:  " & RadioData.UserPrefs.EECust
         i = 0
         ' Eight entries, "-2" through "5", so list index = squelch level + 2.
-        quit = 8
         cmbSquelch.Items.Clear()
         Do
             ' should allow range of -2 to 5
             cmbSquelch.Items.Add(CStr(i - 2))
             i = i + 1
-        Loop Until i = quit
+        Loop Until i = 8
         ' A channel whose first two ChanStruct values are both zero is treated as empty.
-        ' Default_Renamed is ByRef and is only ever set True here, so a caller passing True always
+        ' useDefaults is ByRef and is only ever set True here, so a caller passing True always
         ' gets defaults.
-        If RadioData.ChanStruct(SP, 0) = 0 And RadioData.ChanStruct(SP, 1) = 0 Then Default_Renamed = True
+        If RadioData.ChanStruct(SP, 0) = 0 And RadioData.ChanStruct(SP, 1) = 0 Then useDefaults = True
         ' Narrow is the starting state. LoadConvData or a table selection may change it.
         chkNarrow.Checked = True
         SetFrequencyTable()
         RadioSpecifics()
         Show()
 
-        If Default_Renamed = False Then
+        If useDefaults = False Then
             ' Without this flag, loading the Rx code would overwrite the stored Tx code. Loading a
             ' Tx code that differs from Rx would also drop the table selection to manual.
             loading = True   'so other event handlers know that data is being loaded by the program
@@ -119,13 +117,13 @@ Partial Friend Class frmConvChnl
             End If
 
             'enable QC Decode polarity check if qualifier chosen is 52 or above
-            If cmbRxScc.SelectedIndex > 51 Then
+            If cmbRxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
                 chkQCDecodePol.Enabled = True
             Else
                 chkQCDecodePol.Enabled = False
             End If
 
-            If cmbTxScc.SelectedIndex > 51 Then
+            If cmbTxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
                 chkQCEncodePol.Enabled = True
             Else
                 chkQCEncodePol.Enabled = False
@@ -142,7 +140,7 @@ Partial Friend Class frmConvChnl
         If loading = False Then cmbTxScc.SelectedIndex = cmbRxScc.SelectedIndex
 
         'enable QC Decode polarity check if qualifier chosen is 52 or above
-        If cmbRxScc.SelectedIndex > 51 Then
+        If cmbRxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
             ' Table channels never allow polarity inversion.
             If cmbRxFrqTable.SelectedIndex <> 0 Then
                 chkQCDecodePol.CheckState = CheckState.Unchecked
@@ -168,7 +166,7 @@ Partial Friend Class frmConvChnl
         End If
 
         'enable QC Encode polarity check if qualifier chosen is 52 or above
-        If cmbTxScc.SelectedIndex > 51 Then
+        If cmbTxScc.SelectedIndex > LAST_CTCSS_QC_CODE Then
             If cmbRxFrqTable.SelectedIndex <> 0 Then
                 chkQCEncodePol.CheckState = CheckState.Unchecked
                 chkQCEncodePol.Enabled = False

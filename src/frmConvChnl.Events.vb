@@ -101,29 +101,25 @@ Partial Friend Class frmConvChnl
 
 	Private Function DQCCodeFromIndex(ByRef Index As Short) As Integer
 		'Given the Combo Box index (in the scan list) return a variable containing the DQC
-		'e.g. SCC = "Scan List 2-2" DQC = 2 + 32768 then return 32770.
 		
-		Dim tmpStr As String
 		' The last three characters of the item are read as an octal literal, e.g. an item ending
 		' "017" gives 15 and the function returns 32783.
-		tmpStr = "&O" & Trim(Strings.Right(cmbRxScc.Items.Item(Index), 3))
-		DQCCodeFromIndex = 32768 + CInt(tmpStr)
+		DQCCodeFromIndex = 32768 + CInt("&O" & Trim(Strings.Right(cmbRxScc.Items.Item(Index), 3)))
 	End Function
     Private Sub frmConvChnl_KeyDown(ByVal Sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = System.Windows.Forms.Keys.F1 Then
             frmMain.menuHelp.PerformClick()
         Else
-            ' Key value 115 is F4, so Alt+F4 closes the form.
-            If e.Alt = True And e.KeyValue = 115 Then
+            If e.Alt = True And e.KeyValue = Keys.F4 Then
                 Me.Close()
             End If
         End If
     End Sub
-    Private Sub cmbSQType_(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSQType.Leave, cmbSQType.SelectedIndexChanged
+    Private Sub cmbSQType_Changed(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSQType.Leave, cmbSQType.SelectedIndexChanged
 		' Squelch types 0 and 2 do not use an RX RAN, so it is forced to 0 and locked. Other types
 		' reload the stored value for channel SP.
 		If cmbSQType.SelectedIndex = 0 Or cmbSQType.SelectedIndex = 2 Then
-			rtbRXRAN.Text = CStr(0)
+			rtbRXRAN.Text = "0"
 			rtbRXRAN.Enabled = False
 		Else
 			rtbRXRAN.Enabled = True
@@ -179,13 +175,13 @@ Partial Friend Class frmConvChnl
 		
 		cmbRxFrqTable.Items.Clear()
 		' Index 0 is the "0" entry, meaning no table frequency. Table entries start at index 1.
-		cmbRxFrqTable.Items.Add(CStr("0"))
+		cmbRxFrqTable.Items.Add("0")
 		
 		For i = 1 To N_Table_Freqs
-            cmbRxFrqTable.Items.Add((frmMain.dot_star_tag(RadioData.FreqTable(i - 1), RadioData.BWTable(i - 1), "", "")))
+            cmbRxFrqTable.Items.Add(frmMain.dot_star_tag(RadioData.FreqTable(i - 1), RadioData.BWTable(i - 1), "", ""))
         Next i
 		
-		'remove stuff if priorIndex was greater in size...
+		'remove any items past the N_Table_Freqs table entries...
 		For i = cmbRxFrqTable.Items.Count - 1 To N_Table_Freqs + 1 Step -1
 			cmbRxFrqTable.Items.RemoveAt(i)
 		Next i
@@ -215,8 +211,8 @@ Partial Friend Class frmConvChnl
             Else
                 ' The two bytes are BCD, e.g. 0x45 and 0x12 give "4512". A leading "0" also falls
                 ' back to the receive frequency.
-                Dim FreqInMHz As String = Format(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") & Format(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
-                If Strings.Left(FreqInMHz, 1) = 0 Then
+                Dim bcdDigits As String = Format(BcdToBin(RadioData.ChanStruct(SP, 2)), "00") & Format(BcdToBin(RadioData.ChanStruct(SP, 3)), "00")
+                If Strings.Left(bcdDigits, 1) = 0 Then
                     rtbTxFreq.Text = rtbRxFreq.Text
                 Else
                     ' High byte times 256 plus low byte, e.g. 0x45 and 0x12 give 0x4512.
@@ -267,15 +263,11 @@ Partial Friend Class frmConvChnl
         frmAdvancedOpt.ShowDialog()
     End Sub
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Dim StatusInfo As Control
-        Dim stri As String
         ' ActiveControl can be Nothing. The empty Catch keeps the timer from failing when there is
         ' no name to read.
-        StatusInfo = Me.ActiveControl
         Try
-            stri = StatusInfo.Name
-            Label1.Text = stri
-        Catch ex As Exception
+            Label1.Text = Me.ActiveControl.Name
+        Catch
 
         End Try
 

@@ -1,6 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Friend Class frmConvChnl
     Inherits System.Windows.Forms.Form
@@ -80,14 +79,15 @@ Partial Friend Class frmConvChnl
     Dim loading As Boolean
     Dim MyLength As Integer
     Dim freqset As Byte
-    Dim tempDigitalMode As Boolean
     ''' <summary>
     ''' This field is Public, so code outside the form can read or replace this radio data while the
     ''' dialog is open.
     ''' </summary>
     Public Temp_RadioData As Types.t_Radio
     ''' <summary>
-    ''' These public fields start as False and 0 until code outside the form sets them.
+    ''' The form sets these public fields itself: Encode when a paging settings button is clicked,
+    ''' EncodeMode and DecodeMode when the channel is loaded or a paging list selection changes.
+    ''' frmAdvancedOpt reads them.
     ''' </summary>
     Public Encode As Boolean
     Public EncodeMode As Short
