@@ -71,15 +71,15 @@ Module NewPrint
 
         'find the paper margin for the entire document
         Dim ps As System.Drawing.Printing.PageSettings = PrintDocument1.DefaultPageSettings
-        Dim marginTop As Integer = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
-        Dim marginLeft As Integer = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
+        Dim printableHeight As Integer = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
+        Dim printableWidth As Integer = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
         Dim originLeft As Integer = ps.Margins.Left
         Dim originTop As Integer = ps.Margins.Top       'need this to get the top margin
 
-        ' marginLeft is the printable width in hundredths of an inch, and a seventh of it is used
-        ' as the line width in characters. Letter paper 850 wide with 100 margins gives 650 / 7,
-        ' which CInt rounds to 93.
-        CHtextwidth = CInt(marginLeft / 7)     'this divides the page width into seven colums
+        ' printableWidth is the paper width less the left and right margins, in hundredths of an
+        ' inch, and a seventh of it is used as the line width in characters. Letter paper 850 wide
+        ' with 100 margins gives 650 / 7, which CInt rounds to 93.
+        CHtextwidth = CInt(printableWidth / 7)     'this divides the page width into seven colums
 
         ' PBox is rebuilt from scratch on every preview or print, so it reflects the current radio
         ' data.
@@ -180,12 +180,12 @@ Module NewPrint
                 br = "DoorCom Time-Out Tone:" & Space(32 - Len("DoorCom Time-Out Tone:")) & BoolYesNo(RadioData.UserPrefs.ResetToneEn)
                 PBox.AppendText(br & vbCrLf)
                 If RadioData.UserPrefs.ResetToneEn Then
-                    Dim Wind As String
+                    Dim toneDelayText As String
                     ' The delay counts 32nds of a second and is shown in msec, truncated by Int:
                     ' 16 gives 500. A value of 255 gives 7968.75, which is truncated to 7968 and
                     ' printed as 8000.
-                    If Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000) >= 7968 Then Wind = "8000" Else Wind = Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000).ToString
-                    br = "DoorCom Time-Out Tone TX Delay:" & Space(32 - Len("DoorCom Time-Out Tone TX Delay:")) & Wind & MILSEC
+                    If Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000) >= 7968 Then toneDelayText = "8000" Else toneDelayText = Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000).ToString
+                    br = "DoorCom Time-Out Tone TX Delay:" & Space(32 - Len("DoorCom Time-Out Tone TX Delay:")) & toneDelayText & MILSEC
                     PBox.AppendText(br & vbCrLf)
                 End If
             End If
@@ -306,7 +306,7 @@ Module NewPrint
 
     End Sub
 
-    Private Sub pdoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
                             Handles PrintDocument1.PrintPage
 
         ' A fixed-pitch font is needed here, because all column alignment in PBox is done by
@@ -317,15 +317,15 @@ Module NewPrint
         ' next preview or print starts from the top.
         Static n As Int32
 
-        Dim marginTop, marginLeft, originLeft, originTop, temp As Int32
+        Dim printableHeight, printableWidth, originLeft, originTop, temp As Int32
         Dim lineCount As Int32
         Dim charsFitted As Integer
         Dim linesFilled As Integer
 
         Dim ps As System.Drawing.Printing.PageSettings = PrintDocument1.DefaultPageSettings
         ' find the margin for the device
-        marginTop = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
-        marginLeft = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
+        printableHeight = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
+        printableWidth = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
         originLeft = ps.Margins.Left
         originTop = ps.Margins.Top
 
@@ -333,10 +333,10 @@ Module NewPrint
         ' In landscape the printable height and width trade places, so the two extents are swapped
         ' before the page rectangle is built.
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            temp = marginTop : marginTop = marginLeft : marginLeft = temp
+            temp = printableHeight : printableHeight = printableWidth : printableWidth = temp
         End If
 
-        lineCount = CInt(marginTop / printFont.Height)
+        lineCount = CInt(printableHeight / printFont.Height)
 
         ' Mono's printer graphics (not its preview's) place text in points whatever the page unit
         ' and draw it a third larger than the font size, so there the page is laid out in points
@@ -345,7 +345,7 @@ Module NewPrint
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
             e.Graphics.PageUnit = GraphicsUnit.Point : k = 0.72F : printFont.Dispose() : printFont = New Font("Courier New", 6)
         End If
-        Dim rect As New System.Drawing.RectangleF(originLeft * k, originTop * k, marginLeft * k, marginTop * k)
+        Dim rect As New System.Drawing.RectangleF(originLeft * k, originTop * k, printableWidth * k, printableHeight * k)
 
         ' LineLimit keeps only whole lines in the rectangle, so a line that would be cut at the
         ' bottom edge is carried to the next page instead of being half drawn.
@@ -354,7 +354,7 @@ Module NewPrint
         ' Measuring with the same font, size and LineLimit format that DrawString uses makes
         ' charsFitted equal the characters actually drawn. Advancing n by it therefore never skips
         ' or repeats text. Mid is 1-based, hence n + 1.
-        e.Graphics.MeasureString(Mid(PBox.Text, n + 1), printFont, New SizeF(marginLeft * k, marginTop * k), stringFormat, charsFitted, linesFilled)
+        e.Graphics.MeasureString(Mid(PBox.Text, n + 1), printFont, New SizeF(printableWidth * k, printableHeight * k), stringFormat, charsFitted, linesFilled)
 
         e.Graphics.DrawString(Mid(PBox.Text, n + 1), printFont, Brushes.Black, rect, stringFormat)
 

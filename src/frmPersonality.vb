@@ -398,59 +398,59 @@ Friend Class frmPersonality
 
     Private Sub LoadToolTips()
 
-        Dim ONS As String = ""
+        Dim tipText As String = ""
 
-        ONS = "With this box checked the radio will always turn on to Channel 1," & vbNewLine & _
+        tipText = "With this box checked the radio will always turn on to Channel 1," & vbNewLine & _
         "otherwise the radio turns on to the channel that was selected" & vbNewLine & _
         "when you last turned the radio off."
-        ToolTip1.SetToolTip(chkChan1, ONS)
+        ToolTip1.SetToolTip(chkChan1, tipText)
 
-        ONS = "Select the value that the radio will always turn on to."
-        ToolTip1.SetToolTip(cmbTurnOnVol, ONS)
+        tipText = "Select the value that the radio will always turn on to."
+        ToolTip1.SetToolTip(cmbTurnOnVol, tipText)
 
-        ONS = "Check this box to set the speaker volume of all radio alert beeps to a" & vbNewLine & _
+        tipText = "Check this box to set the speaker volume of all radio alert beeps to a" & vbNewLine & _
               "constant volume level of 0-9, regardless of volume control setting."
-        ToolTip1.SetToolTip(chkBeepVol, ONS)
+        ToolTip1.SetToolTip(chkBeepVol, tipText)
 
-        ONS = "Select the level of the constant beep volume."
-        ToolTip1.SetToolTip(cmbBeepVol, ONS)
+        tipText = "Select the level of the constant beep volume."
+        ToolTip1.SetToolTip(cmbBeepVol, tipText)
 
-        ONS = "Check this box to enable PTT Field programming capability."
-        ToolTip1.SetToolTip(chkPTTProgEn, ONS)
+        tipText = "Check this box to enable PTT Field programming capability."
+        ToolTip1.SetToolTip(chkPTTProgEn, tipText)
 
-        ONS = "Enter a value between 1-255 seconds to limit the time the radio can continuously transmit."
-        ToolTip1.SetToolTip(rtbTXTimeOut, ONS)
+        tipText = "Enter a value between 1-255 seconds to limit the time the radio can continuously transmit."
+        ToolTip1.SetToolTip(rtbTXTimeOut, tipText)
 
-        ONS = "Z-button can be programmed for any one of five different functions."
-        ToolTip1.SetToolTip(cmbZbutton, ONS)
+        tipText = "Z-button can be programmed for any one of five different functions."
+        ToolTip1.SetToolTip(cmbZbutton, tipText)
 
-        ONS = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
+        tipText = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
               "high level any time the Z-button is pressed."
-        ToolTip1.SetToolTip(rbSendCallToneHigh, ONS)
+        ToolTip1.SetToolTip(rbSendCallToneHigh, tipText)
 
-        ONS = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
+        tipText = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
         "low level any time the Z-button is pressed."
-        ToolTip1.SetToolTip(rbSendCallToneLow, ONS)
+        ToolTip1.SetToolTip(rbSendCallToneLow, tipText)
 
-        ONS = "The Call Tone Duration specifies how long the Call Tone will be heard. The duration" & vbNewLine & _
+        tipText = "The Call Tone Duration specifies how long the Call Tone will be heard. The duration" & vbNewLine & _
         "can be programmed from 0.5 to 8 seconds."
-        ToolTip1.SetToolTip(rtbCALLTONEDuration, ONS)
+        ToolTip1.SetToolTip(rtbCALLTONEDuration, tipText)
 
-        ONS = "Check this box to enable field training of the NOAA weather frequency on VHF radios." & vbNewLine & _
+        tipText = "Check this box to enable field training of the NOAA weather frequency on VHF radios." & vbNewLine & _
          "If not enabled the NOAA weather frequency can only be set with the PC programmer."
-        ToolTip1.SetToolTip(chkWXScan, ONS)
+        ToolTip1.SetToolTip(chkWXScan, tipText)
 
-        ONS = "When checked, a Weather Channel is created to receive on the programmed NOAA weather frequency."
+        tipText = "When checked, a Weather Channel is created to receive on the programmed NOAA weather frequency."
 
-        ToolTip1.SetToolTip(chkWxChan, ONS)
+        ToolTip1.SetToolTip(chkWxChan, tipText)
 
-        ONS = "When checked the radio will listen for emergency broadcasts from the National Weather Service" & vbNewLine & _
+        tipText = "When checked the radio will listen for emergency broadcasts from the National Weather Service" & vbNewLine & _
         "on the programmed NOAA weather frequency, regardless of which channel you are operating on."
 
-        ToolTip1.SetToolTip(chkWxAlert, ONS)
+        ToolTip1.SetToolTip(chkWxAlert, tipText)
 
-        ONS = "Select the NOAA weather frequency to be used for all weather features."
-        ToolTip1.SetToolTip(cmbWxFreq, ONS)
+        tipText = "Select the NOAA weather frequency to be used for all weather features."
+        ToolTip1.SetToolTip(cmbWxFreq, tipText)
     End Sub
 
     Private Sub chkResetBeep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkResetBeep.Click

@@ -13,7 +13,7 @@ Public Class frmStartUp
 
     End Sub
 
-    Private Sub frmConnectSelect_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmStartUp_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         'Set the title of the form.
         Me.Text = "ALLARIA Connect Selection"
         Me.ApplicationTitle.Text = My.Application.Info.ProductName
@@ -45,7 +45,7 @@ Public Class frmStartUp
         frmMain.lblComStatus.Text = "Connected"
         Me.Close()
     End Sub
-    Private Sub frmConnectSelect_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmStartUp_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyValue = Keys.F1 Then
             ' F1 reuses the main window's help menu item.
             frmMain.menuHelp.PerformClick()
@@ -54,10 +54,10 @@ Public Class frmStartUp
     ''' <summary>
     ''' The hand cursor marks the clickable choices.
     ''' </summary>
-    Private Sub picboxUSB_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picboxUSB.MouseHover, LBL_AudioJack.MouseHover, tlpUSB.MouseHover, lbl_USB.MouseHover, picboxAudio.MouseHover, tlpAudioJack.MouseHover
+    Private Sub Choice_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picboxUSB.MouseHover, LBL_AudioJack.MouseHover, tlpUSB.MouseHover, lbl_USB.MouseHover, picboxAudio.MouseHover, tlpAudioJack.MouseHover
         Me.Cursor = Cursors.Hand
     End Sub
-    Private Sub frmConnectSelect_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.MouseHover, Cancel.MouseHover, lbl_Inst.MouseHover, ApplicationTitle.MouseHover, Version.MouseHover
+    Private Sub frmStartUp_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.MouseHover, Cancel.MouseHover, lbl_Inst.MouseHover, ApplicationTitle.MouseHover, Version.MouseHover
         Me.Cursor = Cursors.Default
     End Sub
 End Class
