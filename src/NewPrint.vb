@@ -69,12 +69,9 @@ Module NewPrint
     Private Sub Load_PBox()       'creates the text that is to be displayed on the print preview and the printer output
         Dim index As Integer = 0
 
-        'find the paper margin for the entire document
+        'find the printable width for the entire document
         Dim ps As System.Drawing.Printing.PageSettings = PrintDocument1.DefaultPageSettings
-        Dim printableHeight As Integer = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
         Dim printableWidth As Integer = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
-        Dim originLeft As Integer = ps.Margins.Left
-        Dim originTop As Integer = ps.Margins.Top       'need this to get the top margin
 
         ' printableWidth is the paper width less the left and right margins, in hundredths of an
         ' inch, and a seventh of it is used as the line width in characters. Letter paper 850 wide
@@ -133,7 +130,6 @@ Module NewPrint
                     If br >= "7.96" Then
                         br = "Call Tone Duration:" & Space(32 - Len("Call Tone Duration:")) & "8 sec."
                     Else
-                        br = (Math.Round(RadioData.UserPrefs.CALLTONEDuration / 16, 1, MidpointRounding.AwayFromZero)).ToString
                         br = "Call Tone Duration:" & Space(32 - Len("Call Tone Duration:")) & br & SEC
                     End If
                     PBox.AppendText(br & vbCrLf)
@@ -318,7 +314,6 @@ Module NewPrint
         Static n As Int32
 
         Dim printableHeight, printableWidth, originLeft, originTop, temp As Int32
-        Dim lineCount As Int32
         Dim charsFitted As Integer
         Dim linesFilled As Integer
 
@@ -335,8 +330,6 @@ Module NewPrint
         If PrintDocument1.DefaultPageSettings.Landscape Then
             temp = printableHeight : printableHeight = printableWidth : printableWidth = temp
         End If
-
-        lineCount = CInt(printableHeight / printFont.Height)
 
         ' Mono's printer graphics (not its preview's) place text in points whatever the page unit
         ' and draw it a third larger than the font size, so there the page is laid out in points
@@ -613,7 +606,6 @@ Module NewPrint
             ' &H30 contains both the &H20 and &H10 bits, so it must be tested first. The same
             ' order is used for byte 6 below and in PrintAnalogFreq.
             If (RadioData.ChanStruct(Chan, 4) And &H30) = &H30 Then
-                buf = ""
                 For ind = 0 To RadioData.DecodeInfo(Chan).DTMFSellDecode_NumDigits - 1
                     ' Mid returns an empty string when the start is past the end of the digit
                     ' string, so a digit value above 13 adds nothing here.

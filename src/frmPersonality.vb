@@ -7,8 +7,6 @@ Option Explicit On
 Friend Class frmPersonality
 
     Inherits System.Windows.Forms.Form
-    Private Index As Short
-    Dim SelectStr(9) As String ' tone selection 
     Private Sub chkTurnOff_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkTurnOff.CheckStateChanged
 
         Dim i As Short, s As String = ""
@@ -379,7 +377,6 @@ Friend Class frmPersonality
 
     Private Sub frmPersonality_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
         ' 112 is the F1 key code. KeyPreview on the form lets this handler see F1 even while a
         ' child control has focus.
         If KeyCode = 112 Then
