@@ -251,22 +251,22 @@ Module NewPrint
             br = Space(2) & "SCAN RESUME DELAY AFTER TX:" & Space(32 - Len(Space(2) & "SCAN RESUME DELAY AFTER TX:")) & frmMain.Conv2ToneDuration(RadioData.ScanInfo.ResDelAftTx) & " sec"
             PBox.AppendText(br & vbCrLf)
             'its time to convert a binary to a "YES" or "NO" value
-            br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.ChanLockout, 1, 0)))
+            br = BoolYesNo(RadioData.ScanInfo.ChanLockout)
             br = Space(2) & "BUSY CHANNEL BLOCKING:" & Space(32 - Len(Space(2) & "BUSY CHANNEL BLOCKING:")) & br
             PBox.AppendText(br & vbCrLf)
-            br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.LastActChnBep, 1, 0)))
+            br = BoolYesNo(RadioData.ScanInfo.LastActChnBep)
             br = Space(2) & "LAST CHANNEL SCANNED ALERT:" & Space(32 - Len(Space(2) & "LAST CHANNEL SCANNED ALERT:")) & br
             PBox.AppendText(br & vbCrLf)
-            br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.PrioScanEna, 1, 0)))
+            br = BoolYesNo(RadioData.ScanInfo.PrioScanEna)
             ' The priority timing and beep lines appear only when priority scan is on. Otherwise a
             ' single line reports it as NO.
             If br = "YES" Then
                 br = Space(2) & "PRIORITY SCAN LOOK TIME:" & Space(32 - Len(Space(2) & "PRIORITY SCAN LOOK TIME:")) & frmMain.Conv2ToneDuration(RadioData.ScanInfo.PrioScanLookTime) & " sec"
                 PBox.AppendText(br & vbCrLf)
-                br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.PrioBeeps, 1, 0)))
+                br = BoolYesNo(RadioData.ScanInfo.PrioBeeps)
                 br = Space(2) & "PRIORITY CHANNEL BEEPS:" & Space(32 - Len(Space(2) & "PRIORITY CHANNEL BEEPS:")) & br
                 PBox.AppendText(br & vbCrLf)
-                br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.JumpToPrioPtt, 1, 0)))
+                br = BoolYesNo(RadioData.ScanInfo.JumpToPrioPtt)
                 br = Space(2) & "JUMP TO PRIORITY ON PTT:" & Space(32 - Len(Space(2) & "JUMP TO PRIORITY ON PTT:")) & br
                 PBox.AppendText(br & vbCrLf)
             Else
@@ -524,7 +524,6 @@ Module NewPrint
         Print_data = New Types.t_ConvChnl
         Dim t1 As String
         Dim ind As Integer
-        Dim bytA As Byte
 
         Dim n1, n2 As Integer
 
@@ -534,8 +533,7 @@ Module NewPrint
         ' A zero channel number stores 9999 (&H270F), which PrintAnalogFreq prints as Deleted. No
         ' other field is filled in for that channel.
         If num = 0 Then
-            t1 = "9999"
-            Print_data.TableFreq = CInt(t1)
+            Print_data.TableFreq = 9999
         Else
             t1 = Format(num, "0000")
 
@@ -584,20 +582,18 @@ Module NewPrint
             ' Only bits &H81 of byte 4 are joined above byte 5. With bit &H80 set, the value is at
             ' least 32768 and is looked up with DQCIndexFromCode. Otherwise only the low byte is
             ' kept, so bit &H01 of byte 4 is dropped.
-            n1 = CShort(ChanStruct(Chan, 4) And &H81) * &H100 + ChanStruct(Chan, 5)
+            n1 = (ChanStruct(Chan, 4) And &H81) * &H100 + ChanStruct(Chan, 5)
             If n1 > 32767 Then
                 n1 = DQCIndexFromCode(n1)
             Else
-                bytA = CByte(n1 And &HFF)
-                n1 = BcdToBin(bytA)
+                n1 = BcdToBin(CByte(n1 And &HFF))
             End If
             Print_data.RxSCC = CStr(n1)
-            n2 = CShort(ChanStruct(Chan, 6) And &H81) * &H100 + ChanStruct(Chan, 7)
+            n2 = (ChanStruct(Chan, 6) And &H81) * &H100 + ChanStruct(Chan, 7)
             If n2 > 32767 Then
                 n2 = DQCIndexFromCode(n2)
             Else
-                bytA = CByte(n2 And &HFF)
-                n2 = BcdToBin(bytA)
+                n2 = BcdToBin(CByte(n2 And &HFF))
             End If
             Print_data.TxSCC = CStr(n2)
 

@@ -102,7 +102,7 @@ Friend Class frmPersonality
 
         OldValue = ""
 
-        RadioData.UserPrefs.CALLTONELevel = IIf(rbSendCallToneHigh.Checked, True, False)
+        RadioData.UserPrefs.CALLTONELevel = rbSendCallToneHigh.Checked
 
         ' Anything from 7.96 s up is saved as 128, which is 128/16 = 8 s, the top of the allowed
         ' 0.5 to 8 range.
@@ -120,14 +120,14 @@ Friend Class frmPersonality
 
         ' Go through and save the contents of the check box to the 
         ' appropriate bit in the personality byte array
-        RadioData.UserPrefs.CBVFB = IIf(chkBeepVol.CheckState = 1, True, False)
-        RadioData.UserPrefs.ITOFB = IIf(chkTurnOff.CheckState = 1, True, False)
+        RadioData.UserPrefs.CBVFB = chkBeepVol.CheckState = 1
+        RadioData.UserPrefs.ITOFB = chkTurnOff.CheckState = 1
 
-        RadioData.UserPrefs.PTTProgEn = IIf(chkPTTProgEn.CheckState = 1, True, False)
-        RadioData.UserPrefs.WXSCAN = IIf(chkWXScan.CheckState = 1, True, False)
-        RadioData.UserPrefs.CHAN1 = IIf(chkChan1.CheckState = 1, True, False)
-        RadioData.UserPrefs.WCHANENB = IIf(chkWxChan.CheckState = 1, True, False)
-        RadioData.UserPrefs.WALERTB = IIf(chkWxAlert.CheckState = 1, True, False)
+        RadioData.UserPrefs.PTTProgEn = chkPTTProgEn.CheckState = 1
+        RadioData.UserPrefs.WXSCAN = chkWXScan.CheckState = 1
+        RadioData.UserPrefs.CHAN1 = chkChan1.CheckState = 1
+        RadioData.UserPrefs.WCHANENB = chkWxChan.CheckState = 1
+        RadioData.UserPrefs.WALERTB = chkWxAlert.CheckState = 1
 
         ' Convert WXCHAN to 0-indexed item
         RadioData.UserPrefs.WXCHAN = CByte(cmbWxFreq.SelectedIndex)
@@ -137,7 +137,7 @@ Friend Class frmPersonality
 
         ' The stored flag is the inverse of the checkbox, so True means the box is unchecked.
         ' LoadPersonalityFormData applies the same inversion.
-        RadioData.UserPrefs.FixSidetoneVol = IIf(chkSidetoneVolume.CheckState = CheckState.Unchecked, True, False)
+        RadioData.UserPrefs.FixSidetoneVol = chkSidetoneVolume.CheckState = CheckState.Unchecked
         RadioData.UserPrefs.SidetoneVolume = CByte(cmbSidetoneVolume.SelectedIndex)
 
         ' Only the field set for the current radio type is written. On other radios these fields
@@ -161,7 +161,7 @@ Friend Class frmPersonality
 
         ElseIf Globals.BaseStation And Globals.R_Series Then
 
-            RadioData.UserPrefs.ManagerLO = IIf(chkManagerLO.CheckState = CheckState.Checked, True, False)
+            RadioData.UserPrefs.ManagerLO = chkManagerLO.CheckState = CheckState.Checked
 
             If optDooBell.Checked Then
                 RadioData.UserPrefs.CallToneTyp = 0
@@ -171,12 +171,12 @@ Friend Class frmPersonality
                 RadioData.UserPrefs.CallToneTyp = 2
             End If
 
-            RadioData.UserPrefs.ResetToneEn = IIf(chkResetBeep.CheckState = CheckState.Unchecked, False, True)
+            RadioData.UserPrefs.ResetToneEn = Not (chkResetBeep.CheckState = CheckState.Unchecked)
 
             ' Delay is stored in 1/32 second steps. For example, 500 ms gives 500/1000*32 = 16,
             ' and 8000 ms gives 256, which is clamped to 255. rtb_Leave uses the same formula, so
             ' the saved byte matches the value shown.
-            Dim iTemp As Integer = Fix(CShort(Val(rtbToneDel.Text) / 1000 * 32))
+            Dim iTemp As Integer = CShort(Val(rtbToneDel.Text) / 1000 * 32)
             If iTemp > 255 Then iTemp = 255
             RadioData.UserPrefs.TurnOffToneDel = CByte(iTemp)
         End If
@@ -376,10 +376,9 @@ Friend Class frmPersonality
     End Sub
 
     Private Sub frmPersonality_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyCode As Short = eventArgs.KeyCode
         ' 112 is the F1 key code. KeyPreview on the form lets this handler see F1 even while a
         ' child control has focus.
-        If KeyCode = 112 Then
+        If eventArgs.KeyCode = 112 Then
             frmMain.menuHelp_Click(Nothing, New System.EventArgs())
         End If
     End Sub
@@ -656,7 +655,7 @@ Friend Class frmPersonality
         ElseIf sender.name = "rtbToneDel" Then
             ' Snaps the typed milliseconds to the stored 1/32 s step. For example, 100 ms gives
             ' 3.2, CShort makes it 3, and the field then shows Int(3/32*1000) = 93.
-            iTemp = Fix(CShort(Val(sender.Text) / 1000 * 32)) '' value stored in radio is 32/sec and conversion to millisecond
+            iTemp = CShort(Val(sender.Text) / 1000 * 32) '' value stored in radio is 32/sec and conversion to millisecond
             If iTemp > 255 Then iTemp = 255 ''if value is > 255 set it to max
             ' The largest byte, 255, maps back to 7968.75 ms, so anything at or above 7968 is
             ' shown as the 8000 maximum.
