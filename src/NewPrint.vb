@@ -225,7 +225,7 @@ Module NewPrint
         PBox.AppendText(br & vbCrLf & vbCrLf)
 
         ' The report always lists ten channels, rows 0 to 9 of ChanStruct, numbered 1 to 10.
-        For index = 0 To 9
+        For index = 0 To MAX_SCANNED_SYSTEMS - 1
             br = "CHANNEL " & (index + 1).ToString
             ' The underline fills the rest of the CHtextwidth line after the channel title.
             PBox.AppendText(br & StrDup(CHtextwidth - Len(br), "_") & vbCrLf)
@@ -390,7 +390,7 @@ Module NewPrint
                 .AppendText(t & vbCrLf)
 
                 ' QC_DQC_Table indices above 51 get an extra DQC polarity line.
-                If data.RxSCC > 51 Then
+                If data.RxSCC > LAST_CTCSS_QC_CODE Then
                     s = CStr(IIf(data.QCDecodePol, "INVERT", "NORMAL"))
                     .AppendText(Space(32) & "DQC DECODE POLARITY: " & Space(22 - Len("DQC DECODE POLARITY: ")) & s & vbCrLf)
                 End If
@@ -398,7 +398,7 @@ Module NewPrint
                     s = Space(2) & "TX: " & Types.freqToStr(data.TxFreq) & Space(32 - Len(Space(2) & "TX: " & Types.freqToStr(data.TxFreq)))
                     t = s & QC_DQC_Table(CInt(data.TxSCC))
                     .AppendText(t & vbCrLf)
-                    If data.TxSCC > 51 Then
+                    If data.TxSCC > LAST_CTCSS_QC_CODE Then
                         s = CStr(IIf(data.QCEncodePol, "INVERT", "NORMAL"))
                         .AppendText(Space(32) & "DQC ENCODE POLARITY: " & Space(22 - Len("DQC ENCODE POLARITY: ")) & s & vbCrLf)
                     End If

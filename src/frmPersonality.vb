@@ -11,7 +11,7 @@ Friend Class frmPersonality
 
         Dim i As Short, s As String = ""
 
-        If chkTurnOff.CheckState = 1 Then
+        If chkTurnOff.CheckState = CheckState.Checked Then
             If Globals.R_Series Then
                 If chkTurnOff.Checked Then
                     chkResetBeep.Enabled = True
@@ -120,14 +120,14 @@ Friend Class frmPersonality
 
         ' Go through and save the contents of the check box to the 
         ' appropriate bit in the personality byte array
-        RadioData.UserPrefs.CBVFB = chkBeepVol.CheckState = 1
-        RadioData.UserPrefs.ITOFB = chkTurnOff.CheckState = 1
+        RadioData.UserPrefs.CBVFB = chkBeepVol.CheckState = CheckState.Checked
+        RadioData.UserPrefs.ITOFB = chkTurnOff.CheckState = CheckState.Checked
 
-        RadioData.UserPrefs.PTTProgEn = chkPTTProgEn.CheckState = 1
-        RadioData.UserPrefs.WXSCAN = chkWXScan.CheckState = 1
-        RadioData.UserPrefs.CHAN1 = chkChan1.CheckState = 1
-        RadioData.UserPrefs.WCHANENB = chkWxChan.CheckState = 1
-        RadioData.UserPrefs.WALERTB = chkWxAlert.CheckState = 1
+        RadioData.UserPrefs.PTTProgEn = chkPTTProgEn.CheckState = CheckState.Checked
+        RadioData.UserPrefs.WXSCAN = chkWXScan.CheckState = CheckState.Checked
+        RadioData.UserPrefs.CHAN1 = chkChan1.CheckState = CheckState.Checked
+        RadioData.UserPrefs.WCHANENB = chkWxChan.CheckState = CheckState.Checked
+        RadioData.UserPrefs.WALERTB = chkWxAlert.CheckState = CheckState.Checked
 
         ' Convert WXCHAN to 0-indexed item
         RadioData.UserPrefs.WXCHAN = CByte(cmbWxFreq.SelectedIndex)
@@ -197,9 +197,9 @@ Friend Class frmPersonality
         LoadToolTips()
 
         If Globals.VHFmodel And Not Globals.R_Series Then
-            chkWXScan.CheckState = IIf(RadioData.UserPrefs.WXSCAN, 1, 0)
-            chkWxChan.CheckState = IIf(RadioData.UserPrefs.WCHANENB, 1, 0)
-            chkWxAlert.CheckState = IIf(RadioData.UserPrefs.WALERTB, 1, 0)
+            chkWXScan.CheckState = IIf(RadioData.UserPrefs.WXSCAN, CheckState.Checked, CheckState.Unchecked)
+            chkWxChan.CheckState = IIf(RadioData.UserPrefs.WCHANENB, CheckState.Checked, CheckState.Unchecked)
+            chkWxAlert.CheckState = IIf(RadioData.UserPrefs.WALERTB, CheckState.Checked, CheckState.Unchecked)
             ' A stored 255 selects the last entry, "none" (index 7).
             If RadioData.UserPrefs.WXCHAN = 255 Then
                 cmbWxFreq.SelectedIndex = 7
@@ -219,7 +219,7 @@ Friend Class frmPersonality
         cmbTurnOnVol.SelectedIndex = RadioData.UserPrefs.ProgVol
 
         ' Beep volume check box
-        chkBeepVol.CheckState = IIf(RadioData.UserPrefs.CBVFB, 1, 0)
+        chkBeepVol.CheckState = IIf(RadioData.UserPrefs.CBVFB, CheckState.Checked, CheckState.Unchecked)
 
         '-- Enable/Disable beep volume drop down based upon check box
         If chkBeepVol.Checked Then
@@ -247,8 +247,8 @@ Friend Class frmPersonality
         End If
         rtbCALLTONEDuration.SelectionAlignment = HorizontalAlignment.Center
 
-        chkPTTProgEn.CheckState = IIf(RadioData.UserPrefs.PTTProgEn, 1, 0)
-        chkChan1.CheckState = IIf(RadioData.UserPrefs.CHAN1, 1, 0)
+        chkPTTProgEn.CheckState = IIf(RadioData.UserPrefs.PTTProgEn, CheckState.Checked, CheckState.Unchecked)
+        chkChan1.CheckState = IIf(RadioData.UserPrefs.CHAN1, CheckState.Checked, CheckState.Unchecked)
 
         ' Inverted on purpose to match CommitPersonalityFormData.
         If RadioData.UserPrefs.FixSidetoneVol Then
@@ -282,8 +282,8 @@ Friend Class frmPersonality
 
             chkTurnOff.Enabled = True
 
-            chkTurnOff.CheckState = IIf(RadioData.UserPrefs.ITOFB, 1, 0)
-            chkManagerLO.CheckState = IIf(RadioData.UserPrefs.ManagerLO, 1, 0)
+            chkTurnOff.CheckState = IIf(RadioData.UserPrefs.ITOFB, CheckState.Checked, CheckState.Unchecked)
+            chkManagerLO.CheckState = IIf(RadioData.UserPrefs.ManagerLO, CheckState.Checked, CheckState.Unchecked)
 
             ' Stored steps are turned back into milliseconds. For example, 16 gives 500, and 255
             ' gives 7968, which is shown as "8000".
@@ -317,7 +317,7 @@ Friend Class frmPersonality
             'Ticket 171 - Tone del  time should be enabled only if DoorCom Time-Out Tone is true
             If chkTurnOff.Checked Then
                 chkResetBeep.Enabled = True
-                chkResetBeep.CheckState = IIf(RadioData.UserPrefs.ResetToneEn, 1, 0)
+                chkResetBeep.CheckState = IIf(RadioData.UserPrefs.ResetToneEn, CheckState.Checked, CheckState.Unchecked)
                 If chkResetBeep.CheckState = CheckState.Checked Then
                     lblToneDel.Enabled = True
                     rtbToneDel.Enabled = True
@@ -376,9 +376,8 @@ Friend Class frmPersonality
     End Sub
 
     Private Sub frmPersonality_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        ' 112 is the F1 key code. KeyPreview on the form lets this handler see F1 even while a
-        ' child control has focus.
-        If eventArgs.KeyCode = 112 Then
+        ' KeyPreview on the form lets this handler see F1 even while a child control has focus.
+        If eventArgs.KeyCode = Keys.F1 Then
             frmMain.menuHelp_Click(Nothing, New System.EventArgs())
         End If
     End Sub
