@@ -29,9 +29,9 @@ Friend Class frmPersonality
                     ' A channel where columns 2 and 3 are both zero and column 0 is non-zero is
                     ' reported as RX Only.
                     If RadioData.ChanStruct(i, 2) = 0 And RadioData.ChanStruct(i, 3) = 0 Then
-                        If Not RadioData.ChanStruct(i, 0) = 0 And Not RadioData.ChanStruct(i, 0) = 0 Then
+                        If Not RadioData.ChanStruct(i, 0) = 0 Then
                             ' The list uses 1-based channel numbers, for example "2, 5, ".
-                            s = s & CStr(i + 1) + ", "
+                            s = s & CStr(i + 1) & ", "
                         End If
 
                     End If
@@ -585,7 +585,7 @@ Friend Class frmPersonality
                     Case Else ''disable everything else but 0-9
                        
                         If Not Char.IsDigit(e.KeyChar) Then
-                            e.Handled() = True
+                            e.Handled = True
                         End If
 
                 End Select
