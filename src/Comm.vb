@@ -193,7 +193,7 @@ Module Comm
     End Function
 
     ''' <summary>
-    ''' The Read Radio job: the whole EEPROM into inbuf, then RadioData and the main window.
+    ''' Read Radio: the whole EEPROM into inbuf, then RadioData and the main window.
     ''' </summary>
     Public Sub ReadRadio()
         Dim RcvRType As Byte, DecText As String = "", DecValue As Single, MapId As Integer
@@ -225,9 +225,8 @@ Module Comm
     End Sub
 
     ''' <summary>
-    ''' The Program Radio job. Only the user's part of the image is written: the alignment block
-    ''' from EE_RefFreq1, its factory copy and the unit's own data after it stay as the radio has
-    ''' them.
+    ''' Program Radio: only the user's part of the image is written. The alignment block from
+    ''' EE_RefFreq1, its factory copy and the unit's own data after it stay as the radio has them.
     ''' </summary>
     Public Function ProgramRadio(ByVal RcvRType As Byte, ByVal DecText As String, ByVal DecValue As Single, ByVal MemMapId As Integer) As Boolean
         Return RadioDataToOutbuf(RadioType, ModelName, fwrev, MemMapId) AndAlso ProgramOutBuf()

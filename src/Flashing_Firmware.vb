@@ -4,7 +4,7 @@ Option Explicit On
 ' Flashing_Firmware: firmware upgrades through the boot loaders of the radio (KL27, CY8C6) and of
 ' its NXDN board (dsPIC33F).
 '
-' Boot-loader framing (decided here; stubs/RadioStandIn answers it). Lines are ASCII with upper-case
+' Boot-loader framing (stubs/RadioStandIn answers it). Lines are ASCII with upper-case
 ' hex fields, sent with Comm.SendCommandToRadio (so each ends with CR). A boot loader echoes
 ' nothing, and a line that is not its own (*07 among them) gets no answer: a reply is either
 ' complete or absent, never shorter than the one expected. SS is the sum, mod 256, of the bytes that

@@ -76,7 +76,7 @@ Module NewPrint
         ' printableWidth is the paper width less the left and right margins, in hundredths of an
         ' inch, and a seventh of it is used as the line width in characters. Letter paper 850 wide
         ' with 100 margins gives 650 / 7, which CInt rounds to 93.
-        CHtextwidth = CInt(printableWidth / 7)     'this divides the page width into seven colums
+        CHtextwidth = CInt(printableWidth / 7)
 
         ' PBox is rebuilt from scratch on every preview or print, so it reflects the current radio
         ' data.

@@ -81,7 +81,7 @@ Friend Class frmPersonality
 
         ' Must run before LoadPersonalityFormData, because it forces Zbutton to 4 on Zfixed radios
         ' and trims the Z button list that the load selects from by text.
-        RadioSpecifics()   '    'Load radio specific data to display
+        RadioSpecifics()   'Load radio specific data to display
         Me.Show()
         LoadPersonalityFormData()
         lblModel.Text = "Model:  " & Globals.ModelDescription
@@ -509,7 +509,7 @@ Friend Class frmPersonality
       
         If sender.name = "rtbCALLTONEDuration" Then ''code for tone duration is different from the others
 
-            If e.KeyChar = " " Then ''disabels the space bar
+            If e.KeyChar = " " Then ''disables the space bar
 
 
                 e.KeyChar = ""
@@ -553,7 +553,7 @@ Friend Class frmPersonality
 
         Else
 
-            If e.KeyChar = " " Then ''disabels the space bar
+            If e.KeyChar = " " Then ''disables the space bar
 
 
                 e.KeyChar = ""
@@ -626,7 +626,7 @@ Friend Class frmPersonality
                     ' A typed 2.53 gives CByte(40.48) = 40, which is shown again below as 2.5. A
                     ' typed 7.95 gives 127, which is shown as 7.9. Val reads an empty box or a lone
                     ' point as 0, which the range check below rejects.
-                    ByteValue = CByte(Val(sender.Text) * 16)   ''value stored in radio is mulptilied by .0625
+                    ByteValue = CByte(Val(sender.Text) * 16)   ''value stored in radio is multiplied by .0625
 
                 End If
 
@@ -688,7 +688,7 @@ Friend Class frmPersonality
         End If
 
 
-        ''center text once user leaves the feild
+        ''center text once user leaves the field
         sender.SelectionAlignment = HorizontalAlignment.Center
 
     End Sub

@@ -1,6 +1,6 @@
 ' RadioStandIn: a stand-in for the radio (a device that is not on this machine).
-' It speaks the radio's side of the wire format in /work/notes/protocol.md on its standard input
-' and output. socat joins it to a pseudo-terminal that the program opens as its COM port:
+' It speaks the radio's side of the wire format described at the top of src/Comm.vb on its
+' standard input and output. socat joins it to a pseudo-terminal that the program opens as its COM port:
 '   socat PTY,link=COM5,raw,echo=0 EXEC:"mono RadioStandIn.exe --image x.rdf --type 37 --model 01 --rev 05 --port COM5"
 ' State: the 1024-byte EEPROM image (each accepted *02 is written back to the file at once),
 ' tune mode, transmitter keyed, the selected tune register and the live register values.
@@ -37,7 +37,7 @@ Module Program
     Const DeviceId As String = "USB\VID_0425&PID_041C\ALLARIA0001"
     Const DeviceFile As String = "wmi_devices.txt"
 
-    ' The EEPROM byte each tune register starts from (protocol.md, "Live registers").
+    ' The EEPROM byte each tune register starts from.
     Private ReadOnly RegisterAddress As New Dictionary(Of String, Integer) From {
         {"16", 832}, {"14", 856}, {"13", 857}, {"17", 837}, {"53", 844}}
 
@@ -300,7 +300,7 @@ Module Program
     End Function
 
     ' The NXDN board's boot loader: "#" + Command_ code + fields + checksum, *99 (already here).
-    ' Command_Nack answers a write or reset it refuses. A read it refuses, a frame it cannot read
+    ' BoardNack answers a write or reset it refuses. A read it refuses, a frame it cannot read
     ' and any other line get no reply (a short reply would hold the program's fixed-length read).
     Private Function BoardBoot(text As String) As String
         If text = "*99" Then Return "99OK"
@@ -439,7 +439,7 @@ Module Program
         Return "02OK"
     End Function
 
-    ' Upper-case hex digits only (protocol.md); -1 when any character is not one.
+    ' Upper-case hex digits only; -1 when any character is not one.
     Private Function ParseHex(s As String, start As Integer, length As Integer) As Integer
         Dim value = 0
         For i = start To start + length - 1
