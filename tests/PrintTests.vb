@@ -31,12 +31,12 @@ Public Class PrintTests
             bytes(ee + EE_ChanStruct + 4 * 12 + mode) = &H10
         Next
         bytes(ee + EE_2ToneANI_Table + 3) = 1 : bytes(ee + EE_2ToneANI + 3 * 7 + 6) = 1
-        bytes(ee + 960 + 2) = 32 : bytes(ee + 960 + 5) = 64
-        ' Channel 5's decode record at 570, its 2-tone encode record at 409.
+        bytes(ee + EE_TwoToneTable + 2) = 32 : bytes(ee + EE_TwoToneTable + 5) = 64
+        ' Channel 5's decode record at 570, its 2-tone encode record at EE_2ToneANI + 4 * 7.
         bytes(ee + 570) = 3 : bytes(ee + 570 + 18) = 16 : bytes(ee + 570 + 19) = &HB : bytes(ee + 570 + 20) = &HB8
         bytes(ee + 570 + 21) = 96 : bytes(ee + 570 + 24) = 128
-        bytes(ee + 409) = &H13 : bytes(ee + 409 + 1) = &H88 : bytes(ee + 409 + 2) = 32
-        bytes(ee + 409 + 3) = &H7 : bytes(ee + 409 + 4) = &HD0 : bytes(ee + 409 + 5) = 64
+        bytes(ee + EE_2ToneANI + 4 * 7) = &H13 : bytes(ee + EE_2ToneANI + 4 * 7 + 1) = &H88 : bytes(ee + EE_2ToneANI + 4 * 7 + 2) = 32
+        bytes(ee + EE_2ToneANI + 4 * 7 + 3) = &H7 : bytes(ee + EE_2ToneANI + 4 * 7 + 4) = &HD0 : bytes(ee + EE_2ToneANI + 4 * 7 + 5) = 64
         IO.File.WriteAllBytes(file, bytes)
         Return file
     End Function

@@ -18,7 +18,7 @@ Public Class Radio
     Public ReadOnly Log As New List(Of String)
     Private ReadOnly socat As Process
 
-    ''' <param name="image">The radio's EEPROM image, copied; the model of the default files by default.</param>
+    ''' <param name="image">The radio's EEPROM image, copied; by default ALLARIA-147D's default image.</param>
     Public Sub New(Optional ByVal image As String = Nothing, Optional ByVal type As String = "37", Optional ByVal model As String = "04", Optional ByVal rev As String = "01")
         Interlocked.Increment(nextPort)
         Port = CShort(nextPort)
