@@ -69,17 +69,14 @@ Module NewPrint
     Private Sub Load_PBox()       'creates the text that is to be displayed on the print preview and the printer output
         Dim index As Integer = 0
 
-        'find the paper margin for the entire document
+        'find the printable width for the entire document
         Dim ps As System.Drawing.Printing.PageSettings = PrintDocument1.DefaultPageSettings
-        Dim marginTop As Integer = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
-        Dim marginLeft As Integer = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
-        Dim originLeft As Integer = ps.Margins.Left
-        Dim originTop As Integer = ps.Margins.Top       'need this to get the top margin
+        Dim printableWidth As Integer = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
 
-        ' marginLeft is the printable width in hundredths of an inch, and a seventh of it is used
-        ' as the line width in characters. Letter paper 850 wide with 100 margins gives 650 / 7,
-        ' which CInt rounds to 93.
-        CHtextwidth = CInt(marginLeft / 7)     'this divides the page width into seven colums
+        ' printableWidth is the paper width less the left and right margins, in hundredths of an
+        ' inch, and a seventh of it is used as the line width in characters. Letter paper 850 wide
+        ' with 100 margins gives 650 / 7, which CInt rounds to 93.
+        CHtextwidth = CInt(printableWidth / 7)
 
         ' PBox is rebuilt from scratch on every preview or print, so it reflects the current radio
         ' data.
@@ -133,7 +130,6 @@ Module NewPrint
                     If br >= "7.96" Then
                         br = "Call Tone Duration:" & Space(32 - Len("Call Tone Duration:")) & "8 sec."
                     Else
-                        br = (Math.Round(RadioData.UserPrefs.CALLTONEDuration / 16, 1, MidpointRounding.AwayFromZero)).ToString
                         br = "Call Tone Duration:" & Space(32 - Len("Call Tone Duration:")) & br & SEC
                     End If
                     PBox.AppendText(br & vbCrLf)
@@ -180,12 +176,12 @@ Module NewPrint
                 br = "DoorCom Time-Out Tone:" & Space(32 - Len("DoorCom Time-Out Tone:")) & BoolYesNo(RadioData.UserPrefs.ResetToneEn)
                 PBox.AppendText(br & vbCrLf)
                 If RadioData.UserPrefs.ResetToneEn Then
-                    Dim Wind As String
+                    Dim toneDelayText As String
                     ' The delay counts 32nds of a second and is shown in msec, truncated by Int:
                     ' 16 gives 500. A value of 255 gives 7968.75, which is truncated to 7968 and
                     ' printed as 8000.
-                    If Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000) >= 7968 Then Wind = "8000" Else Wind = Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000).ToString
-                    br = "DoorCom Time-Out Tone TX Delay:" & Space(32 - Len("DoorCom Time-Out Tone TX Delay:")) & Wind & MILSEC
+                    If Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000) >= 7968 Then toneDelayText = "8000" Else toneDelayText = Int(RadioData.UserPrefs.TurnOffToneDel / 32 * 1000).ToString
+                    br = "DoorCom Time-Out Tone TX Delay:" & Space(32 - Len("DoorCom Time-Out Tone TX Delay:")) & toneDelayText & MILSEC
                     PBox.AppendText(br & vbCrLf)
                 End If
             End If
@@ -229,7 +225,7 @@ Module NewPrint
         PBox.AppendText(br & vbCrLf & vbCrLf)
 
         ' The report always lists ten channels, rows 0 to 9 of ChanStruct, numbered 1 to 10.
-        For index = 0 To 9
+        For index = 0 To MAX_SCANNED_SYSTEMS - 1
             br = "CHANNEL " & (index + 1).ToString
             ' The underline fills the rest of the CHtextwidth line after the channel title.
             PBox.AppendText(br & StrDup(CHtextwidth - Len(br), "_") & vbCrLf)
@@ -255,22 +251,22 @@ Module NewPrint
             br = Space(2) & "SCAN RESUME DELAY AFTER TX:" & Space(32 - Len(Space(2) & "SCAN RESUME DELAY AFTER TX:")) & frmMain.Conv2ToneDuration(RadioData.ScanInfo.ResDelAftTx) & " sec"
             PBox.AppendText(br & vbCrLf)
             'its time to convert a binary to a "YES" or "NO" value
-            br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.ChanLockout, 1, 0)))
+            br = BoolYesNo(RadioData.ScanInfo.ChanLockout)
             br = Space(2) & "BUSY CHANNEL BLOCKING:" & Space(32 - Len(Space(2) & "BUSY CHANNEL BLOCKING:")) & br
             PBox.AppendText(br & vbCrLf)
-            br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.LastActChnBep, 1, 0)))
+            br = BoolYesNo(RadioData.ScanInfo.LastActChnBep)
             br = Space(2) & "LAST CHANNEL SCANNED ALERT:" & Space(32 - Len(Space(2) & "LAST CHANNEL SCANNED ALERT:")) & br
             PBox.AppendText(br & vbCrLf)
-            br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.PrioScanEna, 1, 0)))
+            br = BoolYesNo(RadioData.ScanInfo.PrioScanEna)
             ' The priority timing and beep lines appear only when priority scan is on. Otherwise a
             ' single line reports it as NO.
             If br = "YES" Then
                 br = Space(2) & "PRIORITY SCAN LOOK TIME:" & Space(32 - Len(Space(2) & "PRIORITY SCAN LOOK TIME:")) & frmMain.Conv2ToneDuration(RadioData.ScanInfo.PrioScanLookTime) & " sec"
                 PBox.AppendText(br & vbCrLf)
-                br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.PrioBeeps, 1, 0)))
+                br = BoolYesNo(RadioData.ScanInfo.PrioBeeps)
                 br = Space(2) & "PRIORITY CHANNEL BEEPS:" & Space(32 - Len(Space(2) & "PRIORITY CHANNEL BEEPS:")) & br
                 PBox.AppendText(br & vbCrLf)
-                br = BoolYesNo(CBool(IIf(RadioData.ScanInfo.JumpToPrioPtt, 1, 0)))
+                br = BoolYesNo(RadioData.ScanInfo.JumpToPrioPtt)
                 br = Space(2) & "JUMP TO PRIORITY ON PTT:" & Space(32 - Len(Space(2) & "JUMP TO PRIORITY ON PTT:")) & br
                 PBox.AppendText(br & vbCrLf)
             Else
@@ -306,7 +302,7 @@ Module NewPrint
 
     End Sub
 
-    Private Sub pdoc_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
+    Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) _
                             Handles PrintDocument1.PrintPage
 
         ' A fixed-pitch font is needed here, because all column alignment in PBox is done by
@@ -317,15 +313,14 @@ Module NewPrint
         ' next preview or print starts from the top.
         Static n As Int32
 
-        Dim marginTop, marginLeft, originLeft, originTop, temp As Int32
-        Dim lineCount As Int32
+        Dim printableHeight, printableWidth, originLeft, originTop, temp As Int32
         Dim charsFitted As Integer
         Dim linesFilled As Integer
 
         Dim ps As System.Drawing.Printing.PageSettings = PrintDocument1.DefaultPageSettings
         ' find the margin for the device
-        marginTop = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
-        marginLeft = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
+        printableHeight = ps.PaperSize.Height - ps.Margins.Top - ps.Margins.Bottom
+        printableWidth = ps.PaperSize.Width - ps.Margins.Left - ps.Margins.Right
         originLeft = ps.Margins.Left
         originTop = ps.Margins.Top
 
@@ -333,10 +328,8 @@ Module NewPrint
         ' In landscape the printable height and width trade places, so the two extents are swapped
         ' before the page rectangle is built.
         If PrintDocument1.DefaultPageSettings.Landscape Then
-            temp = marginTop : marginTop = marginLeft : marginLeft = temp
+            temp = printableHeight : printableHeight = printableWidth : printableWidth = temp
         End If
-
-        lineCount = CInt(marginTop / printFont.Height)
 
         ' Mono's printer graphics (not its preview's) place text in points whatever the page unit
         ' and draw it a third larger than the font size, so there the page is laid out in points
@@ -345,7 +338,7 @@ Module NewPrint
         If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not PrintDocument1.PrintController.IsPreview Then
             e.Graphics.PageUnit = GraphicsUnit.Point : k = 0.72F : printFont.Dispose() : printFont = New Font("Courier New", 6)
         End If
-        Dim rect As New System.Drawing.RectangleF(originLeft * k, originTop * k, marginLeft * k, marginTop * k)
+        Dim rect As New System.Drawing.RectangleF(originLeft * k, originTop * k, printableWidth * k, printableHeight * k)
 
         ' LineLimit keeps only whole lines in the rectangle, so a line that would be cut at the
         ' bottom edge is carried to the next page instead of being half drawn.
@@ -354,7 +347,7 @@ Module NewPrint
         ' Measuring with the same font, size and LineLimit format that DrawString uses makes
         ' charsFitted equal the characters actually drawn. Advancing n by it therefore never skips
         ' or repeats text. Mid is 1-based, hence n + 1.
-        e.Graphics.MeasureString(Mid(PBox.Text, n + 1), printFont, New SizeF(marginLeft * k, marginTop * k), stringFormat, charsFitted, linesFilled)
+        e.Graphics.MeasureString(Mid(PBox.Text, n + 1), printFont, New SizeF(printableWidth * k, printableHeight * k), stringFormat, charsFitted, linesFilled)
 
         e.Graphics.DrawString(Mid(PBox.Text, n + 1), printFont, Brushes.Black, rect, stringFormat)
 
@@ -397,7 +390,7 @@ Module NewPrint
                 .AppendText(t & vbCrLf)
 
                 ' QC_DQC_Table indices above 51 get an extra DQC polarity line.
-                If data.RxSCC > 51 Then
+                If data.RxSCC > LAST_CTCSS_QC_CODE Then
                     s = CStr(IIf(data.QCDecodePol, "INVERT", "NORMAL"))
                     .AppendText(Space(32) & "DQC DECODE POLARITY: " & Space(22 - Len("DQC DECODE POLARITY: ")) & s & vbCrLf)
                 End If
@@ -405,7 +398,7 @@ Module NewPrint
                     s = Space(2) & "TX: " & Types.freqToStr(data.TxFreq) & Space(32 - Len(Space(2) & "TX: " & Types.freqToStr(data.TxFreq)))
                     t = s & QC_DQC_Table(CInt(data.TxSCC))
                     .AppendText(t & vbCrLf)
-                    If data.TxSCC > 51 Then
+                    If data.TxSCC > LAST_CTCSS_QC_CODE Then
                         s = CStr(IIf(data.QCEncodePol, "INVERT", "NORMAL"))
                         .AppendText(Space(32) & "DQC ENCODE POLARITY: " & Space(22 - Len("DQC ENCODE POLARITY: ")) & s & vbCrLf)
                     End If
@@ -531,7 +524,6 @@ Module NewPrint
         Print_data = New Types.t_ConvChnl
         Dim t1 As String
         Dim ind As Integer
-        Dim bytA As Byte
 
         Dim n1, n2 As Integer
 
@@ -541,8 +533,7 @@ Module NewPrint
         ' A zero channel number stores 9999 (&H270F), which PrintAnalogFreq prints as Deleted. No
         ' other field is filled in for that channel.
         If num = 0 Then
-            t1 = "9999"
-            Print_data.TableFreq = CInt(t1)
+            Print_data.TableFreq = 9999
         Else
             t1 = Format(num, "0000")
 
@@ -591,20 +582,18 @@ Module NewPrint
             ' Only bits &H81 of byte 4 are joined above byte 5. With bit &H80 set, the value is at
             ' least 32768 and is looked up with DQCIndexFromCode. Otherwise only the low byte is
             ' kept, so bit &H01 of byte 4 is dropped.
-            n1 = CShort(ChanStruct(Chan, 4) And &H81) * &H100 + ChanStruct(Chan, 5)
+            n1 = (ChanStruct(Chan, 4) And &H81) * &H100 + ChanStruct(Chan, 5)
             If n1 > 32767 Then
                 n1 = DQCIndexFromCode(n1)
             Else
-                bytA = CByte(n1 And &HFF)
-                n1 = BcdToBin(bytA)
+                n1 = BcdToBin(CByte(n1 And &HFF))
             End If
             Print_data.RxSCC = CStr(n1)
-            n2 = CShort(ChanStruct(Chan, 6) And &H81) * &H100 + ChanStruct(Chan, 7)
+            n2 = (ChanStruct(Chan, 6) And &H81) * &H100 + ChanStruct(Chan, 7)
             If n2 > 32767 Then
                 n2 = DQCIndexFromCode(n2)
             Else
-                bytA = CByte(n2 And &HFF)
-                n2 = BcdToBin(bytA)
+                n2 = BcdToBin(CByte(n2 And &HFF))
             End If
             Print_data.TxSCC = CStr(n2)
 
@@ -613,7 +602,6 @@ Module NewPrint
             ' &H30 contains both the &H20 and &H10 bits, so it must be tested first. The same
             ' order is used for byte 6 below and in PrintAnalogFreq.
             If (RadioData.ChanStruct(Chan, 4) And &H30) = &H30 Then
-                buf = ""
                 For ind = 0 To RadioData.DecodeInfo(Chan).DTMFSellDecode_NumDigits - 1
                     ' Mid returns an empty string when the start is past the end of the digit
                     ' string, so a digit value above 13 adds nothing here.

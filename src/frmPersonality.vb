@@ -7,13 +7,11 @@ Option Explicit On
 Friend Class frmPersonality
 
     Inherits System.Windows.Forms.Form
-    Private Index As Short
-    Dim SelectStr(9) As String ' tone selection 
     Private Sub chkTurnOff_CheckStateChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles chkTurnOff.CheckStateChanged
 
         Dim i As Short, s As String = ""
 
-        If chkTurnOff.CheckState = 1 Then
+        If chkTurnOff.CheckState = CheckState.Checked Then
             If Globals.R_Series Then
                 If chkTurnOff.Checked Then
                     chkResetBeep.Enabled = True
@@ -31,9 +29,9 @@ Friend Class frmPersonality
                     ' A channel where columns 2 and 3 are both zero and column 0 is non-zero is
                     ' reported as RX Only.
                     If RadioData.ChanStruct(i, 2) = 0 And RadioData.ChanStruct(i, 3) = 0 Then
-                        If Not RadioData.ChanStruct(i, 0) = 0 And Not RadioData.ChanStruct(i, 0) = 0 Then
+                        If Not RadioData.ChanStruct(i, 0) = 0 Then
                             ' The list uses 1-based channel numbers, for example "2, 5, ".
-                            s = s & CStr(i + 1) + ", "
+                            s = s & CStr(i + 1) & ", "
                         End If
 
                     End If
@@ -83,7 +81,7 @@ Friend Class frmPersonality
 
         ' Must run before LoadPersonalityFormData, because it forces Zbutton to 4 on Zfixed radios
         ' and trims the Z button list that the load selects from by text.
-        RadioSpecifics()   '    'Load radio specific data to display
+        RadioSpecifics()   'Load radio specific data to display
         Me.Show()
         LoadPersonalityFormData()
         lblModel.Text = "Model:  " & Globals.ModelDescription
@@ -104,7 +102,7 @@ Friend Class frmPersonality
 
         OldValue = ""
 
-        RadioData.UserPrefs.CALLTONELevel = IIf(rbSendCallToneHigh.Checked, True, False)
+        RadioData.UserPrefs.CALLTONELevel = rbSendCallToneHigh.Checked
 
         ' Anything from 7.96 s up is saved as 128, which is 128/16 = 8 s, the top of the allowed
         ' 0.5 to 8 range.
@@ -122,14 +120,14 @@ Friend Class frmPersonality
 
         ' Go through and save the contents of the check box to the 
         ' appropriate bit in the personality byte array
-        RadioData.UserPrefs.CBVFB = IIf(chkBeepVol.CheckState = 1, True, False)
-        RadioData.UserPrefs.ITOFB = IIf(chkTurnOff.CheckState = 1, True, False)
+        RadioData.UserPrefs.CBVFB = chkBeepVol.CheckState = CheckState.Checked
+        RadioData.UserPrefs.ITOFB = chkTurnOff.CheckState = CheckState.Checked
 
-        RadioData.UserPrefs.PTTProgEn = IIf(chkPTTProgEn.CheckState = 1, True, False)
-        RadioData.UserPrefs.WXSCAN = IIf(chkWXScan.CheckState = 1, True, False)
-        RadioData.UserPrefs.CHAN1 = IIf(chkChan1.CheckState = 1, True, False)
-        RadioData.UserPrefs.WCHANENB = IIf(chkWxChan.CheckState = 1, True, False)
-        RadioData.UserPrefs.WALERTB = IIf(chkWxAlert.CheckState = 1, True, False)
+        RadioData.UserPrefs.PTTProgEn = chkPTTProgEn.CheckState = CheckState.Checked
+        RadioData.UserPrefs.WXSCAN = chkWXScan.CheckState = CheckState.Checked
+        RadioData.UserPrefs.CHAN1 = chkChan1.CheckState = CheckState.Checked
+        RadioData.UserPrefs.WCHANENB = chkWxChan.CheckState = CheckState.Checked
+        RadioData.UserPrefs.WALERTB = chkWxAlert.CheckState = CheckState.Checked
 
         ' Convert WXCHAN to 0-indexed item
         RadioData.UserPrefs.WXCHAN = CByte(cmbWxFreq.SelectedIndex)
@@ -139,7 +137,7 @@ Friend Class frmPersonality
 
         ' The stored flag is the inverse of the checkbox, so True means the box is unchecked.
         ' LoadPersonalityFormData applies the same inversion.
-        RadioData.UserPrefs.FixSidetoneVol = IIf(chkSidetoneVolume.CheckState = CheckState.Unchecked, True, False)
+        RadioData.UserPrefs.FixSidetoneVol = chkSidetoneVolume.CheckState = CheckState.Unchecked
         RadioData.UserPrefs.SidetoneVolume = CByte(cmbSidetoneVolume.SelectedIndex)
 
         ' Only the field set for the current radio type is written. On other radios these fields
@@ -163,7 +161,7 @@ Friend Class frmPersonality
 
         ElseIf Globals.BaseStation And Globals.R_Series Then
 
-            RadioData.UserPrefs.ManagerLO = IIf(chkManagerLO.CheckState = CheckState.Checked, True, False)
+            RadioData.UserPrefs.ManagerLO = chkManagerLO.CheckState = CheckState.Checked
 
             If optDooBell.Checked Then
                 RadioData.UserPrefs.CallToneTyp = 0
@@ -173,12 +171,12 @@ Friend Class frmPersonality
                 RadioData.UserPrefs.CallToneTyp = 2
             End If
 
-            RadioData.UserPrefs.ResetToneEn = IIf(chkResetBeep.CheckState = CheckState.Unchecked, False, True)
+            RadioData.UserPrefs.ResetToneEn = Not (chkResetBeep.CheckState = CheckState.Unchecked)
 
             ' Delay is stored in 1/32 second steps. For example, 500 ms gives 500/1000*32 = 16,
             ' and 8000 ms gives 256, which is clamped to 255. rtb_Leave uses the same formula, so
             ' the saved byte matches the value shown.
-            Dim iTemp As Integer = Fix(CShort(Val(rtbToneDel.Text) / 1000 * 32))
+            Dim iTemp As Integer = CShort(Val(rtbToneDel.Text) / 1000 * 32)
             If iTemp > 255 Then iTemp = 255
             RadioData.UserPrefs.TurnOffToneDel = CByte(iTemp)
         End If
@@ -199,9 +197,9 @@ Friend Class frmPersonality
         LoadToolTips()
 
         If Globals.VHFmodel And Not Globals.R_Series Then
-            chkWXScan.CheckState = IIf(RadioData.UserPrefs.WXSCAN, 1, 0)
-            chkWxChan.CheckState = IIf(RadioData.UserPrefs.WCHANENB, 1, 0)
-            chkWxAlert.CheckState = IIf(RadioData.UserPrefs.WALERTB, 1, 0)
+            chkWXScan.CheckState = IIf(RadioData.UserPrefs.WXSCAN, CheckState.Checked, CheckState.Unchecked)
+            chkWxChan.CheckState = IIf(RadioData.UserPrefs.WCHANENB, CheckState.Checked, CheckState.Unchecked)
+            chkWxAlert.CheckState = IIf(RadioData.UserPrefs.WALERTB, CheckState.Checked, CheckState.Unchecked)
             ' A stored 255 selects the last entry, "none" (index 7).
             If RadioData.UserPrefs.WXCHAN = 255 Then
                 cmbWxFreq.SelectedIndex = 7
@@ -221,7 +219,7 @@ Friend Class frmPersonality
         cmbTurnOnVol.SelectedIndex = RadioData.UserPrefs.ProgVol
 
         ' Beep volume check box
-        chkBeepVol.CheckState = IIf(RadioData.UserPrefs.CBVFB, 1, 0)
+        chkBeepVol.CheckState = IIf(RadioData.UserPrefs.CBVFB, CheckState.Checked, CheckState.Unchecked)
 
         '-- Enable/Disable beep volume drop down based upon check box
         If chkBeepVol.Checked Then
@@ -249,8 +247,8 @@ Friend Class frmPersonality
         End If
         rtbCALLTONEDuration.SelectionAlignment = HorizontalAlignment.Center
 
-        chkPTTProgEn.CheckState = IIf(RadioData.UserPrefs.PTTProgEn, 1, 0)
-        chkChan1.CheckState = IIf(RadioData.UserPrefs.CHAN1, 1, 0)
+        chkPTTProgEn.CheckState = IIf(RadioData.UserPrefs.PTTProgEn, CheckState.Checked, CheckState.Unchecked)
+        chkChan1.CheckState = IIf(RadioData.UserPrefs.CHAN1, CheckState.Checked, CheckState.Unchecked)
 
         ' Inverted on purpose to match CommitPersonalityFormData.
         If RadioData.UserPrefs.FixSidetoneVol Then
@@ -284,8 +282,8 @@ Friend Class frmPersonality
 
             chkTurnOff.Enabled = True
 
-            chkTurnOff.CheckState = IIf(RadioData.UserPrefs.ITOFB, 1, 0)
-            chkManagerLO.CheckState = IIf(RadioData.UserPrefs.ManagerLO, 1, 0)
+            chkTurnOff.CheckState = IIf(RadioData.UserPrefs.ITOFB, CheckState.Checked, CheckState.Unchecked)
+            chkManagerLO.CheckState = IIf(RadioData.UserPrefs.ManagerLO, CheckState.Checked, CheckState.Unchecked)
 
             ' Stored steps are turned back into milliseconds. For example, 16 gives 500, and 255
             ' gives 7968, which is shown as "8000".
@@ -319,7 +317,7 @@ Friend Class frmPersonality
             'Ticket 171 - Tone del  time should be enabled only if DoorCom Time-Out Tone is true
             If chkTurnOff.Checked Then
                 chkResetBeep.Enabled = True
-                chkResetBeep.CheckState = IIf(RadioData.UserPrefs.ResetToneEn, 1, 0)
+                chkResetBeep.CheckState = IIf(RadioData.UserPrefs.ResetToneEn, CheckState.Checked, CheckState.Unchecked)
                 If chkResetBeep.CheckState = CheckState.Checked Then
                     lblToneDel.Enabled = True
                     rtbToneDel.Enabled = True
@@ -378,11 +376,8 @@ Friend Class frmPersonality
     End Sub
 
     Private Sub frmPersonality_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
-        Dim KeyCode As Short = eventArgs.KeyCode
-        Dim Shift As Short = eventArgs.KeyData \ &H10000
-        ' 112 is the F1 key code. KeyPreview on the form lets this handler see F1 even while a
-        ' child control has focus.
-        If KeyCode = 112 Then
+        ' KeyPreview on the form lets this handler see F1 even while a child control has focus.
+        If eventArgs.KeyCode = Keys.F1 Then
             frmMain.menuHelp_Click(Nothing, New System.EventArgs())
         End If
     End Sub
@@ -398,59 +393,59 @@ Friend Class frmPersonality
 
     Private Sub LoadToolTips()
 
-        Dim ONS As String = ""
+        Dim tipText As String = ""
 
-        ONS = "With this box checked the radio will always turn on to Channel 1," & vbNewLine & _
+        tipText = "With this box checked the radio will always turn on to Channel 1," & vbNewLine & _
         "otherwise the radio turns on to the channel that was selected" & vbNewLine & _
         "when you last turned the radio off."
-        ToolTip1.SetToolTip(chkChan1, ONS)
+        ToolTip1.SetToolTip(chkChan1, tipText)
 
-        ONS = "Select the value that the radio will always turn on to."
-        ToolTip1.SetToolTip(cmbTurnOnVol, ONS)
+        tipText = "Select the value that the radio will always turn on to."
+        ToolTip1.SetToolTip(cmbTurnOnVol, tipText)
 
-        ONS = "Check this box to set the speaker volume of all radio alert beeps to a" & vbNewLine & _
+        tipText = "Check this box to set the speaker volume of all radio alert beeps to a" & vbNewLine & _
               "constant volume level of 0-9, regardless of volume control setting."
-        ToolTip1.SetToolTip(chkBeepVol, ONS)
+        ToolTip1.SetToolTip(chkBeepVol, tipText)
 
-        ONS = "Select the level of the constant beep volume."
-        ToolTip1.SetToolTip(cmbBeepVol, ONS)
+        tipText = "Select the level of the constant beep volume."
+        ToolTip1.SetToolTip(cmbBeepVol, tipText)
 
-        ONS = "Check this box to enable PTT Field programming capability."
-        ToolTip1.SetToolTip(chkPTTProgEn, ONS)
+        tipText = "Check this box to enable PTT Field programming capability."
+        ToolTip1.SetToolTip(chkPTTProgEn, tipText)
 
-        ONS = "Enter a value between 1-255 seconds to limit the time the radio can continuously transmit."
-        ToolTip1.SetToolTip(rtbTXTimeOut, ONS)
+        tipText = "Enter a value between 1-255 seconds to limit the time the radio can continuously transmit."
+        ToolTip1.SetToolTip(rtbTXTimeOut, tipText)
 
-        ONS = "Z-button can be programmed for any one of five different functions."
-        ToolTip1.SetToolTip(cmbZbutton, ONS)
+        tipText = "Z-button can be programmed for any one of five different functions."
+        ToolTip1.SetToolTip(cmbZbutton, tipText)
 
-        ONS = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
+        tipText = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
               "high level any time the Z-button is pressed."
-        ToolTip1.SetToolTip(rbSendCallToneHigh, ONS)
+        ToolTip1.SetToolTip(rbSendCallToneHigh, tipText)
 
-        ONS = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
+        tipText = "When programmed for Call Tone the radio will transmit a Call Alert Tone at a" & vbNewLine & _
         "low level any time the Z-button is pressed."
-        ToolTip1.SetToolTip(rbSendCallToneLow, ONS)
+        ToolTip1.SetToolTip(rbSendCallToneLow, tipText)
 
-        ONS = "The Call Tone Duration specifies how long the Call Tone will be heard. The duration" & vbNewLine & _
+        tipText = "The Call Tone Duration specifies how long the Call Tone will be heard. The duration" & vbNewLine & _
         "can be programmed from 0.5 to 8 seconds."
-        ToolTip1.SetToolTip(rtbCALLTONEDuration, ONS)
+        ToolTip1.SetToolTip(rtbCALLTONEDuration, tipText)
 
-        ONS = "Check this box to enable field training of the NOAA weather frequency on VHF radios." & vbNewLine & _
+        tipText = "Check this box to enable field training of the NOAA weather frequency on VHF radios." & vbNewLine & _
          "If not enabled the NOAA weather frequency can only be set with the PC programmer."
-        ToolTip1.SetToolTip(chkWXScan, ONS)
+        ToolTip1.SetToolTip(chkWXScan, tipText)
 
-        ONS = "When checked, a Weather Channel is created to receive on the programmed NOAA weather frequency."
+        tipText = "When checked, a Weather Channel is created to receive on the programmed NOAA weather frequency."
 
-        ToolTip1.SetToolTip(chkWxChan, ONS)
+        ToolTip1.SetToolTip(chkWxChan, tipText)
 
-        ONS = "When checked the radio will listen for emergency broadcasts from the National Weather Service" & vbNewLine & _
+        tipText = "When checked the radio will listen for emergency broadcasts from the National Weather Service" & vbNewLine & _
         "on the programmed NOAA weather frequency, regardless of which channel you are operating on."
 
-        ToolTip1.SetToolTip(chkWxAlert, ONS)
+        ToolTip1.SetToolTip(chkWxAlert, tipText)
 
-        ONS = "Select the NOAA weather frequency to be used for all weather features."
-        ToolTip1.SetToolTip(cmbWxFreq, ONS)
+        tipText = "Select the NOAA weather frequency to be used for all weather features."
+        ToolTip1.SetToolTip(cmbWxFreq, tipText)
     End Sub
 
     Private Sub chkResetBeep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkResetBeep.Click
@@ -514,7 +509,7 @@ Friend Class frmPersonality
       
         If sender.name = "rtbCALLTONEDuration" Then ''code for tone duration is different from the others
 
-            If e.KeyChar = " " Then ''disabels the space bar
+            If e.KeyChar = " " Then ''disables the space bar
 
 
                 e.KeyChar = ""
@@ -558,7 +553,7 @@ Friend Class frmPersonality
 
         Else
 
-            If e.KeyChar = " " Then ''disabels the space bar
+            If e.KeyChar = " " Then ''disables the space bar
 
 
                 e.KeyChar = ""
@@ -590,7 +585,7 @@ Friend Class frmPersonality
                     Case Else ''disable everything else but 0-9
                        
                         If Not Char.IsDigit(e.KeyChar) Then
-                            e.Handled() = True
+                            e.Handled = True
                         End If
 
                 End Select
@@ -631,7 +626,7 @@ Friend Class frmPersonality
                     ' A typed 2.53 gives CByte(40.48) = 40, which is shown again below as 2.5. A
                     ' typed 7.95 gives 127, which is shown as 7.9. Val reads an empty box or a lone
                     ' point as 0, which the range check below rejects.
-                    ByteValue = CByte(Val(sender.Text) * 16)   ''value stored in radio is mulptilied by .0625
+                    ByteValue = CByte(Val(sender.Text) * 16)   ''value stored in radio is multiplied by .0625
 
                 End If
 
@@ -659,7 +654,7 @@ Friend Class frmPersonality
         ElseIf sender.name = "rtbToneDel" Then
             ' Snaps the typed milliseconds to the stored 1/32 s step. For example, 100 ms gives
             ' 3.2, CShort makes it 3, and the field then shows Int(3/32*1000) = 93.
-            iTemp = Fix(CShort(Val(sender.Text) / 1000 * 32)) '' value stored in radio is 32/sec and conversion to millisecond
+            iTemp = CShort(Val(sender.Text) / 1000 * 32) '' value stored in radio is 32/sec and conversion to millisecond
             If iTemp > 255 Then iTemp = 255 ''if value is > 255 set it to max
             ' The largest byte, 255, maps back to 7968.75 ms, so anything at or above 7968 is
             ' shown as the 8000 maximum.
@@ -693,7 +688,7 @@ Friend Class frmPersonality
         End If
 
 
-        ''center text once user leaves the feild
+        ''center text once user leaves the field
         sender.SelectionAlignment = HorizontalAlignment.Center
 
     End Sub
