@@ -241,40 +241,40 @@ Module Globals
         ' equal the current item count: a gap throws ArgumentOutOfRangeException, so the numbers
         ' must stay in unbroken sequence.
         frmMain.cmbType.Items.Clear()
-        frmMain.cmbType.Items.Insert(ALLARIA147D_DDPOS, "ALLARIA-147D VHF Base Station, JOBCOM Display Series")
-        frmMain.cmbType.Items.Insert(ALLARIA147M_DDPOS, "ALLARIA-147M VHF Base Station, JOBCOM Display Series")
-        frmMain.cmbType.Items.Insert(ALLARIA447D_DDPOS, "ALLARIA-447D UHF Base Station, JOBCOM Display Series")
-        frmMain.cmbType.Items.Insert(ALLARIA147DA_DDPOS, "ALLARIA-147D-A VHF Base Station, JOBCOM Display Series, Auto On")
-        frmMain.cmbType.Items.Insert(ALLARIA147MA_DDPOS, "ALLARIA-147M-A VHF Base Station, JOBCOM Display Series, Auto On")
-        frmMain.cmbType.Items.Insert(ALLARIA447DA_DDPOS, "ALLARIA-447D-A UHF Base Station, JOBCOM Display Series, Auto On")
+        frmMain.cmbType.Items.Insert(0, "ALLARIA-147D VHF Base Station, JOBCOM Display Series")
+        frmMain.cmbType.Items.Insert(1, "ALLARIA-147M VHF Base Station, JOBCOM Display Series")
+        frmMain.cmbType.Items.Insert(2, "ALLARIA-447D UHF Base Station, JOBCOM Display Series")
+        frmMain.cmbType.Items.Insert(3, "ALLARIA-147D-A VHF Base Station, JOBCOM Display Series, Auto On")
+        frmMain.cmbType.Items.Insert(4, "ALLARIA-147M-A VHF Base Station, JOBCOM Display Series, Auto On")
+        frmMain.cmbType.Items.Insert(5, "ALLARIA-447D-A UHF Base Station, JOBCOM Display Series, Auto On")
         ' A separator line. No catalogue entry uses position 6, so it cannot be resolved to a
         ' radio.
         frmMain.cmbType.Items.Insert(6, "==================================================================")
-        frmMain.cmbType.Items.Insert(ALLARIA147DCA_DDPOS, "ALLARIA-147D-CANADA VHF Base Station, JOBCOM Display Series")
-        frmMain.cmbType.Items.Insert(ALLARIA447DCA_DDPOS, "ALLARIA-447D-CANADA UHF Base Station, JOBCOM Display Series")
-        frmMain.cmbType.Items.Insert(ALLARIA447DCA_GMRS_DDPOS, "ALLARIA-447D-CANADA-GMRS UHF Base Station, JOBCOM Display Series")
-        frmMain.cmbType.Items.Insert(ALLARIA147DCA_A_DDPOS, "ALLARIA-147D-A-CANADA VHF Base Station, JOBCOM Display Series Auto On")
-        frmMain.cmbType.Items.Insert(ALLARIA447DCA_A_DDPOS, "ALLARIA-447D-A-CANADA VHF Base Station, JOBCOM Display Series Auto On")
-        frmMain.cmbType.Items.Insert(ALLARIA447DCA_GMRS_A_DDPOS, "ALLARIA-447D-A-CANADA-GMRS UHF Base Station, JOBCOM Display Series, Auto On")
+        frmMain.cmbType.Items.Insert(7, "ALLARIA-147D-CANADA VHF Base Station, JOBCOM Display Series")
+        frmMain.cmbType.Items.Insert(8, "ALLARIA-447D-CANADA UHF Base Station, JOBCOM Display Series")
+        frmMain.cmbType.Items.Insert(9, "ALLARIA-447D-CANADA-GMRS UHF Base Station, JOBCOM Display Series")
+        frmMain.cmbType.Items.Insert(10, "ALLARIA-147D-A-CANADA VHF Base Station, JOBCOM Display Series Auto On")
+        frmMain.cmbType.Items.Insert(11, "ALLARIA-447D-A-CANADA VHF Base Station, JOBCOM Display Series Auto On")
+        frmMain.cmbType.Items.Insert(12, "ALLARIA-447D-A-CANADA-GMRS UHF Base Station, JOBCOM Display Series, Auto On")
         frmMain.cmbType.Items.Insert(13, "==================================================================")
-        frmMain.cmbType.Items.Insert(PBS147D_DDPOS, "PBS-147D VHF Base Station, Patriot Display Series")
-        frmMain.cmbType.Items.Insert(PBS147M_DDPOS, "PBS-147M VHF Base Station, Patriot Display Series")
-        frmMain.cmbType.Items.Insert(PBS447D_DDPOS, "PBS-447D UHF Base Station, Patriot Display Series")
+        frmMain.cmbType.Items.Insert(14, "PBS-147D VHF Base Station, Patriot Display Series")
+        frmMain.cmbType.Items.Insert(15, "PBS-147M VHF Base Station, Patriot Display Series")
+        frmMain.cmbType.Items.Insert(16, "PBS-447D UHF Base Station, Patriot Display Series")
         frmMain.cmbType.Items.Insert(17, "==================================================================")
-        frmMain.cmbType.Items.Insert(PBS147DCA_DDPOS, "PBS-147D-CANADA VHF Base Station, Patriot Display Series")
-        frmMain.cmbType.Items.Insert(PBS447DCA_DDPOS, "PBS-447D-CANADA UHF Base Station, Patriot Display Series")
-        frmMain.cmbType.Items.Insert(PBS447DCA_GMRS_DDPOS, "PBS-447D-CANADA-GMRS UHF Base Station, Patriot Display Series")
+        frmMain.cmbType.Items.Insert(18, "PBS-147D-CANADA VHF Base Station, Patriot Display Series")
+        frmMain.cmbType.Items.Insert(19, "PBS-447D-CANADA UHF Base Station, Patriot Display Series")
+        frmMain.cmbType.Items.Insert(20, "PBS-447D-CANADA-GMRS UHF Base Station, Patriot Display Series")
         frmMain.cmbType.Items.Insert(21, "==================================================================")
-        frmMain.cmbType.Items.Insert(NRB147D_DDPOS, "NRB-147D NetworkReady LMR VHF Base Station")
-        frmMain.cmbType.Items.Insert(NRB147DM_DDPOS, "NRB-147M NetworkReady LMR VHF Base Station")
-        frmMain.cmbType.Items.Insert(NRB447D_DDPOS, "NRB-447D NetworkReady LMR UHF Base Station")
+        frmMain.cmbType.Items.Insert(22, "NRB-147D NetworkReady LMR VHF Base Station")
+        frmMain.cmbType.Items.Insert(23, "NRB-147M NetworkReady LMR VHF Base Station")
+        frmMain.cmbType.Items.Insert(24, "NRB-447D NetworkReady LMR UHF Base Station")
         frmMain.cmbType.Items.Insert(25, "==================================================================")
-        frmMain.cmbType.Items.Insert(R147_DDPOS, "R-147 VHF Base Station, Wireless Intercom")
-        frmMain.cmbType.Items.Insert(R147M_DDPOS, "R-147M VHF Base Station, Wireless Intercom")
-        frmMain.cmbType.Items.Insert(R447_DDPOS, "R-447 UHF Base Station, Wireless Intercom")
+        frmMain.cmbType.Items.Insert(26, "R-147 VHF Base Station, Wireless Intercom")
+        frmMain.cmbType.Items.Insert(27, "R-147M VHF Base Station, Wireless Intercom")
+        frmMain.cmbType.Items.Insert(28, "R-447 UHF Base Station, Wireless Intercom")
         frmMain.cmbType.Items.Insert(29, "==================================================================")
-        frmMain.cmbType.Items.Insert(R147CA_DDPOS, "R-147-CANADA VHF Base Station, Wireless Intercom")
-        frmMain.cmbType.Items.Insert(R447CA_DDPOS, "R-447-CANADA UHF Base Station, Wireless Intercom")
+        frmMain.cmbType.Items.Insert(30, "R-147-CANADA VHF Base Station, Wireless Intercom")
+        frmMain.cmbType.Items.Insert(31, "R-447-CANADA UHF Base Station, Wireless Intercom")
 
 
         ' Each model has two entries that share Name, DropDownPos and ModelInfo. One has RadioType
@@ -285,11 +285,11 @@ Module Globals
         ' RadioType and ModelInfo pair not used by any other entry.
         RadioList(0).DefNamePref = "ALLARIA-147D"
         RadioList(0).Name = "ALLARIA-147D"
-        RadioList(0).fwrev = ALLARIA147D_FWREV
-        RadioList(0).DropDownPos = ALLARIA147D_DDPOS
-        RadioList(0).ID_Num = ALLARIA147D_I
-        RadioList(0).RadioType = ALLARIA147D_RTYPE
-        RadioList(0).ModelInfo = ALLARIA147D_MODEL
+        RadioList(0).fwrev = 37.01
+        RadioList(0).DropDownPos = 0
+        RadioList(0).ID_Num = 0
+        RadioList(0).RadioType = 37
+        RadioList(0).ModelInfo = 4
         RadioList(0).Band = VHF_BAND
         RadioList(0).MaxChan = 10
         RadioList(0).ProcType = KL27
@@ -319,11 +319,11 @@ Module Globals
         ' because 52.01 is greater than 37.01.
         RadioList(6).DefNamePref = "ALLARIA-147D"
         RadioList(6).Name = "ALLARIA-147D"
-        RadioList(6).fwrev = ALLARIA147D_INF_FWREV
-        RadioList(6).DropDownPos = ALLARIA147D_INF_DDPOS
-        RadioList(6).ID_Num = ALLARIA147D_INF_I
-        RadioList(6).RadioType = ALLARIA147D_INF_RTYPE
-        RadioList(6).ModelInfo = ALLARIA147D_INF_MODEL
+        RadioList(6).fwrev = 52.01
+        RadioList(6).DropDownPos = 0
+        RadioList(6).ID_Num = 6
+        RadioList(6).RadioType = 52
+        RadioList(6).ModelInfo = 4
         RadioList(6).Band = VHF_BAND
         RadioList(6).MaxChan = 10
         RadioList(6).ProcType = CY8C6
@@ -347,11 +347,11 @@ Module Globals
 
         RadioList(1).DefNamePref = "ALLARIA-147M"
         RadioList(1).Name = "ALLARIA-147M"
-        RadioList(1).fwrev = ALLARIA147M_FWREV
-        RadioList(1).DropDownPos = ALLARIA147M_DDPOS
-        RadioList(1).ID_Num = ALLARIA147M_I
-        RadioList(1).RadioType = ALLARIA147M_RTYPE
-        RadioList(1).ModelInfo = ALLARIA147M_MODEL
+        RadioList(1).fwrev = 37.01
+        RadioList(1).DropDownPos = 1
+        RadioList(1).ID_Num = 1
+        RadioList(1).RadioType = 37
+        RadioList(1).ModelInfo = 20
         RadioList(1).Band = VHF_BAND
         RadioList(1).MaxChan = 10
         RadioList(1).ProcType = KL27
@@ -375,11 +375,11 @@ Module Globals
 
         RadioList(11).DefNamePref = "ALLARIA-147M"
         RadioList(11).Name = "ALLARIA-147M"
-        RadioList(11).fwrev = ALLARIA147M_INF_FWREV
-        RadioList(11).DropDownPos = ALLARIA147M_INF_DDPOS
-        RadioList(11).ID_Num = ALLARIA147M_INF_I
-        RadioList(11).RadioType = ALLARIA147M_INF_RTYPE
-        RadioList(11).ModelInfo = ALLARIA147M_INF_MODEL
+        RadioList(11).fwrev = 52.01
+        RadioList(11).DropDownPos = 1
+        RadioList(11).ID_Num = 11
+        RadioList(11).RadioType = 52
+        RadioList(11).ModelInfo = 20
         RadioList(11).Band = VHF_BAND
         RadioList(11).MaxChan = 10
         RadioList(11).ProcType = CY8C6
@@ -403,11 +403,11 @@ Module Globals
 
         RadioList(4).DefNamePref = "ALLARIA-147M-A"
         RadioList(4).Name = "ALLARIA-147M-A"
-        RadioList(4).fwrev = ALLARIA147MA_FWREV
-        RadioList(4).DropDownPos = ALLARIA147MA_DDPOS
-        RadioList(4).ID_Num = ALLARIA147MA_I
-        RadioList(4).RadioType = ALLARIA147MA_RTYPE
-        RadioList(4).ModelInfo = ALLARIA147MA_MODEL
+        RadioList(4).fwrev = 37.01
+        RadioList(4).DropDownPos = 4
+        RadioList(4).ID_Num = 4
+        RadioList(4).RadioType = 37
+        RadioList(4).ModelInfo = 148
         RadioList(4).Band = VHF_BAND
         RadioList(4).MaxChan = 10
         RadioList(4).ProcType = KL27
@@ -431,11 +431,11 @@ Module Globals
 
         RadioList(22).DefNamePref = "ALLARIA-147M-A"
         RadioList(22).Name = "ALLARIA-147M-A"
-        RadioList(22).fwrev = ALLARIA147MA_INF_FWREV
-        RadioList(22).DropDownPos = ALLARIA147MA_INF_DDPOS
-        RadioList(22).ID_Num = ALLARIA147MA_INF_I
-        RadioList(22).RadioType = ALLARIA147MA_INF_RTYPE
-        RadioList(22).ModelInfo = ALLARIA147MA_INF_MODEL
+        RadioList(22).fwrev = 52.01
+        RadioList(22).DropDownPos = 4
+        RadioList(22).ID_Num = 22
+        RadioList(22).RadioType = 52
+        RadioList(22).ModelInfo = 148
         RadioList(22).Band = VHF_BAND
         RadioList(22).MaxChan = 10
         RadioList(22).ProcType = CY8C6
@@ -459,11 +459,11 @@ Module Globals
 
         RadioList(3).DefNamePref = "ALLARIA-147D-A"
         RadioList(3).Name = "ALLARIA-147D-A"
-        RadioList(3).fwrev = ALLARIA147DA_FWREV
-        RadioList(3).DropDownPos = ALLARIA147DA_DDPOS
-        RadioList(3).ID_Num = ALLARIA147DA_I
-        RadioList(3).RadioType = ALLARIA147DA_RTYPE
-        RadioList(3).ModelInfo = ALLARIA147DA_MODEL
+        RadioList(3).fwrev = 37.01
+        RadioList(3).DropDownPos = 3
+        RadioList(3).ID_Num = 3
+        RadioList(3).RadioType = 37
+        RadioList(3).ModelInfo = 132
         RadioList(3).Band = VHF_BAND
         RadioList(3).MaxChan = 10
         RadioList(3).ProcType = KL27
@@ -487,11 +487,11 @@ Module Globals
 
         RadioList(18).DefNamePref = "ALLARIA-147D-A"
         RadioList(18).Name = "ALLARIA-147D-A"
-        RadioList(18).fwrev = ALLARIA147DA_INF_FWREV
-        RadioList(18).DropDownPos = ALLARIA147DA_INF_DDPOS
-        RadioList(18).ID_Num = ALLARIA147DA_INF_I
-        RadioList(18).RadioType = ALLARIA147DA_INF_RTYPE
-        RadioList(18).ModelInfo = ALLARIA147DA_INF_MODEL
+        RadioList(18).fwrev = 52.01
+        RadioList(18).DropDownPos = 3
+        RadioList(18).ID_Num = 18
+        RadioList(18).RadioType = 52
+        RadioList(18).ModelInfo = 132
         RadioList(18).Band = VHF_BAND
         RadioList(18).MaxChan = 10
         RadioList(18).ProcType = CY8C6
@@ -515,11 +515,11 @@ Module Globals
 
         RadioList(7).DefNamePref = "ALLARIA-147D-CANADA"
         RadioList(7).Name = "ALLARIA-147D-CANADA"
-        RadioList(7).fwrev = ALLARIA147DCA_FWREV
-        RadioList(7).DropDownPos = ALLARIA147DCA_DDPOS
-        RadioList(7).ID_Num = ALLARIA147DCA_I
-        RadioList(7).RadioType = ALLARIA147DCA_RTYPE
-        RadioList(7).ModelInfo = ALLARIA147DCA_MODEL
+        RadioList(7).fwrev = 37.01
+        RadioList(7).DropDownPos = 7
+        RadioList(7).ID_Num = 7
+        RadioList(7).RadioType = 37
+        RadioList(7).ModelInfo = 68
         RadioList(7).Band = VHF_BAND
         RadioList(7).MaxChan = 10
         RadioList(7).ProcType = KL27
@@ -543,11 +543,11 @@ Module Globals
 
         RadioList(29).DefNamePref = "ALLARIA-147D-CANADA"
         RadioList(29).Name = "ALLARIA-147D-CANADA"
-        RadioList(29).fwrev = ALLARIA147DCA_INF_FWREV
-        RadioList(29).DropDownPos = ALLARIA147DCA_INF_DDPOS
-        RadioList(29).ID_Num = ALLARIA147DCA_INF_I
-        RadioList(29).RadioType = ALLARIA147DCA_INF_RTYPE
-        RadioList(29).ModelInfo = ALLARIA147DCA_INF_MODEL
+        RadioList(29).fwrev = 52.01
+        RadioList(29).DropDownPos = 7
+        RadioList(29).ID_Num = 29
+        RadioList(29).RadioType = 52
+        RadioList(29).ModelInfo = 68
         RadioList(29).Band = VHF_BAND
         RadioList(29).MaxChan = 10
         RadioList(29).ProcType = CY8C6
@@ -571,11 +571,11 @@ Module Globals
 
         RadioList(45).DefNamePref = "ALLARIA-147D-A-CANADA"
         RadioList(45).Name = "ALLARIA-147D-A-CANADA"
-        RadioList(45).fwrev = ALLARIA147DCA_A_FWREV
-        RadioList(45).DropDownPos = ALLARIA147DCA_A_DDPOS
-        RadioList(45).ID_Num = ALLARIA147DCA_A_I
-        RadioList(45).RadioType = ALLARIA147DCA_A_RTYPE
-        RadioList(45).ModelInfo = ALLARIA147DCA_A_MODEL
+        RadioList(45).fwrev = 37.01
+        RadioList(45).DropDownPos = 10
+        RadioList(45).ID_Num = 45
+        RadioList(45).RadioType = 37
+        RadioList(45).ModelInfo = 196
         RadioList(45).Band = VHF_BAND
         RadioList(45).MaxChan = 10
         RadioList(45).ProcType = KL27
@@ -599,11 +599,11 @@ Module Globals
 
         RadioList(46).DefNamePref = "ALLARIA-147D-A-CANADA"
         RadioList(46).Name = "ALLARIA-147D-A-CANADA"
-        RadioList(46).fwrev = ALLARIA147DCA_A_INF_FWREV
-        RadioList(46).DropDownPos = ALLARIA147DCA_A_INF_DDPOS
-        RadioList(46).ID_Num = ALLARIA147DCA_A_INF_I
-        RadioList(46).RadioType = ALLARIA147DCA_A_INF_RTYPE
-        RadioList(46).ModelInfo = ALLARIA147DCA_A_INF_MODEL
+        RadioList(46).fwrev = 52.01
+        RadioList(46).DropDownPos = 10
+        RadioList(46).ID_Num = 46
+        RadioList(46).RadioType = 52
+        RadioList(46).ModelInfo = 196
         RadioList(46).Band = VHF_BAND
         RadioList(46).MaxChan = 10
         RadioList(46).ProcType = CY8C6
@@ -627,11 +627,11 @@ Module Globals
 
         RadioList(47).DefNamePref = "ALLARIA-447D-A-CANADA"
         RadioList(47).Name = "ALLARIA-447D-A-CANADA"
-        RadioList(47).fwrev = ALLARIA447DCA_A_FWREV
-        RadioList(47).DropDownPos = ALLARIA447DCA_A_DDPOS
-        RadioList(47).ID_Num = ALLARIA447DCA_A_I
-        RadioList(47).RadioType = ALLARIA447DCA_A_RTYPE
-        RadioList(47).ModelInfo = ALLARIA447DCA_A_MODEL
+        RadioList(47).fwrev = 37.01
+        RadioList(47).DropDownPos = 11
+        RadioList(47).ID_Num = 47
+        RadioList(47).RadioType = 37
+        RadioList(47).ModelInfo = 197
         RadioList(47).Band = UHF_BAND
         RadioList(47).MaxChan = 10
         RadioList(47).ProcType = KL27
@@ -655,11 +655,11 @@ Module Globals
 
         RadioList(48).DefNamePref = "ALLARIA-447D-A-CANADA"
         RadioList(48).Name = "ALLARIA-447D-A-CANADA"
-        RadioList(48).fwrev = ALLARIA447DCA_A_INF_FWREV
-        RadioList(48).DropDownPos = ALLARIA447DCA_A_INF_DDPOS
-        RadioList(48).ID_Num = ALLARIA447DCA_A_INF_I
-        RadioList(48).RadioType = ALLARIA447DCA_A_INF_RTYPE
-        RadioList(48).ModelInfo = ALLARIA447DCA_A_INF_MODEL
+        RadioList(48).fwrev = 52.01
+        RadioList(48).DropDownPos = 11
+        RadioList(48).ID_Num = 48
+        RadioList(48).RadioType = 52
+        RadioList(48).ModelInfo = 197
         RadioList(48).Band = UHF_BAND
         RadioList(48).MaxChan = 10
         RadioList(48).ProcType = CY8C6
@@ -683,11 +683,11 @@ Module Globals
 
         RadioList(2).DefNamePref = "ALLARIA-447D"
         RadioList(2).Name = "ALLARIA-447D"
-        RadioList(2).fwrev = ALLARIA447D_FWREV
-        RadioList(2).DropDownPos = ALLARIA447D_DDPOS
-        RadioList(2).ID_Num = ALLARIA447D_I
-        RadioList(2).RadioType = ALLARIA447D_RTYPE
-        RadioList(2).ModelInfo = ALLARIA447D_MODEL
+        RadioList(2).fwrev = 37.01
+        RadioList(2).DropDownPos = 2
+        RadioList(2).ID_Num = 2
+        RadioList(2).RadioType = 37
+        RadioList(2).ModelInfo = 5
         RadioList(2).Band = UHF_BAND
         RadioList(2).MaxChan = 10
         RadioList(2).ProcType = KL27
@@ -711,11 +711,11 @@ Module Globals
 
         RadioList(15).DefNamePref = "ALLARIA-447D"
         RadioList(15).Name = "ALLARIA-447D"
-        RadioList(15).fwrev = ALLARIA447D_INF_FWREV
-        RadioList(15).DropDownPos = ALLARIA447D_INF_DDPOS
-        RadioList(15).ID_Num = ALLARIA447D_INF_I
-        RadioList(15).RadioType = ALLARIA447D_INF_RTYPE
-        RadioList(15).ModelInfo = ALLARIA447D_INF_MODEL
+        RadioList(15).fwrev = 52.01
+        RadioList(15).DropDownPos = 2
+        RadioList(15).ID_Num = 15
+        RadioList(15).RadioType = 52
+        RadioList(15).ModelInfo = 5
         RadioList(15).Band = UHF_BAND
         RadioList(15).MaxChan = 10
         RadioList(15).ProcType = CY8C6
@@ -739,11 +739,11 @@ Module Globals
 
         RadioList(5).DefNamePref = "ALLARIA-447D-A"
         RadioList(5).Name = "ALLARIA-447D-A"
-        RadioList(5).fwrev = ALLARIA447DA_FWREV
-        RadioList(5).DropDownPos = ALLARIA447DA_DDPOS
-        RadioList(5).ID_Num = ALLARIA447DA_I
-        RadioList(5).RadioType = ALLARIA447DA_RTYPE
-        RadioList(5).ModelInfo = ALLARIA447DA_MODEL
+        RadioList(5).fwrev = 37.01
+        RadioList(5).DropDownPos = 5
+        RadioList(5).ID_Num = 5
+        RadioList(5).RadioType = 37
+        RadioList(5).ModelInfo = 133
         RadioList(5).Band = UHF_BAND
         RadioList(5).MaxChan = 10
         RadioList(5).ProcType = KL27
@@ -767,11 +767,11 @@ Module Globals
 
         RadioList(26).DefNamePref = "ALLARIA-447D-A"
         RadioList(26).Name = "ALLARIA-447D-A"
-        RadioList(26).fwrev = ALLARIA447DA_INF_FWREV
-        RadioList(26).DropDownPos = ALLARIA447DA_INF_DDPOS
-        RadioList(26).ID_Num = ALLARIA447DA_INF_I
-        RadioList(26).RadioType = ALLARIA447DA_INF_RTYPE
-        RadioList(26).ModelInfo = ALLARIA447DA_INF_MODEL
+        RadioList(26).fwrev = 52.01
+        RadioList(26).DropDownPos = 5
+        RadioList(26).ID_Num = 26
+        RadioList(26).RadioType = 52
+        RadioList(26).ModelInfo = 133
         RadioList(26).Band = UHF_BAND
         RadioList(26).MaxChan = 10
         RadioList(26).ProcType = CY8C6
@@ -795,11 +795,11 @@ Module Globals
 
         RadioList(8).DefNamePref = "ALLARIA-447D-CANADA"
         RadioList(8).Name = "ALLARIA-447D-CANADA"
-        RadioList(8).fwrev = ALLARIA447DCA_FWREV
-        RadioList(8).DropDownPos = ALLARIA447DCA_DDPOS
-        RadioList(8).ID_Num = ALLARIA447DCA_I
-        RadioList(8).RadioType = ALLARIA447DCA_RTYPE
-        RadioList(8).ModelInfo = ALLARIA447DCA_MODEL
+        RadioList(8).fwrev = 37.01
+        RadioList(8).DropDownPos = 8
+        RadioList(8).ID_Num = 8
+        RadioList(8).RadioType = 37
+        RadioList(8).ModelInfo = 69
         RadioList(8).Band = UHF_BAND
         RadioList(8).MaxChan = 10
         RadioList(8).ProcType = KL27
@@ -823,11 +823,11 @@ Module Globals
 
         RadioList(30).DefNamePref = "ALLARIA-447D-CANADA"
         RadioList(30).Name = "ALLARIA-447D-CANADA"
-        RadioList(30).fwrev = ALLARIA447DCA_INF_FWREV
-        RadioList(30).DropDownPos = ALLARIA447DCA_INF_DDPOS
-        RadioList(30).ID_Num = ALLARIA447DCA_INF_I
-        RadioList(30).RadioType = ALLARIA447DCA_INF_RTYPE
-        RadioList(30).ModelInfo = ALLARIA447DCA_INF_MODEL
+        RadioList(30).fwrev = 52.01
+        RadioList(30).DropDownPos = 8
+        RadioList(30).ID_Num = 30
+        RadioList(30).RadioType = 52
+        RadioList(30).ModelInfo = 69
         RadioList(30).Band = UHF_BAND
         RadioList(30).MaxChan = 10
         RadioList(30).ProcType = CY8C6
@@ -851,11 +851,11 @@ Module Globals
 
         RadioList(9).DefNamePref = "ALLARIA-447D-CANADA-GMRS"
         RadioList(9).Name = "ALLARIA-447D-CANADA-GMRS"
-        RadioList(9).fwrev = ALLARIA447DCA_GMRS_FWREV
-        RadioList(9).DropDownPos = ALLARIA447DCA_GMRS_DDPOS
-        RadioList(9).ID_Num = ALLARIA447DCA_GMRS_I
-        RadioList(9).RadioType = ALLARIA447DCA_GMRS_RTYPE
-        RadioList(9).ModelInfo = ALLARIA447DCA_GMRS_MODEL
+        RadioList(9).fwrev = 37.06
+        RadioList(9).DropDownPos = 9
+        RadioList(9).ID_Num = 9
+        RadioList(9).RadioType = 37
+        RadioList(9).ModelInfo = 37
         RadioList(9).Band = UHF_BAND
         RadioList(9).MaxChan = 10
         RadioList(9).ProcType = KL27
@@ -879,11 +879,11 @@ Module Globals
 
         RadioList(31).DefNamePref = "ALLARIA-447D-CANADA-GMRS"
         RadioList(31).Name = "ALLARIA-447D-CANADA-GMRS"
-        RadioList(31).fwrev = ALLARIA447DCA_INF_GMRS_FWREV
-        RadioList(31).DropDownPos = ALLARIA447DCA_INF_GMRS_DDPOS
-        RadioList(31).ID_Num = ALLARIA447DCA_INF_GMRS_I
-        RadioList(31).RadioType = ALLARIA447DCA_INF_GMRS_RTYPE
-        RadioList(31).ModelInfo = ALLARIA447DCA_INF_GMRS_MODEL
+        RadioList(31).fwrev = 52.06
+        RadioList(31).DropDownPos = 9
+        RadioList(31).ID_Num = 31
+        RadioList(31).RadioType = 52
+        RadioList(31).ModelInfo = 37
         RadioList(31).Band = UHF_BAND
         RadioList(31).MaxChan = 10
         RadioList(31).ProcType = KL27 'Down Grade from ProcType 6 for Temporary Production Requirement
@@ -907,11 +907,11 @@ Module Globals
 
         RadioList(10).DefNamePref = "ALLARIA-447D-A-CANADA-GMRS"
         RadioList(10).Name = "ALLARIA-447D-A-CANADA-GMRS"
-        RadioList(10).fwrev = ALLARIA447DCA_GMRS_A_FWREV
-        RadioList(10).DropDownPos = ALLARIA447DCA_GMRS_A_DDPOS
-        RadioList(10).ID_Num = ALLARIA447DCA_GMRS_A_I
-        RadioList(10).RadioType = ALLARIA447DCA_GMRS_A_RTYPE
-        RadioList(10).ModelInfo = ALLARIA447DCA_GMRS_A_MODEL
+        RadioList(10).fwrev = 37.06
+        RadioList(10).DropDownPos = 12
+        RadioList(10).ID_Num = 10
+        RadioList(10).RadioType = 37
+        RadioList(10).ModelInfo = 165
         RadioList(10).Band = UHF_BAND
         RadioList(10).MaxChan = 10
         RadioList(10).ProcType = KL27
@@ -935,11 +935,11 @@ Module Globals
 
         RadioList(32).DefNamePref = "ALLARIA-447D-A-CANADA-GMRS"
         RadioList(32).Name = "ALLARIA-447D-A-CANADA-GMRS"
-        RadioList(32).fwrev = ALLARIA447DCA_INF_GMRS_A_FWREV
-        RadioList(32).DropDownPos = ALLARIA447DCA_INF_GMRS_A_DDPOS
-        RadioList(32).ID_Num = ALLARIA447DCA_INF_GMRS_A_I
-        RadioList(32).RadioType = ALLARIA447DCA_INF_GMRS_A_RTYPE
-        RadioList(32).ModelInfo = ALLARIA447DCA_INF_GMRS_A_MODEL
+        RadioList(32).fwrev = 52.06
+        RadioList(32).DropDownPos = 12
+        RadioList(32).ID_Num = 32
+        RadioList(32).RadioType = 52
+        RadioList(32).ModelInfo = 165
         RadioList(32).Band = UHF_BAND
         RadioList(32).MaxChan = 10
         RadioList(32).ProcType = KL27 'Down Grade from ProcType 6 for Temporary Production Requirement
@@ -963,11 +963,11 @@ Module Globals
 
         RadioList(12).DefNamePref = "PBS-147D"
         RadioList(12).Name = "PBS-147D"
-        RadioList(12).fwrev = PBS147D_FWREV
-        RadioList(12).DropDownPos = PBS147D_DDPOS
-        RadioList(12).ID_Num = PBS147D_I
-        RadioList(12).RadioType = PBS147D_RTYPE
-        RadioList(12).ModelInfo = PBS147D_MODEL
+        RadioList(12).fwrev = 37.01
+        RadioList(12).DropDownPos = 14
+        RadioList(12).ID_Num = 12
+        RadioList(12).RadioType = 37
+        RadioList(12).ModelInfo = 0
         RadioList(12).Band = VHF_BAND
         RadioList(12).MaxChan = 10
         RadioList(12).ProcType = KL27
@@ -991,11 +991,11 @@ Module Globals
 
         RadioList(33).DefNamePref = "PBS-147D"
         RadioList(33).Name = "PBS-147D"
-        RadioList(33).fwrev = PBS147D_INF_FWREV
-        RadioList(33).DropDownPos = PBS147D_INF_DDPOS
-        RadioList(33).ID_Num = PBS147D_INF_I
-        RadioList(33).RadioType = PBS147D_INF_RTYPE
-        RadioList(33).ModelInfo = PBS147D_INF_MODEL
+        RadioList(33).fwrev = 52.01
+        RadioList(33).DropDownPos = 14
+        RadioList(33).ID_Num = 33
+        RadioList(33).RadioType = 52
+        RadioList(33).ModelInfo = 0
         RadioList(33).Band = VHF_BAND
         RadioList(33).MaxChan = 10
         RadioList(33).ProcType = CY8C6
@@ -1019,11 +1019,11 @@ Module Globals
 
         RadioList(13).DefNamePref = "PBS-147M"
         RadioList(13).Name = "PBS-147M"
-        RadioList(13).fwrev = PBS147M_FWREV
-        RadioList(13).DropDownPos = PBS147M_DDPOS
-        RadioList(13).ID_Num = PBS147M_I
-        RadioList(13).RadioType = PBS147M_RTYPE
-        RadioList(13).ModelInfo = PBS147M_MODEL
+        RadioList(13).fwrev = 37.01
+        RadioList(13).DropDownPos = 15
+        RadioList(13).ID_Num = 13
+        RadioList(13).RadioType = 37
+        RadioList(13).ModelInfo = 16
         RadioList(13).Band = VHF_BAND
         RadioList(13).MaxChan = 10
         RadioList(13).ProcType = KL27
@@ -1047,11 +1047,11 @@ Module Globals
 
         RadioList(34).DefNamePref = "PBS-147M"
         RadioList(34).Name = "PBS-147M"
-        RadioList(34).fwrev = PBS147M_INF_FWREV
-        RadioList(34).DropDownPos = PBS147M_INF_DDPOS
-        RadioList(34).ID_Num = PBS147M_INF_I
-        RadioList(34).RadioType = PBS147M_INF_RTYPE
-        RadioList(34).ModelInfo = PBS147M_INF_MODEL
+        RadioList(34).fwrev = 52.01
+        RadioList(34).DropDownPos = 15
+        RadioList(34).ID_Num = 34
+        RadioList(34).RadioType = 52
+        RadioList(34).ModelInfo = 16
         RadioList(34).Band = VHF_BAND
         RadioList(34).MaxChan = 10
         RadioList(34).ProcType = CY8C6
@@ -1075,11 +1075,11 @@ Module Globals
 
         RadioList(16).DefNamePref = "PBS-147D-CANADA"
         RadioList(16).Name = "PBS-147D-CANADA"
-        RadioList(16).fwrev = PBS147DCA_FWREV
-        RadioList(16).DropDownPos = PBS147DCA_DDPOS
-        RadioList(16).ID_Num = PBS147DCA_I
-        RadioList(16).RadioType = PBS147DCA_RTYPE
-        RadioList(16).ModelInfo = PBS147DCA_MODEL
+        RadioList(16).fwrev = 37.01
+        RadioList(16).DropDownPos = 18
+        RadioList(16).ID_Num = 16
+        RadioList(16).RadioType = 37
+        RadioList(16).ModelInfo = 64
         RadioList(16).Band = VHF_BAND
         RadioList(16).MaxChan = 10
         RadioList(16).ProcType = KL27
@@ -1103,11 +1103,11 @@ Module Globals
 
         RadioList(36).DefNamePref = "PBS-147D-CANADA"
         RadioList(36).Name = "PBS-147D-CANADA"
-        RadioList(36).fwrev = PBS147DCA_INF_FWREV
-        RadioList(36).DropDownPos = PBS147DCA_INF_DDPOS
-        RadioList(36).ID_Num = PBS147DCA_INF_I
-        RadioList(36).RadioType = PBS147DCA_INF_RTYPE
-        RadioList(36).ModelInfo = PBS147DCA_INF_MODEL
+        RadioList(36).fwrev = 52.01
+        RadioList(36).DropDownPos = 18
+        RadioList(36).ID_Num = 36
+        RadioList(36).RadioType = 52
+        RadioList(36).ModelInfo = 64
         RadioList(36).Band = VHF_BAND
         RadioList(36).MaxChan = 10
         RadioList(36).ProcType = CY8C6
@@ -1131,11 +1131,11 @@ Module Globals
 
         RadioList(14).DefNamePref = "PBS-447D"
         RadioList(14).Name = "PBS-447D"
-        RadioList(14).fwrev = PBS447D_FWREV
-        RadioList(14).DropDownPos = PBS447D_DDPOS
-        RadioList(14).ID_Num = PBS447D_I
-        RadioList(14).RadioType = PBS447D_RTYPE
-        RadioList(14).ModelInfo = PBS447D_MODEL
+        RadioList(14).fwrev = 37.01
+        RadioList(14).DropDownPos = 16
+        RadioList(14).ID_Num = 14
+        RadioList(14).RadioType = 37
+        RadioList(14).ModelInfo = 1
         RadioList(14).Band = UHF_BAND
         RadioList(14).MaxChan = 10
         RadioList(14).ProcType = KL27
@@ -1159,11 +1159,11 @@ Module Globals
 
         RadioList(35).DefNamePref = "PBS-447D"
         RadioList(35).Name = "PBS-447D"
-        RadioList(35).fwrev = PBS447D_INF_FWREV
-        RadioList(35).DropDownPos = PBS447D_INF_DDPOS
-        RadioList(35).ID_Num = PBS447D_INF_I
-        RadioList(35).RadioType = PBS447D_INF_RTYPE
-        RadioList(35).ModelInfo = PBS447D_INF_MODEL
+        RadioList(35).fwrev = 52.01
+        RadioList(35).DropDownPos = 16
+        RadioList(35).ID_Num = 35
+        RadioList(35).RadioType = 52
+        RadioList(35).ModelInfo = 1
         RadioList(35).Band = UHF_BAND
         RadioList(35).MaxChan = 10
         RadioList(35).ProcType = CY8C6
@@ -1187,11 +1187,11 @@ Module Globals
 
         RadioList(17).DefNamePref = "PBS-447D-CANADA"
         RadioList(17).Name = "PBS-447D-CANADA"
-        RadioList(17).fwrev = PBS447DCA_FWREV
-        RadioList(17).DropDownPos = PBS447DCA_DDPOS
-        RadioList(17).ID_Num = PBS447DCA_I
-        RadioList(17).RadioType = PBS447DCA_RTYPE
-        RadioList(17).ModelInfo = PBS447DCA_MODEL
+        RadioList(17).fwrev = 37.01
+        RadioList(17).DropDownPos = 19
+        RadioList(17).ID_Num = 17
+        RadioList(17).RadioType = 37
+        RadioList(17).ModelInfo = 65
         RadioList(17).Band = UHF_BAND
         RadioList(17).MaxChan = 10
         RadioList(17).ProcType = KL27
@@ -1215,11 +1215,11 @@ Module Globals
 
         RadioList(37).DefNamePref = "PBS-447D-CANADA"
         RadioList(37).Name = "PBS-447D-CANADA"
-        RadioList(37).fwrev = PBS447DCA_INF_FWREV
-        RadioList(37).DropDownPos = PBS447DCA_INF_DDPOS
-        RadioList(37).ID_Num = PBS447DCA_INF_I
-        RadioList(37).RadioType = PBS447DCA_INF_RTYPE
-        RadioList(37).ModelInfo = PBS447DCA_INF_MODEL
+        RadioList(37).fwrev = 52.01
+        RadioList(37).DropDownPos = 19
+        RadioList(37).ID_Num = 37
+        RadioList(37).RadioType = 52
+        RadioList(37).ModelInfo = 65
         RadioList(37).Band = UHF_BAND
         RadioList(37).MaxChan = 10
         RadioList(37).ProcType = CY8C6
@@ -1243,11 +1243,11 @@ Module Globals
 
         RadioList(49).DefNamePref = "PBS-447D-CANADA-GMRS"
         RadioList(49).Name = "PBS-447D-CANADA-GMRS"
-        RadioList(49).fwrev = PBS447DCA_GMRS_FWREV
-        RadioList(49).DropDownPos = PBS447DCA_GMRS_DDPOS
-        RadioList(49).ID_Num = PBS447DCA_GMRS_I
-        RadioList(49).RadioType = PBS447DCA_GMRS_RTYPE
-        RadioList(49).ModelInfo = PBS447DCA_GMRS_MODEL
+        RadioList(49).fwrev = 37.01
+        RadioList(49).DropDownPos = 20
+        RadioList(49).ID_Num = 49
+        RadioList(49).RadioType = 37
+        RadioList(49).ModelInfo = 33
         RadioList(49).Band = UHF_BAND
         RadioList(49).MaxChan = 10
         RadioList(49).ProcType = KL27
@@ -1271,11 +1271,11 @@ Module Globals
 
         RadioList(50).DefNamePref = "PBS-447D-CANADA-GMRS"
         RadioList(50).Name = "PBS-447D-CANADA-GMRS"
-        RadioList(50).fwrev = PBS447DCA_GMRS_INF_FWREV
-        RadioList(50).DropDownPos = PBS447DCA_GMRS_INF_DDPOS
-        RadioList(50).ID_Num = PBS447DCA_GMRS_INF_I
-        RadioList(50).RadioType = PBS447DCA_GMRS_INF_RTYPE
-        RadioList(50).ModelInfo = PBS447DCA_GMRS_INF_MODEL
+        RadioList(50).fwrev = 52.01
+        RadioList(50).DropDownPos = 20
+        RadioList(50).ID_Num = 50
+        RadioList(50).RadioType = 52
+        RadioList(50).ModelInfo = 33
         RadioList(50).Band = UHF_BAND
         RadioList(50).MaxChan = 10
         RadioList(50).ProcType = CY8C6
@@ -1299,11 +1299,11 @@ Module Globals
 
         RadioList(19).DefNamePref = "NRB-147D"
         RadioList(19).Name = "NRB-147D"
-        RadioList(19).fwrev = NRB147D_FWREV
-        RadioList(19).DropDownPos = NRB147D_DDPOS
-        RadioList(19).ID_Num = NRB147D_I
-        RadioList(19).RadioType = NRB147D_RTYPE
-        RadioList(19).ModelInfo = NRB147D_MODEL
+        RadioList(19).fwrev = 37.01
+        RadioList(19).DropDownPos = 22
+        RadioList(19).ID_Num = 19
+        RadioList(19).RadioType = 37
+        RadioList(19).ModelInfo = 8
         RadioList(19).Band = VHF_BAND
         RadioList(19).MaxChan = 10
         RadioList(19).ProcType = KL27
@@ -1332,11 +1332,11 @@ Module Globals
 
         RadioList(38).DefNamePref = "NRB-147D"
         RadioList(38).Name = "NRB-147D"
-        RadioList(38).fwrev = NRB147D_INF_FWREV
-        RadioList(38).DropDownPos = NRB147D_INF_DDPOS
-        RadioList(38).ID_Num = NRB147D_INF_I
-        RadioList(38).RadioType = NRB147D_INF_RTYPE
-        RadioList(38).ModelInfo = NRB147D_INF_MODEL
+        RadioList(38).fwrev = 52.01
+        RadioList(38).DropDownPos = 22
+        RadioList(38).ID_Num = 38
+        RadioList(38).RadioType = 52
+        RadioList(38).ModelInfo = 8
         RadioList(38).Band = VHF_BAND
         RadioList(38).MaxChan = 10
         RadioList(38).ProcType = CY8C6
@@ -1361,11 +1361,11 @@ Module Globals
 
         RadioList(20).DefNamePref = "NRB-147M"
         RadioList(20).Name = "NRB-147M"
-        RadioList(20).fwrev = NRB147DM_FWREV
-        RadioList(20).DropDownPos = NRB147DM_DDPOS
-        RadioList(20).ID_Num = NRB147DM_I
-        RadioList(20).RadioType = NRB147DM_RTYPE
-        RadioList(20).ModelInfo = NRB147DM_MODEL
+        RadioList(20).fwrev = 37.01
+        RadioList(20).DropDownPos = 23
+        RadioList(20).ID_Num = 20
+        RadioList(20).RadioType = 37
+        RadioList(20).ModelInfo = 24
         RadioList(20).Band = VHF_BAND
         RadioList(20).MaxChan = 10
         RadioList(20).ProcType = KL27
@@ -1390,11 +1390,11 @@ Module Globals
 
         RadioList(39).DefNamePref = "NRB-147M"
         RadioList(39).Name = "NRB-147M"
-        RadioList(39).fwrev = NRB147DM_INF_FWREV
-        RadioList(39).DropDownPos = NRB147DM_INF_DDPOS
-        RadioList(39).ID_Num = NRB147DM_INF_I
-        RadioList(39).RadioType = NRB147DM_INF_RTYPE
-        RadioList(39).ModelInfo = NRB147DM_INF_MODEL
+        RadioList(39).fwrev = 52.01
+        RadioList(39).DropDownPos = 23
+        RadioList(39).ID_Num = 39
+        RadioList(39).RadioType = 52
+        RadioList(39).ModelInfo = 24
         RadioList(39).Band = VHF_BAND
         RadioList(39).MaxChan = 10
         RadioList(39).ProcType = CY8C6
@@ -1419,11 +1419,11 @@ Module Globals
 
         RadioList(21).DefNamePref = "NRB-447D"
         RadioList(21).Name = "NRB-447D"
-        RadioList(21).fwrev = NRB447D_FWREV
-        RadioList(21).DropDownPos = NRB447D_DDPOS
-        RadioList(21).ID_Num = NRB447D_I
-        RadioList(21).RadioType = NRB447D_RTYPE
-        RadioList(21).ModelInfo = NRB447D_MODEL
+        RadioList(21).fwrev = 37.01
+        RadioList(21).DropDownPos = 24
+        RadioList(21).ID_Num = 21
+        RadioList(21).RadioType = 37
+        RadioList(21).ModelInfo = 9
         RadioList(21).Band = UHF_BAND
         RadioList(21).MaxChan = 10
         RadioList(21).ProcType = KL27
@@ -1448,11 +1448,11 @@ Module Globals
 
         RadioList(40).DefNamePref = "NRB-447D"
         RadioList(40).Name = "NRB-447D"
-        RadioList(40).fwrev = NRB447D_INF_FWREV
-        RadioList(40).DropDownPos = NRB447D_INF_DDPOS
-        RadioList(40).ID_Num = NRB447D_INF_I
-        RadioList(40).RadioType = NRB447D_INF_RTYPE
-        RadioList(40).ModelInfo = NRB447D_INF_MODEL
+        RadioList(40).fwrev = 52.01
+        RadioList(40).DropDownPos = 24
+        RadioList(40).ID_Num = 40
+        RadioList(40).RadioType = 52
+        RadioList(40).ModelInfo = 9
         RadioList(40).Band = UHF_BAND
         RadioList(40).MaxChan = 10
         RadioList(40).ProcType = CY8C6
@@ -1477,11 +1477,11 @@ Module Globals
 
         RadioList(23).DefNamePref = "R-147"
         RadioList(23).Name = "R-147"
-        RadioList(23).fwrev = R147_FWREV
-        RadioList(23).DropDownPos = R147_DDPOS
-        RadioList(23).ID_Num = R147_I
-        RadioList(23).RadioType = R147_RTYPE
-        RadioList(23).ModelInfo = R147_MODEL
+        RadioList(23).fwrev = 37.04
+        RadioList(23).DropDownPos = 26
+        RadioList(23).ID_Num = 23
+        RadioList(23).RadioType = 37
+        RadioList(23).ModelInfo = 2
         RadioList(23).Band = VHF_BAND
         RadioList(23).MaxChan = 10
         RadioList(23).ProcType = KL27
@@ -1505,11 +1505,11 @@ Module Globals
 
         RadioList(41).DefNamePref = "R-147"
         RadioList(41).Name = "R-147"
-        RadioList(41).fwrev = R147_INF_FWREV
-        RadioList(41).DropDownPos = R147_INF_DDPOS
-        RadioList(41).ID_Num = R147_INF_I
-        RadioList(41).RadioType = R147_INF_RTYPE
-        RadioList(41).ModelInfo = R147_INF_MODEL
+        RadioList(41).fwrev = 52.01
+        RadioList(41).DropDownPos = 26
+        RadioList(41).ID_Num = 41
+        RadioList(41).RadioType = 52
+        RadioList(41).ModelInfo = 2
         RadioList(41).Band = VHF_BAND
         RadioList(41).MaxChan = 10
         RadioList(41).ProcType = CY8C6
@@ -1533,11 +1533,11 @@ Module Globals
 
         RadioList(24).DefNamePref = "R-147M"
         RadioList(24).Name = "R-147M"
-        RadioList(24).fwrev = R147M_FWREV
-        RadioList(24).DropDownPos = R147M_DDPOS
-        RadioList(24).ID_Num = R147M_I
-        RadioList(24).RadioType = R147M_RTYPE
-        RadioList(24).ModelInfo = R147M_MODEL
+        RadioList(24).fwrev = 37.04
+        RadioList(24).DropDownPos = 27
+        RadioList(24).ID_Num = 24
+        RadioList(24).RadioType = 37
+        RadioList(24).ModelInfo = 18
         RadioList(24).Band = VHF_BAND
         RadioList(24).MaxChan = 10
         RadioList(24).ProcType = KL27
@@ -1561,11 +1561,11 @@ Module Globals
 
         RadioList(42).DefNamePref = "R-147M"
         RadioList(42).Name = "R-147M"
-        RadioList(42).fwrev = R147M_INF_FWREV
-        RadioList(42).DropDownPos = R147M_INF_DDPOS
-        RadioList(42).ID_Num = R147M_INF_I
-        RadioList(42).RadioType = R147M_INF_RTYPE
-        RadioList(42).ModelInfo = R147M_INF_MODEL
+        RadioList(42).fwrev = 52.01
+        RadioList(42).DropDownPos = 27
+        RadioList(42).ID_Num = 42
+        RadioList(42).RadioType = 52
+        RadioList(42).ModelInfo = 18
         RadioList(42).Band = VHF_BAND
         RadioList(42).MaxChan = 10
         RadioList(42).ProcType = KL27
@@ -1589,11 +1589,11 @@ Module Globals
 
         RadioList(27).DefNamePref = "R-147-CANADA"
         RadioList(27).Name = "R-147-CANADA"
-        RadioList(27).fwrev = R147CA_FWREV
-        RadioList(27).DropDownPos = R147CA_DDPOS
-        RadioList(27).ID_Num = R147CA_I
-        RadioList(27).RadioType = R147CA_RTYPE
-        RadioList(27).ModelInfo = R147CA_MODEL
+        RadioList(27).fwrev = 37.04
+        RadioList(27).DropDownPos = 30
+        RadioList(27).ID_Num = 27
+        RadioList(27).RadioType = 37
+        RadioList(27).ModelInfo = 66
         RadioList(27).Band = VHF_BAND
         RadioList(27).MaxChan = 10
         RadioList(27).ProcType = CY8C6
@@ -1617,11 +1617,11 @@ Module Globals
 
         RadioList(44).DefNamePref = "R-147-CANADA"
         RadioList(44).Name = "R-147-CANADA"
-        RadioList(44).fwrev = R147CA_INF_FWREV
-        RadioList(44).DropDownPos = R147CA_INF_DDPOS
-        RadioList(44).ID_Num = R147CA_INF_I
-        RadioList(44).RadioType = R147CA_INF_RTYPE
-        RadioList(44).ModelInfo = R147CA_INF_MODEL
+        RadioList(44).fwrev = 52.01
+        RadioList(44).DropDownPos = 30
+        RadioList(44).ID_Num = 44
+        RadioList(44).RadioType = 52
+        RadioList(44).ModelInfo = 66
         RadioList(44).Band = VHF_BAND
         RadioList(44).MaxChan = 10
         RadioList(44).ProcType = CY8C6
@@ -1645,11 +1645,11 @@ Module Globals
 
         RadioList(25).DefNamePref = "R-447"
         RadioList(25).Name = "R-447"
-        RadioList(25).fwrev = R447_FWREV
-        RadioList(25).DropDownPos = R447_DDPOS
-        RadioList(25).ID_Num = R447_I
-        RadioList(25).RadioType = R447_RTYPE
-        RadioList(25).ModelInfo = R447_MODEL
+        RadioList(25).fwrev = 37.04
+        RadioList(25).DropDownPos = 28
+        RadioList(25).ID_Num = 25
+        RadioList(25).RadioType = 37
+        RadioList(25).ModelInfo = 3
         RadioList(25).Band = UHF_BAND
         RadioList(25).MaxChan = 10
         RadioList(25).ProcType = KL27
@@ -1673,11 +1673,11 @@ Module Globals
 
         RadioList(43).DefNamePref = "R-447"
         RadioList(43).Name = "R-447"
-        RadioList(43).fwrev = R447_INF_FWREV
-        RadioList(43).DropDownPos = R447_INF_DDPOS
-        RadioList(43).ID_Num = R447_INF_I
-        RadioList(43).RadioType = R447_INF_RTYPE
-        RadioList(43).ModelInfo = R447_INF_MODEL
+        RadioList(43).fwrev = 52.01
+        RadioList(43).DropDownPos = 28
+        RadioList(43).ID_Num = 43
+        RadioList(43).RadioType = 52
+        RadioList(43).ModelInfo = 3
         RadioList(43).Band = UHF_BAND
         RadioList(43).MaxChan = 10
         RadioList(43).ProcType = CY8C6
@@ -1701,11 +1701,11 @@ Module Globals
 
         RadioList(28).DefNamePref = "R-447-CANADA"
         RadioList(28).Name = "R-447-CANADA"
-        RadioList(28).fwrev = R447CA_FWREV
-        RadioList(28).DropDownPos = R447CA_DDPOS
-        RadioList(28).ID_Num = R447CA_I
-        RadioList(28).RadioType = R447CA_RTYPE
-        RadioList(28).ModelInfo = R447CA_MODEL
+        RadioList(28).fwrev = 37.04
+        RadioList(28).DropDownPos = 31
+        RadioList(28).ID_Num = 28
+        RadioList(28).RadioType = 37
+        RadioList(28).ModelInfo = 67
         RadioList(28).Band = UHF_BAND
         RadioList(28).MaxChan = 10
         RadioList(28).ProcType = KL27
@@ -1729,11 +1729,11 @@ Module Globals
 
         RadioList(51).DefNamePref = "R-447-CANADA"
         RadioList(51).Name = "R-447-CANADA"
-        RadioList(51).fwrev = R447CA_INF_FWREV
-        RadioList(51).DropDownPos = R447CA_INF_DDPOS
-        RadioList(51).ID_Num = R447CA_INF_I
-        RadioList(51).RadioType = R447CA_INF_RTYPE
-        RadioList(51).ModelInfo = R447CA_INF_MODEL
+        RadioList(51).fwrev = 52.01
+        RadioList(51).DropDownPos = 31
+        RadioList(51).ID_Num = 51
+        RadioList(51).RadioType = 52
+        RadioList(51).ModelInfo = 67
         RadioList(51).Band = UHF_BAND
         RadioList(51).MaxChan = 10
         RadioList(51).ProcType = CY8C6
