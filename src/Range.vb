@@ -30,7 +30,7 @@ Module Range
     ''' <summary>
     ''' The same check as CompareMinMaxRTB, without a message.
     ''' </summary>
-    Public Function CompareMinMax2(ByVal box As Object) As Boolean
+    Public Function CompareMinMaxSilent(ByVal box As Object) As Boolean
         Return InRange(box, Nothing)
     End Function
 

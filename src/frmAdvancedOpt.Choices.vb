@@ -26,10 +26,10 @@ Partial Friend Class frmAdvancedOpt
                 ' A zero tone is treated as unset and leaves the tone box unchanged.
                 If Temp_RadioData.DecodeInfo(SP).ToneAll Then
                     rtbDecodeAllCallTone.Text = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(SP).ToneAll)
-                    Range.CompareMinMax2(rtbDecodeAllCallTone)
+                    Range.CompareMinMaxSilent(rtbDecodeAllCallTone)
                 End If
                 rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).DurationAll)
-                Range.CompareMinMax2(rtbDecodeAllCallDur)
+                Range.CompareMinMaxSilent(rtbDecodeAllCallDur)
             End If
         Else
             rtbAllCall.Enabled = False
@@ -67,7 +67,7 @@ Partial Friend Class frmAdvancedOpt
                 rtbDecodeAllCallDur.Enabled = True
                 rtbGrpCall.Enabled = True
                 rtbDecodeAllCallDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.DecodeInfo(SP).DurationAll)
-                If Not Range.CompareMinMax2(rtbDecodeAllCallDur) Then
+                If Not Range.CompareMinMaxSilent(rtbDecodeAllCallDur) Then
                     MsgBox("Group Call duration is out of range and is being reset.", , "Group Call Error")
                     ' The out-of-range duration is replaced by 128 in raw units, which
                     ' Conv2ToneDuration then turns into the displayed text.
@@ -100,11 +100,11 @@ Partial Friend Class frmAdvancedOpt
         If Index = 0 Then
             If Temp_RadioData.EncodeInfo(SP).Tone1 Then
                 rtbEncode1stTone.Text = frmMain.Conv2ToneFreq(RadioData.EncodeInfo(SP).Tone1)
-                Range.CompareMinMax2(rtbEncode1stTone)
+                Range.CompareMinMaxSilent(rtbEncode1stTone)
             End If
             If Temp_RadioData.EncodeInfo(SP).Tone2 Then
                 rtbEncode2ndTone.Text = frmMain.Conv2ToneFreq(RadioData.EncodeInfo(SP).Tone2)
-                Range.CompareMinMax2(rtbEncode2ndTone)
+                Range.CompareMinMaxSilent(rtbEncode2ndTone)
             End If
             rtbEncode1stDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.EncodeInfo(SP).Duration1)
             rtbEncode2ndDur.Text = frmMain.Conv2ToneDuration(Temp_RadioData.EncodeInfo(SP).Duration2)
@@ -136,11 +136,11 @@ Partial Friend Class frmAdvancedOpt
         If (Index = 0) Then
             If Temp_RadioData.DecodeInfo(SP).Tone1 Then
                 rtbDecode1stTone.Text = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(SP).Tone1)
-                Range.CompareMinMax2(rtbDecode1stTone)
+                Range.CompareMinMaxSilent(rtbDecode1stTone)
             End If
             If Temp_RadioData.DecodeInfo(SP).Tone2 Then
                 rtbDecode2ndTone.Text = frmMain.Conv2ToneFreq(RadioData.DecodeInfo(SP).Tone2)
-                Range.CompareMinMax2(rtbDecode2ndTone)
+                Range.CompareMinMaxSilent(rtbDecode2ndTone)
             End If
 
             rtbDecode1stDur.Text = frmMain.Conv2ToneDuration(RadioData.DecodeInfo(SP).Duration1)

@@ -1,6 +1,7 @@
 ' RadioStandIn: a stand-in for the radio (a device that is not on this machine).
 ' It speaks the radio's side of the wire format described at the top of src/Comm.vb on its
-' standard input and output. socat joins it to a pseudo-terminal that the program opens as its COM port:
+' standard input and output. socat joins it to a pseudo-terminal that the program opens as its
+' COM port:
 '   socat PTY,link=COM5,raw,echo=0 EXEC:"mono RadioStandIn.exe --image x.rdf --type 37 --model 01 --rev 05 --port COM5"
 ' State: the 1024-byte EEPROM image (each accepted *02 is written back to the file at once),
 ' tune mode, transmitter keyed, the selected tune register and the live register values.
